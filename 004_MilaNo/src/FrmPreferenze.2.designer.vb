@@ -1,0 +1,4 @@
+Partial Class FrmPreferenze
+    Inherits System.Windows.Forms.Form
+
+End Class
