@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Imports System.Drawing.Font
 Imports System.Drawing.FontStyle
 Imports System.IO
 Imports Microsoft.Win32
@@ -415,11 +414,11 @@ Partial Public Class ClassMain
     Friend Shared Function GetAppPath() As String
         Dim percorso As String = System.Reflection.Assembly.GetExecutingAssembly.Location
         ' Gives the folder of the executing assembly without a trailing backslash.
-        percorso = percorso.Substring(0, percorso.LastIndexOf("\"))
+        percorso = System.IO.Path.GetDirectoryName(percorso)
         GetAppPath = percorso
     End Function
 
-    Friend Shared Function LanciaFile(ByVal filedalanciare As String, ByVal cartelladilavoro As String, ByVal exedaeseguire As String) As Boolean
+    Friend Shared Function LanciaFile(ByVal filedalanciare As String, Optional ByVal cartelladilavoro As String = "", Optional ByVal exedaeseguire As String = "") As Boolean
         ' questa routine lancia un file con exe specifico o assoc. al file se non specificato
         Dim result As Boolean = False
         Dim verifica As Boolean = False

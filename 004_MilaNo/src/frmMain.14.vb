@@ -4,11 +4,6 @@ Partial Public Class frmMain
     '----------------------------------------------------------------
     ' funzioni per lo schema delle AERO theme 
     '----------------------------------------------------------------
-    ' DwmEnableComposition
-    Private Declare Function DwmEnableComposition Lib "dwmapi" (ByVal uCompositionAction As Long) As Long
-
-    ' IsCompositionEnabled 
-    Private Declare Function DwmIsCompositionEnabled Lib "dwmapi" (ByRef pfEnabled As Long) As Long
 
     ' Abilita o disabilita lo schema delle AERO theme
     Private Function ControlAero(ByVal enable As Boolean) As Boolean
