@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.ComponentModel
 Imports System.Windows.Forms
 
-Partial Class FrmTooltip
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class FrmTooltip
     Inherits System.Windows.Forms.Form
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.

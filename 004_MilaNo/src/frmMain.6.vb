@@ -111,6 +111,11 @@ Partial Public Class frmMain
                 MessageBox.Show(messaggiofiledaaprire, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             End If
         End If
+        ' The tips window opens at startup unless the user asked not to see it again.
+        If AppPreferenze.showTooltip = 1 Then
+            AppStato.istanzaFrmTooltip = New FrmTooltip
+            AppStato.istanzaFrmTooltip.Show()
+        End If
 
     End Sub
 
