@@ -10,6 +10,8 @@ Public Class FrmIndiceValutazione
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        ' Blank placeholder images for the state icons that the index tree uses (0-5).
+        Me.ImageListStatoRisultato.Images.AddStrip(New System.Drawing.Bitmap(96, 16))
     End Sub
 
     Private Sub FrmIndiceValutazione_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

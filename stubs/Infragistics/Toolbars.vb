@@ -179,6 +179,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 i = If(bar, CType(New ToolStripButton, ToolStripItem), New ToolStripMenuItem)
                 AddHandler i.Click, Sub(s, e) OnToolClick(t)
             End If
+            i.Name = t.Key
             i.Text = t.SharedProps.Caption
             i.Enabled = t.SharedProps.Enabled
             i.Visible = t.SharedProps.Visible

@@ -1,0 +1,85 @@
+-- Schema del documento (.dss, copiato in ogni nuovo .pmn): 26 tabelle.
+CREATE TABLE ElementiCompilativi(ecCodice TEXT COLLATE NOCASE, ecValore TEXT COLLATE NOCASE,
+  PRIMARY KEY(ecCodice));
+CREATE TABLE DatiModulo(dmData TEXT COLLATE NOCASE, dmId INTEGER PRIMARY KEY AUTOINCREMENT,
+  dmLingua TEXT COLLATE NOCASE, dmNote TEXT COLLATE NOCASE, dmSchema INT, dmSoftware TEXT COLLATE NOCASE,
+  dmTipo TEXT COLLATE NOCASE, dmVersione INT);
+CREATE TABLE Variabili(varValore TEXT COLLATE NOCASE, varVariabile TEXT COLLATE NOCASE,
+  PRIMARY KEY(varVariabile));
+CREATE TABLE FtRiepilogo(comCodice TEXT COLLATE NOCASE, ftrRisultato INT, ftrStato INT,
+  PRIMARY KEY(comCodice));
+CREATE TABLE FtValutazione(comCodice TEXT COLLATE NOCASE, ftvCO TEXT COLLATE NOCASE,
+  ftvEC TEXT COLLATE NOCASE, ftvId INTEGER PRIMARY KEY AUTOINCREMENT, ftvMA TEXT COLLATE NOCASE,
+  ftvOrdine INT);
+CREATE TABLE FtAllegati(comCodice TEXT COLLATE NOCASE, ftaCollocazione TEXT COLLATE NOCASE,
+  ftaContenuto TEXT COLLATE NOCASE, ftaDenominazione TEXT COLLATE NOCASE,
+  ftaId INTEGER PRIMARY KEY AUTOINCREMENT, ftaIdentificativo TEXT COLLATE NOCASE,
+  ftaNumero TEXT COLLATE NOCASE, ftaOrdine INT);
+CREATE TABLE FtImmagini(comCodice TEXT COLLATE NOCASE, ftiDidascalia TEXT COLLATE NOCASE,
+  ftiFile TEXT COLLATE NOCASE, ftiId INTEGER PRIMARY KEY AUTOINCREMENT, ftiOrdine INT,
+  ftiPercorso TEXT COLLATE NOCASE);
+CREATE TABLE ArVariabili(arVarValore TEXT COLLATE NOCASE, arVarVariabile TEXT COLLATE NOCASE,
+  PRIMARY KEY(arVarVariabile));
+CREATE TABLE FtVariabili(ftVarValore TEXT COLLATE NOCASE, ftVarVariabile TEXT COLLATE NOCASE,
+  PRIMARY KEY(ftVarVariabile));
+CREATE TABLE ArRiepilogo(arrRisultato INT, arrStato INT, comCodice TEXT COLLATE NOCASE, arrEsclusioneVA INT,
+  arrForzatura INT, PRIMARY KEY(comCodice));
+CREATE TABLE ArValutazione(comCodice TEXT COLLATE NOCASE, arvNC TEXT COLLATE NOCASE,
+  arvCO TEXT COLLATE NOCASE, arvId INTEGER PRIMARY KEY AUTOINCREMENT, arvNA TEXT COLLATE NOCASE,
+  arvOrdine INT);
+CREATE TABLE ArImmagini(comCodice TEXT COLLATE NOCASE, ariDidascalia TEXT COLLATE NOCASE,
+  ariFile TEXT COLLATE NOCASE, ariId INTEGER PRIMARY KEY AUTOINCREMENT, ariOrdine INT,
+  ariPercorso TEXT COLLATE NOCASE);
+CREATE TABLE ArValutazioneAssistita(comCodice TEXT COLLATE NOCASE, araStato INT, araRisultato INT,
+  araNC TEXT COLLATE NOCASE, araNA TEXT COLLATE NOCASE, araCO TEXT COLLATE NOCASE, PRIMARY KEY(comCodice));
+CREATE TABLE ArVAElementi(comCodice TEXT COLLATE NOCASE, evId INT, vaeRisultato INT,
+  PRIMARY KEY(comCodice, evId));
+CREATE TABLE ArVARisposte(comCodice TEXT COLLATE NOCASE, emId INT, evId INT, rmId INT, varStato INT,
+  PRIMARY KEY(comCodice, emId, evId, rmId));
+CREATE TABLE ArVASequenza(comCodice TEXT COLLATE NOCASE, evId INT, vasNumero INT,
+  PRIMARY KEY(comCodice, vasNumero));
+CREATE TABLE Copertine(copAzienda TEXT COLLATE NOCASE, copCodice TEXT COLLATE NOCASE,
+  copFile TEXT COLLATE NOCASE, copPercorso TEXT COLLATE NOCASE, copTitolo TEXT COLLATE NOCASE,
+  PRIMARY KEY(copCodice));
+CREATE TABLE Intestazioni(intAzienda TEXT COLLATE NOCASE, intCodice TEXT COLLATE NOCASE,
+  intData TEXT COLLATE NOCASE, intDocumentoNumero TEXT COLLATE NOCASE, intRevisioneNumero TEXT COLLATE NOCASE,
+  intFile TEXT COLLATE NOCASE, intPercorso TEXT COLLATE NOCASE, PRIMARY KEY(intCodice));
+CREATE TABLE Revisioni(revApprovato TEXT COLLATE NOCASE, revData TEXT COLLATE NOCASE,
+  revId INTEGER PRIMARY KEY AUTOINCREMENT, revNote TEXT COLLATE NOCASE, revNumero TEXT COLLATE NOCASE,
+  revOrdine INT, revPreparato TEXT COLLATE NOCASE, revVerificato TEXT COLLATE NOCASE);
+CREATE TABLE Norme(norId INTEGER PRIMARY KEY AUTOINCREMENT, norOrdine INT, norRiferimento TEXT COLLATE NOCASE,
+  norTipo TEXT COLLATE NOCASE, norTitolo TEXT COLLATE NOCASE);
+CREATE TABLE Direttive(dirId INTEGER PRIMARY KEY AUTOINCREMENT, dirOrdine INT,
+  dirRiferimento TEXT COLLATE NOCASE, dirTipo TEXT COLLATE NOCASE, dirTitolo TEXT COLLATE NOCASE);
+CREATE TABLE Disposizioni(disId INTEGER PRIMARY KEY AUTOINCREMENT, disOrdine INT,
+  disRiferimento TEXT COLLATE NOCASE, disTipo TEXT COLLATE NOCASE, disTitolo TEXT COLLATE NOCASE);
+CREATE TABLE ArCriticitaTipologia(actTipo INT, comCodice TEXT COLLATE NOCASE, PRIMARY KEY(comCodice));
+CREATE TABLE DocumentiAllegati(dalDescrizione TEXT COLLATE NOCASE, dalFile TEXT COLLATE NOCASE,
+  dalId INTEGER PRIMARY KEY AUTOINCREMENT, dalNote TEXT COLLATE NOCASE, dalOrdine INT,
+  dalPercorso TEXT COLLATE NOCASE, dalSupA TEXT COLLATE NOCASE, dalSupB TEXT COLLATE NOCASE,
+  dalSupC TEXT COLLATE NOCASE, dalSupD TEXT COLLATE NOCASE, dalSupE TEXT COLLATE NOCASE);
+CREATE TABLE ArCriticita(arcClasseCl INT, arcCommenti TEXT COLLATE NOCASE, arcEvitabilitaAv INT,
+  arcFrequenzaFr INT, arcGravitaSe INT, arcId INTEGER PRIMARY KEY AUTOINCREMENT,
+  arcMisureSicurezza TEXT COLLATE NOCASE, arcNote TEXT COLLATE NOCASE, arcNoteNum INT, arcOrdine INT,
+  arcPericolo TEXT COLLATE NOCASE, arcPerNo INT, arcProbabilitaPr INT, arcSerNo INT,
+  arcSicurezzaAdeguata TEXT COLLATE NOCASE, comCodice TEXT COLLATE NOCASE,
+  arcRischiResidui TEXT COLLATE NOCASE, arcRischiResiduiCommento TEXT COLLATE NOCASE,
+  arcClasseClColoreIn TEXT COLLATE NOCASE, arcClasseClColoreOut TEXT COLLATE NOCASE,
+  arcClasseClColorePl TEXT COLLATE NOCASE, arcClasseClColoreSil TEXT COLLATE NOCASE,
+  arcClasseClDescrizioneIn TEXT COLLATE NOCASE, arcClasseClDescrizioneOut TEXT COLLATE NOCASE,
+  arcClasseClDescrizionePl TEXT COLLATE NOCASE, arcClasseClDescrizioneSil TEXT COLLATE NOCASE,
+  arcClasseClIn INT, arcClasseClOut INT, arcClasseClPl INT, arcClasseClSil INT, arcEvitabilitaAvIn INT,
+  arcEvitabilitaAvOut INT, arcEvitabilitaAvPl INT, arcEvitabilitaAvSil INT, arcFasiDiVita TEXT COLLATE NOCASE,
+  arcFrequenzaFrIn INT, arcFrequenzaFrOut INT, arcFrequenzaFrPl INT, arcFrequenzaFrSil INT,
+  arcGravitaSeIn INT, arcGravitaSeOut INT, arcGravitaSePl INT, arcGravitaSeSil INT,
+  arcLocazionePericolo TEXT COLLATE NOCASE, arcPersoneEsposte TEXT COLLATE NOCASE, arcProbabilitaPrIn INT,
+  arcProbabilitaPrOut INT, arcProbabilitaPrPl INT, arcProbabilitaPrSil INT, arcTempIntA INT, arcTempIntB INT,
+  arcTempIntC INT, arcTempIntD INT, arcTempIntE INT, arcTempStrA TEXT COLLATE NOCASE,
+  arcTempStrB TEXT COLLATE NOCASE, arcTempStrC TEXT COLLATE NOCASE, arcTempStrD TEXT COLLATE NOCASE,
+  arcTempStrE TEXT COLLATE NOCASE);
+CREATE TABLE ToDo(tdlAssegnatoA TEXT COLLATE NOCASE, tdlDataCompletamento TEXT COLLATE NOCASE,
+  tdlDataInserimento TEXT COLLATE NOCASE, tdlDescrizione TEXT COLLATE NOCASE,
+  tdlId INTEGER PRIMARY KEY AUTOINCREMENT, tdlInseritoDa TEXT COLLATE NOCASE, tdlNote TEXT COLLATE NOCASE,
+  tdlOrdine INT, tdlStato TEXT COLLATE NOCASE, tdlSupA TEXT COLLATE NOCASE, tdlSupB TEXT COLLATE NOCASE,
+  tdlSupC TEXT COLLATE NOCASE, tdlSupD TEXT COLLATE NOCASE, tdlSupE TEXT COLLATE NOCASE,
+  tdlTipologia TEXT COLLATE NOCASE);

@@ -1,0 +1,81 @@
+-- Schema del modulo valutativo (.dsm): 21 tabelle.
+CREATE TABLE AiutiCompilativi(acDescrizioneA TEXT COLLATE NOCASE, acDescrizioneB TEXT COLLATE NOCASE,
+  acDescrizioneC TEXT COLLATE NOCASE, acId INTEGER PRIMARY KEY AUTOINCREMENT, acTipo TEXT COLLATE NOCASE,
+  acTitolo TEXT COLLATE NOCASE, comCodice TEXT COLLATE NOCASE, UNIQUE(comCodice));
+CREATE TABLE AiutiValutativi(avDescrizioneA TEXT COLLATE NOCASE, avDescrizioneB TEXT COLLATE NOCASE,
+  avDescrizioneC TEXT COLLATE NOCASE, avId INTEGER PRIMARY KEY AUTOINCREMENT, avTipo TEXT COLLATE NOCASE,
+  avTitolo TEXT COLLATE NOCASE, comCodice TEXT COLLATE NOCASE, UNIQUE(comCodice));
+CREATE TABLE Allegati(alCollocazione TEXT COLLATE NOCASE, alContenuto TEXT COLLATE NOCASE,
+  alDenominazione TEXT COLLATE NOCASE, alId INTEGER PRIMARY KEY AUTOINCREMENT,
+  alIdentificativo TEXT COLLATE NOCASE, alNumero TEXT COLLATE NOCASE, alOrdine INT,
+  comCodice TEXT COLLATE NOCASE);
+CREATE TABLE CapitoliCompilativi(ccDescrizione TEXT COLLATE NOCASE, ccNoteUtente TEXT COLLATE NOCASE,
+  ccNumero TEXT COLLATE NOCASE, ccOrdine INT, ccStampabile BIT, ccTitolo TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE, PRIMARY KEY(ccNumero, sezNumero));
+CREATE TABLE CapitoliValutativi(cvDescrizione TEXT COLLATE NOCASE, cvNoteUtente TEXT COLLATE NOCASE,
+  cvNumero TEXT COLLATE NOCASE, cvOrdine INT, cvStampabile BIT, cvTitolo TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE, PRIMARY KEY(cvNumero, sezNumero));
+CREATE TABLE Commi(comCheckSum TEXT COLLATE NOCASE, comCodice TEXT COLLATE NOCASE,
+  comDescrizione TEXT COLLATE NOCASE, comNoteUtente TEXT COLLATE NOCASE, comNumero INT, comOrdine INT,
+  comSottoVersione INT, comTesto TEXT COLLATE NOCASE, comTipo TEXT COLLATE NOCASE,
+  comTitolo TEXT COLLATE NOCASE, comVersione INT, cvNumero TEXT COLLATE NOCASE, rvNumero TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE, PRIMARY KEY(comCodice));
+CREATE TABLE ElementiCompilativi(ccNumero TEXT COLLATE NOCASE, ecAiuto TEXT COLLATE NOCASE,
+  ecCodice TEXT COLLATE NOCASE, ecDescrizione TEXT COLLATE NOCASE, ecDimensione INT,
+  ecEsempio TEXT COLLATE NOCASE, ecEtichetta TEXT COLLATE NOCASE, ecNoteUtente TEXT COLLATE NOCASE,
+  ecOrdine INT, ecTipo TEXT COLLATE NOCASE, parNumero TEXT COLLATE NOCASE, rcNumero TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE, PRIMARY KEY(ecCodice));
+CREATE TABLE ElementiMultipli(comCodice TEXT COLLATE NOCASE, emDescrizione TEXT COLLATE NOCASE,
+  emId INTEGER PRIMARY KEY AUTOINCREMENT, emNoteUtente TEXT COLLATE NOCASE, emOrdine INT,
+  emRisultati TEXT COLLATE NOCASE, emTitolo TEXT COLLATE NOCASE, evId INT);
+CREATE TABLE ElementiValutativi(comCodice TEXT COLLATE NOCASE, evCommentoNo TEXT COLLATE NOCASE,
+  evCommentoSi TEXT COLLATE NOCASE, evDescrizione TEXT COLLATE NOCASE, evDestinazioneNo INT,
+  evDestinazioneSi INT, evId INTEGER PRIMARY KEY AUTOINCREMENT, evNoteUtente TEXT COLLATE NOCASE,
+  evOrdine INT, evRisultatoNo INT, evRisultatoSi INT, evTesto TEXT COLLATE NOCASE, evTipo TEXT COLLATE NOCASE,
+  evTitolo TEXT COLLATE NOCASE);
+CREATE TABLE Esempi(comCodice TEXT COLLATE NOCASE, esDescrizioneA TEXT COLLATE NOCASE,
+  esDescrizioneB TEXT COLLATE NOCASE, esDescrizioneC TEXT COLLATE NOCASE,
+  esId INTEGER PRIMARY KEY AUTOINCREMENT, esTipo TEXT COLLATE NOCASE, esTitolo TEXT COLLATE NOCASE,
+  esOrdine INT);
+CREATE TABLE NormeParagrafi(norEn TEXT COLLATE NOCASE, norIso TEXT COLLATE NOCASE,
+  norNumero TEXT COLLATE NOCASE, norRevisione TEXT COLLATE NOCASE, norUnicei TEXT COLLATE NOCASE,
+  npScopo TEXT COLLATE NOCASE, npParagrafo TEXT COLLATE NOCASE,
+  PRIMARY KEY(norEn, norIso, norNumero, norRevisione, norUnicei, npParagrafo));
+CREATE TABLE NormeParagrafi_RequisitiCompilativi(ccNumero TEXT COLLATE NOCASE, norEn TEXT COLLATE NOCASE,
+  norIso TEXT COLLATE NOCASE, norNumero TEXT COLLATE NOCASE, norRevisione TEXT COLLATE NOCASE,
+  norUnicei TEXT COLLATE NOCASE, npParagrafo TEXT COLLATE NOCASE, rcNumero TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE,
+  PRIMARY KEY(ccNumero, norEn, norIso, norNumero, norRevisione, norUnicei, npParagrafo, rcNumero, sezNumero));
+CREATE TABLE NormeParagrafi_RequisitiValutativi(cvNumero TEXT COLLATE NOCASE, norEn TEXT COLLATE NOCASE,
+  norIso TEXT COLLATE NOCASE, norNumero TEXT COLLATE NOCASE, norRevisione TEXT COLLATE NOCASE,
+  norUnicei TEXT COLLATE NOCASE, npParagrafo TEXT COLLATE NOCASE, rvNumero TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE,
+  PRIMARY KEY(cvNumero, norEn, norIso, norNumero, norRevisione, norUnicei, npParagrafo, rvNumero, sezNumero));
+CREATE TABLE Paragrafi(ccNumero TEXT COLLATE NOCASE, parAiuto TEXT COLLATE NOCASE,
+  parDescrizione TEXT COLLATE NOCASE, parEsempio TEXT COLLATE NOCASE, parNoteUtente TEXT COLLATE NOCASE,
+  parNumero TEXT COLLATE NOCASE, parOrdine INT, parTesto TEXT COLLATE NOCASE, parTitolo TEXT COLLATE NOCASE,
+  rcNumero TEXT COLLATE NOCASE, sezNumero TEXT COLLATE NOCASE,
+  PRIMARY KEY(ccNumero, parNumero, rcNumero, sezNumero));
+CREATE TABLE RequisitiCompilativi(ccNumero TEXT COLLATE NOCASE, rcDescrizione TEXT COLLATE NOCASE,
+  rcNoteUtente TEXT COLLATE NOCASE, rcNumero TEXT COLLATE NOCASE, rcOrdine INT, rcTesto TEXT COLLATE NOCASE,
+  rcTitolo TEXT COLLATE NOCASE, sezNumero TEXT COLLATE NOCASE, PRIMARY KEY(ccNumero, rcNumero, sezNumero));
+CREATE TABLE RequisitiValutativi(cvNumero TEXT COLLATE NOCASE, rvDescrizione TEXT COLLATE NOCASE,
+  rvNoteUtente TEXT COLLATE NOCASE, rvNumero TEXT COLLATE NOCASE, rvOrdine INT, rvTesto TEXT COLLATE NOCASE,
+  rvTitolo TEXT COLLATE NOCASE, sezNumero TEXT COLLATE NOCASE, PRIMARY KEY(cvNumero, rvNumero, sezNumero));
+CREATE TABLE RisposteMultiple(comCodice TEXT COLLATE NOCASE, emId INT, evId INT,
+  rmDescrizione TEXT COLLATE NOCASE, rmId INTEGER PRIMARY KEY AUTOINCREMENT, rmNoteUtente TEXT COLLATE NOCASE,
+  rmOrdine INT, rmTitolo TEXT COLLATE NOCASE);
+CREATE TABLE Sezioni(sezDescrizione TEXT COLLATE NOCASE, sezNoteUtente TEXT COLLATE NOCASE,
+  sezNumero TEXT COLLATE NOCASE, sezOrdine INT, sezStampabile BIT, sezTipo TEXT COLLATE NOCASE,
+  sezTitolo TEXT COLLATE NOCASE, PRIMARY KEY(sezNumero));
+CREATE TABLE Variabili(varValore TEXT COLLATE NOCASE, varVariabile TEXT COLLATE NOCASE,
+  PRIMARY KEY(varVariabile));
+CREATE TABLE DatiModulo(dmData TEXT COLLATE NOCASE, dmId INTEGER PRIMARY KEY AUTOINCREMENT,
+  dmLingua TEXT COLLATE NOCASE, dmNote TEXT COLLATE NOCASE, dmSchema INT, dmSoftware TEXT COLLATE NOCASE,
+  dmTipo TEXT COLLATE NOCASE, dmVersione INT, dmSottoversione INT);
+CREATE TABLE Norme(norAnno TEXT COLLATE NOCASE, norCorrispondenza TEXT COLLATE NOCASE,
+  norDescrizione TEXT COLLATE NOCASE, norEn TEXT COLLATE NOCASE, norIso TEXT COLLATE NOCASE,
+  norNumero TEXT COLLATE NOCASE, norRevisione TEXT COLLATE NOCASE, norTipoNorma TEXT COLLATE NOCASE,
+  norTitolo TEXT COLLATE NOCASE, norUnicei TEXT COLLATE NOCASE, norOrdinamentoDue TEXT COLLATE NOCASE,
+  norOrdinamentoTre TEXT COLLATE NOCASE, norOrdinamentoUno TEXT COLLATE NOCASE,
+  PRIMARY KEY(norEn, norIso, norNumero, norRevisione, norUnicei));

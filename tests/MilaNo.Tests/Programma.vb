@@ -1,0 +1,126 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program as ClassMain.main joins it, once for all the tests, on one thread with a message loop,
+''' and lets a test run steps there, answer the dialogs and message boxes they open, and click tools.
+''' </summary>
+Friend Module Programma
+    Private host As Form
+    Private finestraMain As frmMain
+
+    ''' <summary>The main window after main's loading steps, with no document open.</summary>
+    Friend ReadOnly Property Finestra As frmMain
+        Get
+            If host Is Nothing Then Parti()
+            Return finestraMain
+        End Get
+    End Property
+
+    Private Sub Parti()
+        Dim pronto As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                host = New Form
+                                Dim h = host.Handle
+                                pronto.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        pronto.WaitOne()
+        Esegui(Sub()
+                   ' main's steps, splash aside
+                   Passo("Inizializzazione")
+                   Passo("SetDefault")
+                   CaricaPersonalizzazioni()
+                   ImpostazioniRegistrazioneSoftware()
+                   AppErrore.numero = 0
+                   Passo("CaricaModuliValutativi")
+                   AppPreferenze.showTooltip = 0
+                   finestraMain = New frmMain
+                   refMainForm = finestraMain
+                   CreaTabellaCodificaXML()
+                   CaricaDocumentazione()
+                   AssegnaDefaultFontColore()
+                   ImpostaPreferenzaFormMain()
+                   finestraMain.Show()
+               End Sub)
+    End Sub
+
+    ''' <summary>Calls one of ClassMain's private steps.</summary>
+    Friend Sub Passo(nome As String)
+        GetType(ClassMain).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>Runs a step on the program's thread and waits for it.</summary>
+    Friend Sub Esegui(a As Action)
+        Esegui(Function()
+                   a()
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>As Esegui, with the step's result; a step still waiting after a minute fails, naming the windows left open.</summary>
+    Friend Function Esegui(Of T)(f As Func(Of T)) As T
+        If host Is Nothing Then Parti()
+        Dim r As IAsyncResult = host.BeginInvoke(f)
+        If Not r.AsyncWaitHandle.WaitOne(60000) Then
+            Dim tipo As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
+            Throw New TimeoutException("Finestre aperte: " & String.Join(" | ", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().Name & " " & If(tipo.IsInstanceOfType(x), CStr(tipo.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(x)), x.Text))))
+        End If
+        Return DirectCast(host.EndInvoke(r), T)
+    End Function
+
+    ''' <summary>Starts a step that opens a modal window; Fine waits for its end.</summary>
+    Friend Function Avvia(a As Action) As IAsyncResult
+        If host Is Nothing Then Parti()
+        Return host.BeginInvoke(a)
+    End Function
+
+    Friend Sub Fine(r As IAsyncResult)
+        host.EndInvoke(r)
+    End Sub
+
+    ''' <summary>Waits until a shown window of type T is open, and gives it back.</summary>
+    Friend Function Attendi(Of T As Form)() As T
+        For i As Integer = 1 To 400
+            Dim f As T = Esegui(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible))
+            If f IsNot Nothing Then Return f
+            Thread.Sleep(50)
+        Next
+        Throw New TimeoutException("Nessuna finestra " & GetType(T).Name)
+    End Function
+
+    ''' <summary>Answers the open message box with the button of that result and gives back its text.</summary>
+    Friend Function Rispondi(Optional risposta As DialogResult = DialogResult.OK) As String
+        Dim tipo As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
+        For i As Integer = 1 To 400
+            Dim testo As String = Esegui(Function()
+                                             Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) tipo.IsInstanceOfType(x) AndAlso x.Visible)
+                                             If f Is Nothing Then Return Nothing
+                                             Dim pulsanti = DirectCast(tipo.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
+                                             pulsanti.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = risposta).PerformClick()
+                                             Return CStr(tipo.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                         End Function)
+            If testo IsNot Nothing Then Return testo
+            Thread.Sleep(50)
+        Next
+        Throw New TimeoutException("Nessun messaggio")
+    End Function
+
+    ''' <summary>Clicks the main window's menu entry or toolbar button of that tool key, as a user does.</summary>
+    Friend Function Clic(key As String) As IAsyncResult
+        Return Avvia(Sub() finestraMain.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Find(key, True)).First().PerformClick())
+    End Function
+
+    ''' <summary>A new scratch folder for a test's files.</summary>
+    Friend Function Cartella() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "milano-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+End Module
