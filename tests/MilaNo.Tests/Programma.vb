@@ -112,9 +112,45 @@ Friend Module Programma
         Throw New TimeoutException("Nessun messaggio")
     End Function
 
+    ''' <summary>Answers the open file dialog with that path (Nothing cancels it).</summary>
+    Friend Sub RispondiFile(percorso As String)
+        Dim tipo As Type = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+        Dim campo = Function(o As Object, t As Type, n As String) t.GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+        For i As Integer = 1 To 400
+            Dim fatto As Boolean = Esegui(Function()
+                                              Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) tipo.IsInstanceOfType(x) AndAlso x.Visible)
+                                              If f Is Nothing Then Return False
+                                              Dim dlg As Object = campo(f, tipo, "owner")
+                                              If percorso Is Nothing Then
+                                                  DirectCast(campo(dlg, GetType(FileDialog), "cancelButton"), Button).PerformClick()
+                                              Else
+                                                  DirectCast(campo(dlg, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = percorso
+                                                  DirectCast(campo(dlg, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                                              End If
+                                              Return True
+                                          End Function)
+            If fatto Then Return
+            Thread.Sleep(50)
+        Next
+        Throw New TimeoutException("Nessuna finestra di scelta file")
+    End Sub
+
+    ''' <summary>Makes a new document from the shipped module through File > Nuovo, as a user does, and gives its path.</summary>
+    Friend Function NuovoDocumento(Optional nome As String = "prova.pmn") As String
+        Dim percorso As String = Path.Combine(Cartella(), nome)
+        Dim r As IAsyncResult = Clic("mnuNuovo")
+        RispondiFile(percorso)
+        Fine(r)
+        Return percorso
+    End Function
+
     ''' <summary>Clicks the main window's menu entry or toolbar button of that tool key, as a user does.</summary>
     Friend Function Clic(key As String) As IAsyncResult
-        Return Avvia(Sub() finestraMain.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Find(key, True)).First().PerformClick())
+        Return Avvia(Sub() Voci(finestraMain.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)())).First(Function(v) v.Name = key).PerformClick())
+    End Function
+
+    Private Function Voci(elenco As IEnumerable(Of ToolStripItem)) As IEnumerable(Of ToolStripItem)
+        Return elenco.Concat(elenco.OfType(Of ToolStripDropDownItem)().SelectMany(Function(d) Voci(d.DropDownItems.Cast(Of ToolStripItem)())))
     End Function
 
     ''' <summary>A new scratch folder for a test's files.</summary>
