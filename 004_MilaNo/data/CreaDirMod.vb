@@ -51,6 +51,8 @@ Module CreaDirMod
         Using cnn As New SqliteConnection("Data Source=" & Path.Combine(dirMod, "modulo1.dsm"))
             cnn.Open()
             Esegui(cnn, "UPDATE DatiModulo SET dmVersione = 1")
+            ' Un comma cambiato dalla versione 1 alla 2: la conversione lo elenca da rivalutare.
+            Esegui(cnn, "UPDATE Commi SET comVersione = 0 WHERE comCodice = 'RV121_1'")
         End Using
         Return 0
     End Function

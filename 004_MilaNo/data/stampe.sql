@@ -51,7 +51,7 @@ INSERT INTO Variabili(varVariabile, varValore) VALUES
 ('XBARFT_RequisitoValutativoImmaginiRiga', '{#COMN# | #IMMDIDASCALIA#}<w:p>#IMMIMMAGINE#</w:p>'),
 ('XBARFT_RequisitoValutativoImmaginiCoda', '<w:p/>'),
 ('XBARFT_Intestazione_NoImmagine', '<w:sectPr><w:hdr w:type="odd">{#INTAZIENDA#}{#INTTIPO# | #INTNUM# #INTNUM_# | #INTDATA# #INTDATA_# | #INTREV# #INTREV_# | #INTPAG#}</w:hdr></w:sectPr>'),
-('XBARFT_Intestazione_Immagine', '<w:sectPr><w:hdr w:type="odd">{#INTAZIENDA#}{#INTTIPO# | #INTNUM# #INTNUM_# | #INTDATA# #INTDATA_# | #INTREV# #INTREV_# | #INTPAG#}</w:hdr></w:sectPr>');
+('XBARFT_Intestazione_Immagine', '<w:sectPr><w:hdr w:type="odd"><w:p>#INTAZIENDA#</w:p>{#INTTIPO# | #INTNUM# #INTNUM_# | #INTDATA# #INTDATA_# | #INTREV# #INTREV_# | #INTPAG#}</w:hdr></w:sectPr>');
 -- Analisi di criticità (XBAC_) e ToDo (XBTD_) riusano i modelli comuni.
 INSERT INTO Variabili(varVariabile, varValore) SELECT 'XBAC_' || substr(varVariabile, 8), varValore FROM Variabili
   WHERE varVariabile LIKE 'XBARFT!_%' ESCAPE '!' AND varVariabile NOT LIKE '%Valutativ%';
@@ -83,6 +83,6 @@ INSERT INTO Variabili(varVariabile, varValore) VALUES
 ('XBTD_ElementiToDoRighe', '{#TDNUMERO# | #TDDATAINS# | #TDINSDA# | #TDASSA# | #TDTIPOPRIO# | #TDDATACOMPL# | #TDSTATO#}{#TDDESCR#}{#TDNOTE#}'),
 ('XBTD_ElementiToDoCoda', '<w:p/>'),
 ('XBTD_Intestazione_NoImmagine', '<w:sectPr><w:hdr w:type="odd">{#INTAZIENDA#}{#INTDATA# #INTDATA_# | #INTPAG#}</w:hdr></w:sectPr>'),
-('XBTD_Intestazione_Immagine', '<w:sectPr><w:hdr w:type="odd">{#INTAZIENDA#}{#INTDATA# #INTDATA_# | #INTPAG#}</w:hdr></w:sectPr>');
+('XBTD_Intestazione_Immagine', '<w:sectPr><w:hdr w:type="odd"><w:p>#INTAZIENDA#</w:p>{#INTDATA# #INTDATA_# | #INTPAG#}</w:hdr></w:sectPr>');
 UPDATE Variabili SET varValore = replace(replace(replace(replace(varValore, '{', '<w:p><w:r><w:t>'), '}', '</w:t></w:r></w:p>'),
   '[', '<w:p><w:r><w:rPr><w:b/></w:rPr><w:t>'), ']', '</w:t></w:r></w:p>') WHERE varVariabile LIKE 'XB%';

@@ -349,17 +349,17 @@ Partial Public Class ClassMain
 
             struttura = New StrCodificaXML
             With struttura
-                .strInput = "<"
+                .strInput = "&"
                 .strTemp = ""
-                .strOutput = "&lt;"
+                .strOutput = "&amp;"
             End With
             TabellaCodificaXML.Add(struttura)
 
             struttura = New StrCodificaXML
             With struttura
-                .strInput = "&"
+                .strInput = "<"
                 .strTemp = ""
-                .strOutput = "&amp;"
+                .strOutput = "&lt;"
             End With
             TabellaCodificaXML.Add(struttura)
 

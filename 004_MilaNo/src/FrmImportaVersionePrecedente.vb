@@ -789,8 +789,8 @@ Public Class FrmImportaVersionePrecedente
             errore = CaricamentoSchemiVersionePrecedente(cmpModulo.dsModulo.Variabili)
 
             ' When the registry value read for ClassMain.DdSec(2008) is not "1", the module tables
-            ' go through ClassMain.DecryptaModuloValutativo. The element comparison further down
-            ' applies DecryptNumerico under the same test.
+            ' go through ClassMain.DecryptaModuloValutativo, which also decodes the ElementiValutativi
+            ' numbers, so the element comparison further down reads them as they are.
             If ClassMain.GetHKLMKey(ClassMain.DdSec(2008)) <> "1" Then
                 'caricamento moduli da file decriptato in file decriptato
                 ClassMain.DecryptaModuloValutativo(cmpModulo)
@@ -1242,9 +1242,9 @@ Public Class FrmImportaVersionePrecedente
                                                         ' The element is kept only when its code equals the
                                                         ' module's yes or no result, and yes is tested
                                                         ' first.
-                                                        If ClassMain.DecryptNumerico(NewElementoValutativoDB.evRisultatoSi, NewElementoValutativoDB.evId) = CodiceRisultato Then
+                                                        If NewElementoValutativoDB.evRisultatoSi = CodiceRisultato Then
                                                             strel.ris = "si"
-                                                        ElseIf ClassMain.DecryptNumerico(NewElementoValutativoDB.evRisultatoNo, NewElementoValutativoDB.evId) = CodiceRisultato Then
+                                                        ElseIf NewElementoValutativoDB.evRisultatoNo = CodiceRisultato Then
                                                             strel.ris = "no"
                                                         End If
                                                     Else
@@ -2021,7 +2021,7 @@ Public Class FrmImportaVersionePrecedente
                     ' No new line follows the last element. With trailing blank lines a separator
                     ' can still end body, giving an empty last element that callers skip.
                     If intcontatore1 <> arFileAnalisi.Length - 1 Then
-                        body += System.Environment.NewLine
+                        body += vbCrLf
                     End If
                 End If
             Next
@@ -2088,7 +2088,7 @@ Public Class FrmImportaVersionePrecedente
                 If arFileFascicolo(intcontatore1) <> "" Then
                     body += arFileFascicolo(intcontatore1)
                     If intcontatore1 <> arFileFascicolo.Length - 1 Then
-                        body += System.Environment.NewLine
+                        body += vbCrLf
                     End If
                 End If
             Next

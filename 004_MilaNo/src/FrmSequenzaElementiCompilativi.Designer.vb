@@ -225,7 +225,6 @@ Partial Class FrmSequenzaElementiCompilativi
         'btnIndietro
         '
         Me.btnIndietro.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnIndietro.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnIndietro.Location = New System.Drawing.Point(400, 12)
         Me.btnIndietro.Name = "btnIndietro"
         Me.btnIndietro.Size = New System.Drawing.Size(88, 24)
@@ -235,7 +234,6 @@ Partial Class FrmSequenzaElementiCompilativi
         'btnAvanti
         '
         Me.btnAvanti.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnAvanti.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAvanti.Location = New System.Drawing.Point(496, 12)
         Me.btnAvanti.Name = "btnAvanti"
         Me.btnAvanti.Size = New System.Drawing.Size(88, 24)

@@ -32,8 +32,8 @@ Public Class FrmSequenzaElementiCompilativi
     End Sub
 
     ''' <summary>
-    ''' A close requested by Avanti or Indietro is cancelled and the flag is reset. Any other close
-    ''' (Chiudi, the title bar) saves the current entry first.
+    ''' A raised flag cancels one close request and is cleared. Any other close (Chiudi, the title bar)
+    ''' saves the current entry first. Avanti and Indietro carry no dialog result, so they never close the form.
     ''' </summary>
     Private Sub FrmSequenzaElementiCompilativi_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If flagannullachiusuraform Then
@@ -60,15 +60,10 @@ Public Class FrmSequenzaElementiCompilativi
     End Sub
 
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
-        ' Avanti and Indietro carry DialogResult.Cancel, so on a modal form a click also requests
-        ' closing. Setting the flag here makes the Closing handler cancel that close once, and the
-        ' form stays open on the next element.
-        flagannullachiusuraform = True
         GestioneAvanti()
     End Sub
 
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
-        flagannullachiusuraform = True
         GestioneIndietro()
     End Sub
 

@@ -15,9 +15,8 @@ Partial Public Class FrmStampa
 
     End Sub
     ''' <summary>
-    ''' A close request that follows a Back or Next click is cancelled once and the flag is cleared.
-    ''' Only a later request can close the form. Cancel clears the flag first, so its close is not
-    ''' blocked by this check.
+    ''' A raised flag cancels one close request and is cleared. Back and Next carry no dialog result,
+    ''' so they never close the form.
     ''' </summary>
     Private Sub FrmStampa_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
@@ -49,7 +48,6 @@ Partial Public Class FrmStampa
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
 
         Try
-            flagannullachiusuraform = True
             statoStampa.staSequenzaWizard = statoStampa.staSequenzaWizard - 1
             ControllerWizard()
         Catch ex As Exception
@@ -59,7 +57,6 @@ Partial Public Class FrmStampa
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
 
         Try
-            flagannullachiusuraform = True
             statoStampa.staSequenzaWizard = statoStampa.staSequenzaWizard + 1
             ControllerWizard()
         Catch ex As Exception

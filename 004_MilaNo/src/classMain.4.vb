@@ -32,9 +32,9 @@ Partial Public Class ClassMain
             'verifico la provenienza del file da aprire
             If AppStato.fileavvioparametronuovo <> "" Then
                 If Not File.Exists(AppStato.fileavvioparametronuovo) Then
-                    AppStato.fileavvioparametronuovo = ""
                     AppErrore.numero = 6
                     AppErrore.descrizione = "Si è verificato un errore, il file " + AppStato.fileavvioparametronuovo + " non è stato trovato"
+                    AppStato.fileavvioparametronuovo = ""
                     'reset variabili di controllo apertura
                     ClassMain.ResetFileDaAprire()
                     ClassMain.ResetInfoModuloValutativoDaAprire()
@@ -544,9 +544,9 @@ Partial Public Class ClassMain
             If controllo = 0 Then
                 If tipoRitorno = 0 Then
                     controllo = 1
-                    ' A path with no backslash leaves the result "" for every tipoRitorno.
-                    If fileSelezionato.LastIndexOf("\") > -1 Then
-                        result = fileSelezionato.Substring(fileSelezionato.LastIndexOf("\") + 1)
+                    ' A path with no backslash or slash leaves the result "" for every tipoRitorno.
+                    If fileSelezionato.LastIndexOfAny("\/".ToCharArray) > -1 Then
+                        result = fileSelezionato.Substring(fileSelezionato.LastIndexOfAny("\/".ToCharArray) + 1)
                     End If
                 End If
             End If
@@ -555,8 +555,8 @@ Partial Public Class ClassMain
             If controllo = 0 Then
                 If tipoRitorno = 1 Then
                     controllo = 1
-                    If fileSelezionato.LastIndexOf("\") > -1 Then
-                        result = fileSelezionato.Substring(fileSelezionato.LastIndexOf("\") + 1)
+                    If fileSelezionato.LastIndexOfAny("\/".ToCharArray) > -1 Then
+                        result = fileSelezionato.Substring(fileSelezionato.LastIndexOfAny("\/".ToCharArray) + 1)
                     End If
                     If result <> "" Then
                         If result.LastIndexOf(".") > -1 Then
@@ -570,10 +570,10 @@ Partial Public Class ClassMain
             If controllo = 0 Then
                 If tipoRitorno = 2 Then
                     controllo = 1
-                    If fileSelezionato.LastIndexOf("\") > -1 Then
-                        ' This returns everything before the last backslash, which is the folder,
+                    If fileSelezionato.LastIndexOfAny("\/".ToCharArray) > -1 Then
+                        ' This returns everything before the last separator, which is the folder,
                         ' not the path without extension.
-                        result = fileSelezionato.Substring(0, fileSelezionato.LastIndexOf("\"))
+                        result = fileSelezionato.Substring(0, fileSelezionato.LastIndexOfAny("\/".ToCharArray))
                     End If
                 End If
             End If
@@ -582,8 +582,8 @@ Partial Public Class ClassMain
             If controllo = 0 Then
                 If tipoRitorno = 3 Then
                     controllo = 1
-                    If fileSelezionato.LastIndexOf("\") > -1 Then
-                        result = fileSelezionato.Substring(fileSelezionato.LastIndexOf("\") + 1)
+                    If fileSelezionato.LastIndexOfAny("\/".ToCharArray) > -1 Then
+                        result = fileSelezionato.Substring(fileSelezionato.LastIndexOfAny("\/".ToCharArray) + 1)
                     End If
                     If result <> "" Then
                         If result.LastIndexOf(".") > -1 Then
@@ -607,12 +607,12 @@ Partial Public Class ClassMain
         Try
             ' percorso wins over percorsods when the file exists in both. If it exists in neither,
             ' the result is "".
-            If System.IO.File.Exists(percorso + "\" + file) Then
-                result = percorso + "\" + file
+            If System.IO.File.Exists(System.IO.Path.Combine(percorso, file)) Then
+                result = System.IO.Path.Combine(percorso, file)
             End If
             If result = "" Then
-                If System.IO.File.Exists(percorsods + "\" + file) Then
-                    result = percorsods + "\" + file
+                If System.IO.File.Exists(System.IO.Path.Combine(percorsods, file)) Then
+                    result = System.IO.Path.Combine(percorsods, file)
                 End If
             End If
         Catch ex As Exception

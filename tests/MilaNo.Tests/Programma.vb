@@ -64,16 +64,20 @@ Friend Module Programma
                End Function)
     End Sub
 
-    ''' <summary>As Esegui, with the step's result; a step still waiting after a minute fails, naming the windows left open.</summary>
+    ''' <summary>As Esegui, with the step's result.</summary>
     Friend Function Esegui(Of T)(f As Func(Of T)) As T
         If host Is Nothing Then Parti()
         Dim r As IAsyncResult = host.BeginInvoke(f)
-        If Not r.AsyncWaitHandle.WaitOne(60000) Then
-            Dim tipo As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
-            Throw New TimeoutException("Finestre aperte: " & String.Join(" | ", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().Name & " " & If(tipo.IsInstanceOfType(x), CStr(tipo.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(x)), x.Text))))
-        End If
+        Attesa(r)
         Return DirectCast(host.EndInvoke(r), T)
     End Function
+
+    ' A step still waiting after a minute fails, naming the windows left open.
+    Private Sub Attesa(r As IAsyncResult)
+        If r.AsyncWaitHandle.WaitOne(60000) Then Return
+        Dim tipo As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
+        Throw New TimeoutException("Finestre aperte: " & String.Join(" | ", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().Name & " " & If(tipo.IsInstanceOfType(x), CStr(tipo.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(x)), x.Text))))
+    End Sub
 
     ''' <summary>Starts a step that opens a modal window; Fine waits for its end.</summary>
     Friend Function Avvia(a As Action) As IAsyncResult
@@ -82,6 +86,7 @@ Friend Module Programma
     End Function
 
     Friend Sub Fine(r As IAsyncResult)
+        Attesa(r)
         host.EndInvoke(r)
     End Sub
 
@@ -103,7 +108,7 @@ Friend Module Programma
                                              Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) tipo.IsInstanceOfType(x) AndAlso x.Visible)
                                              If f Is Nothing Then Return Nothing
                                              Dim pulsanti = DirectCast(tipo.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
-                                             pulsanti.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = risposta).PerformClick()
+                                             pulsanti.First(Function(b) b IsNot Nothing AndAlso (b.DialogResult = risposta OrElse b.Text.Replace("&", "") = risposta.ToString())).PerformClick()
                                              Return CStr(tipo.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                                          End Function)
             If testo IsNot Nothing Then Return testo
