@@ -101,7 +101,7 @@ Public Class DocumentoTests
         Dim manca As String = Path.Combine(Cartella(), "manca.pmn")
         Esegui(Sub() AppStato.fileavvioparametronuovo = manca)
         Dim r As IAsyncResult = Caricamento()
-        Assert.Equal("Si è verificato un errore, il file " & manca & " non è stato trovato", Messaggio())
+        Assert.Equal("Si è verificato un errore, il file " & manca & " non è stato trovato", Rispondi())
         Fine(r)
         Assert.Equal("", Esegui(Function() AppStato.filesalvataggio))
     End Sub
@@ -135,7 +135,7 @@ Public Class DocumentoTests
         Dim primo As String = NuovoDocumento("primo.pmn")
         NuovoDocumento("secondo.pmn")
         Dim r As IAsyncResult = Clic("mnuDocumentiRecenti")
-        Assert.Equal("Funzione non disponibile in Versione Demo", Messaggio())
+        Assert.Equal("Funzione non disponibile in Versione Demo", Rispondi())
         Fine(r)
         AppRegistrazione.regModalita = "Registrato"
         Try
@@ -237,7 +237,7 @@ Public Class DocumentoTests
         NuovoDocumento()
         For Each tag As String In {"REV,1.2.1,SEV,1,CAV,1.2", "COM,RV121_1,SEV,1,CAV,1.2,REV,1.2.1"}
             Dim r As IAsyncResult = Avvia(Sub() Seleziona(tag))
-            Assert.Equal("Funzione non disponibile in Versione Demo", Messaggio())
+            Assert.Equal("Funzione non disponibile in Versione Demo", Rispondi())
             Fine(r)
             Assert.Equal("SEC,0", Esegui(Function() f.ObjTree.SelectedNode.Tag))
         Next
@@ -255,7 +255,7 @@ Public Class DocumentoTests
                    d.trvAnalisideiRischi.SelectedNode = d.trvAnalisideiRischi.Nodes(0).Nodes(1)
                End Sub)
         Dim v As IAsyncResult = Avvia(Sub() d.btnVai.PerformClick())
-        Assert.Equal("Funzione non disponibile in Versione Demo", Messaggio())
+        Assert.Equal("Funzione non disponibile in Versione Demo", Rispondi())
         Fine(v)
         AppRegistrazione.regModalita = "Registrato"
         Try
@@ -289,8 +289,8 @@ Public Class DocumentoTests
                    Assert.EndsWith("prova_ds", d.lsvFiles.Items(1).SubItems(4).Text)
                End Sub)
         Dim c As IAsyncResult = Avvia(Sub() d.btnCompatibilitaFiles.PerformClick())
-        Messaggio(DialogResult.Yes)
-        Assert.Equal("Sono stati rilevati degli errori durante l'operazione", Messaggio())
+        Rispondi(DialogResult.Yes)
+        Assert.Equal("Sono stati rilevati degli errori durante l'operazione", Rispondi())
         Fine(c)
         Assert.Equal("Non supportato", Esegui(Function() d.lsvFiles.Items(1).Text))
         AppRegistrazione.regModalita = "Registrato"
@@ -333,7 +333,7 @@ Public Class DocumentoTests
     Private Function Apri(doc As String) As String
         Dim r As IAsyncResult = Clic("mnuApri")
         RispondiFile(doc)
-        Dim testo As String = Messaggio()
+        Dim testo As String = Rispondi()
         Fine(r)
         Return testo
     End Function
@@ -376,23 +376,3 @@ Public Class DocumentoTests
         End Using
     End Function
 End Class
-
-''' <summary>Helpers of the document tests.</summary>
-Friend Module DocumentoAiuti
-    ''' <summary>As Rispondi: closes the open message box with that result and gives its text. Mono's message box
-    ''' buttons carry no DialogResult, so the result is set on the box itself.</summary>
-    Friend Function Messaggio(Optional risposta As DialogResult = DialogResult.OK) As String
-        Dim tipo As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
-        For i As Integer = 1 To 400
-            Dim testo As String = Esegui(Function()
-                                             Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) tipo.IsInstanceOfType(x) AndAlso x.Visible)
-                                             If f Is Nothing Then Return Nothing
-                                             f.DialogResult = risposta
-                                             Return CStr(tipo.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                         End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(50)
-        Next
-        Throw New TimeoutException("Nessun messaggio")
-    End Function
-End Module

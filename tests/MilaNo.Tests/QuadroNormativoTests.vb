@@ -4,24 +4,6 @@ Imports System.Reflection
 ''' <summary>Toolbar buttons, edit dialogs and message boxes answered as a user does, for the framework and section tests.</summary>
 Friend Module QuadroAiuti
 
-    ''' <summary>Clicks the button of that Tag on the toolbar; the step may open a modal window.</summary>
-    Friend Function PremiTasto(barra As ToolBar, tag As String) As IAsyncResult
-        Return Avvia(Sub() GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(barra, {New ToolBarButtonClickEventArgs(barra.Buttons.Cast(Of ToolBarButton)().First(Function(b) CStr(b.Tag) = tag))}))
-    End Function
-
-    ''' <summary>Closes the document and opens it again through the menu.</summary>
-    Friend Sub RiapriDoc(doc As String)
-        Fine(Clic("mnuChiudi"))
-        Dim r As IAsyncResult = Clic("mnuApri")
-        RispondiFile(doc)
-        Fine(r)
-    End Sub
-
-    ''' <summary>The values of that column of the grid's rows.</summary>
-    Friend Function ValoriColonna(g As Infragistics.Win.UltraWinGrid.UltraGrid, nome As String) As String()
-        Return Esegui(Function() g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells(nome).Value)).ToArray())
-    End Function
-
     ''' <summary>Waits for the dialog T, writes the named fields (name, text, ...) and clicks the named button.</summary>
     Friend Function Compila(Of T As Form)(pulsante As String, ParamArray campi() As String) As IAsyncResult
         Dim f As T = Attendi(Of T)()
@@ -35,27 +17,10 @@ Friend Module QuadroAiuti
 
     ''' <summary>Presses a toolbar button that opens the edit dialog T, fills it and confirms it.</summary>
     Friend Sub Voce(Of T As Form)(barra As ToolBar, tag As String, ParamArray campi() As String)
-        Dim p = PremiTasto(barra, tag)
+        Dim p = Premi(barra, tag)
         Fine(Compila(Of T)("btnOk", campi))
         Fine(p)
     End Sub
-
-    ''' <summary>As Rispondi, by the button's text ("OK", "Yes", "No"): Mono's message box buttons here carry no DialogResult.</summary>
-    Friend Function Risposta(pulsante As String) As String
-        Dim tipo As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)
-        Dim campo = Function(f As Form, n As String) tipo.GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-        For i As Integer = 1 To 400
-            Dim testo As String = Esegui(Function()
-                                             Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) tipo.IsInstanceOfType(x) AndAlso x.Visible)
-                                             If f Is Nothing Then Return Nothing
-                                             DirectCast(campo(f, "buttons"), Button()).First(Function(b) b IsNot Nothing AndAlso b.Text = pulsante).PerformClick()
-                                             Return CStr(campo(f, "msgbox_text"))
-                                         End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(50)
-        Next
-        Throw New TimeoutException("Nessun messaggio")
-    End Function
 
     ''' <summary>Makes row i of the grid the active one, as a click on it does.</summary>
     Friend Sub Riga(g As Infragistics.Win.UltraWinGrid.UltraGrid, i As Integer)
@@ -74,43 +39,43 @@ Public Class QuadroNormativoTests
         Dim q = Attendi(Of FrmQuadroNormativo)()
         Voce(Of FrmEditQuadroNormativo)(q.tbarQuadroNormativo, "btnNuovoQuadroNormativo", "txtRiferimento", "UNI 1", "txtTitolo", "Prima")
         ' The same reference again asks first; No leaves the dialog open, Yes saves it.
-        Dim p = PremiTasto(q.tbarQuadroNormativo, "btnNuovoQuadroNormativo")
+        Dim p = Premi(q.tbarQuadroNormativo, "btnNuovoQuadroNormativo")
         Dim c = Compila(Of FrmEditQuadroNormativo)("btnOk", "txtRiferimento", "UNI 1")
-        Assert.Contains("già presente", Risposta("No"))
+        Assert.Contains("già presente", Rispondi(DialogResult.No))
         Fine(c)
         Fine(Compila(Of FrmEditQuadroNormativo)("btnOk", "txtRiferimento", "UNI 2"))
         Fine(p)
         Riga(q.grdQuadroNormativo, 0)
         Voce(Of FrmEditQuadroNormativo)(q.tbarQuadroNormativo, "btnModificaQuadroNormativo", "txtTitolo", "Cambiata")
         Riga(q.grdQuadroNormativo, 1)
-        p = PremiTasto(q.tbarQuadroNormativo, "btnEliminaQuadroNormativo")
-        Risposta("Yes")
+        p = Premi(q.tbarQuadroNormativo, "btnEliminaQuadroNormativo")
+        Rispondi(DialogResult.Yes)
         Fine(p)
         Voce(Of FrmEditQuadroDirettive)(q.tbarQuadroDirettive, "btnNuovoQuadroDirettive", "txtRiferimento", "2006/42/CE")
         Voce(Of FrmEditQuadroDirettive)(q.tbarQuadroDirettive, "btnNuovoQuadroDirettive", "txtRiferimento", "2014/35/UE")
         Riga(q.grdQuadroDirettive, 0)
         Voce(Of FrmEditQuadroDirettive)(q.tbarQuadroDirettive, "btnModificaQuadroDirettive", "txtTitolo", "Macchine")
         Riga(q.grdQuadroDirettive, 1)
-        p = PremiTasto(q.tbarQuadroDirettive, "btnEliminaQuadroDirettive")
-        Risposta("Yes")
+        p = Premi(q.tbarQuadroDirettive, "btnEliminaQuadroDirettive")
+        Rispondi(DialogResult.Yes)
         Fine(p)
         Voce(Of FrmEditQuadroDisposizioni)(q.tbarQuadroDisposizioni, "btnNuovoQuadroDisposizioni", "txtRiferimento", "D.Lgs. 81/2008")
         Voce(Of FrmEditQuadroDisposizioni)(q.tbarQuadroDisposizioni, "btnNuovoQuadroDisposizioni", "txtRiferimento", "D.Lgs. 17/2010")
         Riga(q.grdQuadroDisposizioni, 0)
         Voce(Of FrmEditQuadroDisposizioni)(q.tbarQuadroDisposizioni, "btnModificaQuadroDisposizioni", "txtTitolo", "Sicurezza")
         Riga(q.grdQuadroDisposizioni, 1)
-        p = PremiTasto(q.tbarQuadroDisposizioni, "btnEliminaQuadroDisposizioni")
-        Risposta("Yes")
+        p = Premi(q.tbarQuadroDisposizioni, "btnEliminaQuadroDisposizioni")
+        Rispondi(DialogResult.Yes)
         Fine(p)
         Esegui(Sub() q.btnChiudi.PerformClick())
         Fine(r)
-        RiapriDoc(doc)
+        Riapri(doc)
         r = Clic("mnuQuadroNormativo")
         q = Attendi(Of FrmQuadroNormativo)()
-        Assert.Equal({"Cambiata"}, ValoriColonna(q.grdQuadroNormativo, "norTitolo"))
-        Assert.Equal({"10"}, ValoriColonna(q.grdQuadroNormativo, "norOrdine"))
-        Assert.Equal({"Macchine"}, ValoriColonna(q.grdQuadroDirettive, "dirTitolo"))
-        Assert.Equal({"Sicurezza"}, ValoriColonna(q.grdQuadroDisposizioni, "disTitolo"))
+        Assert.Equal({"Cambiata"}, Colonna(q.grdQuadroNormativo, "norTitolo"))
+        Assert.Equal({"10"}, Colonna(q.grdQuadroNormativo, "norOrdine"))
+        Assert.Equal({"Macchine"}, Colonna(q.grdQuadroDirettive, "dirTitolo"))
+        Assert.Equal({"Sicurezza"}, Colonna(q.grdQuadroDisposizioni, "disTitolo"))
         Esegui(Sub() q.btnChiudi.PerformClick())
         Fine(r)
     End Sub
@@ -120,23 +85,23 @@ Public Class QuadroNormativoTests
         NuovoDocumento()
         Dim r = Clic("mnuQuadroNormativo")
         Dim q = Attendi(Of FrmQuadroNormativo)()
-        Dim p = PremiTasto(q.tbarQuadroNormativo, "btnArchivioQuadroNormativo")
-        Assert.Contains("Versione Demo", Risposta("OK"))
+        Dim p = Premi(q.tbarQuadroNormativo, "btnArchivioQuadroNormativo")
+        Assert.Contains("Versione Demo", Rispondi())
         Fine(p)
         AppRegistrazione.regModalita = "Registrato"
         Try
-            p = PremiTasto(q.tbarQuadroNormativo, "btnArchivioQuadroNormativo")
+            p = Premi(q.tbarQuadroNormativo, "btnArchivioQuadroNormativo")
             Dim a = Attendi(Of FrmArchivioNorme)()
             ' Only the harmonised norm is in the norms' archive; the filter hides it, Mostra tutto shows it again.
-            Assert.Equal({"UNI EN ISO 12100 Rev. (2010)"}, ValoriColonna(a.grdArchivioNorme, "norRiferimentoCompleto"))
-            Dim f = PremiTasto(a.tbarArchivio, "btnFiltro")
+            Assert.Equal({"UNI EN ISO 12100 Rev. (2010)"}, Colonna(a.grdArchivioNorme, "norRiferimentoCompleto"))
+            Dim f = Premi(a.tbarArchivio, "btnFiltro")
             Fine(Compila(Of FrmFiltroNorme)("btnMostraFiltro", "txtFiltro", "9999"))
             Fine(f)
             Assert.Equal(0, Esegui(Function() a.grdArchivioNorme.Rows.VisibleRowCount))
-            f = PremiTasto(a.tbarArchivio, "btnFiltro")
+            f = Premi(a.tbarArchivio, "btnFiltro")
             Fine(Compila(Of FrmFiltroNorme)("btnMostraTutto"))
             Fine(f)
-            f = PremiTasto(a.tbarArchivio, "btnAnteprima")
+            f = Premi(a.tbarArchivio, "btnAnteprima")
             Dim v = Attendi(Of FrmAnteprimaNorme)()
             Assert.Contains("12100", Esegui(Function() v.rtbNormeDettaglio.Text))
             Esegui(Sub() v.btnChiudi.PerformClick())
@@ -144,21 +109,21 @@ Public Class QuadroNormativoTests
             Esegui(Sub() a.btnAggiungi.PerformClick())
             Fine(Compila(Of FrmEditQuadroNormativo)("btnOk"))
             Fine(p)
-            p = PremiTasto(q.tbarQuadroDirettive, "btnArchivioQuadroDirettive")
+            p = Premi(q.tbarQuadroDirettive, "btnArchivioQuadroDirettive")
             Dim d = Attendi(Of FrmArchivioDirettive)()
             Assert.Equal(1, Esegui(Function() d.grdArchivioDirettive.Rows.Count))
             Esegui(Sub() d.btnAggiungi.PerformClick())
             Fine(Compila(Of FrmEditQuadroDirettive)("btnOk"))
             Fine(p)
-            p = PremiTasto(q.tbarQuadroDisposizioni, "btnArchivioQuadroDisposizioni")
+            p = Premi(q.tbarQuadroDisposizioni, "btnArchivioQuadroDisposizioni")
             Dim s = Attendi(Of FrmArchivioDisposizioni)()
             Assert.Equal(1, Esegui(Function() s.grdArchivioDisposizioni.Rows.Count))
             Esegui(Sub() s.btnAggiungi.PerformClick())
             Fine(Compila(Of FrmEditQuadroDisposizioni)("btnOk"))
             Fine(p)
-            Assert.Equal({"UNI EN ISO 12100 Rev. (2010)"}, ValoriColonna(q.grdQuadroNormativo, "norRiferimento"))
-            Assert.Equal({"2006/42/CE"}, ValoriColonna(q.grdQuadroDirettive, "dirRiferimento"))
-            Assert.Equal({"D.Lgs. 81/2008"}, ValoriColonna(q.grdQuadroDisposizioni, "disRiferimento"))
+            Assert.Equal({"UNI EN ISO 12100 Rev. (2010)"}, Colonna(q.grdQuadroNormativo, "norRiferimento"))
+            Assert.Equal({"2006/42/CE"}, Colonna(q.grdQuadroDirettive, "dirRiferimento"))
+            Assert.Equal({"D.Lgs. 81/2008"}, Colonna(q.grdQuadroDisposizioni, "disRiferimento"))
         Finally
             AppRegistrazione.regModalita = "Demo"
             Esegui(Sub() q.btnChiudi.PerformClick())
@@ -188,13 +153,13 @@ Public Class QuadroNormativoTests
         Dim app As String = Path.Combine(Cartella(), "norme.exe")
         Try
             AppPreferenze.abilitaNorme = 0
-            Dim p = PremiTasto(f.tbarNorme, "btnCollegamentoNormeNorme")
-            Assert.Contains("non è stato abilitato", Risposta("OK"))
+            Dim p = Premi(f.tbarNorme, "btnCollegamentoNormeNorme")
+            Assert.Contains("non è stato abilitato", Rispondi())
             Fine(p)
             AppPreferenze.abilitaNorme = 1
             AppPreferenze.abilitaNormeApp = app
-            p = PremiTasto(f.tbarNorme, "btnCollegamentoNormeNorme")
-            Assert.Contains("non è configurato", Risposta("OK"))
+            p = Premi(f.tbarNorme, "btnCollegamentoNormeNorme")
+            Assert.Contains("non è configurato", Rispondi())
             Fine(p)
         Finally
             AppPreferenze.abilitaNorme = 0
@@ -208,7 +173,7 @@ Public Class QuadroNormativoTests
         Dim r = Clic("mnuQuadroNormativo")
         Dim q = Attendi(Of FrmQuadroNormativo)()
         Voce(Of FrmEditQuadroNormativo)(q.tbarQuadroNormativo, "btnNuovoQuadroNormativo", "txtOrdine", "35", "txtRiferimento", "A")
-        Dim p = PremiTasto(q.tbarQuadroNormativo, "btnNuovoQuadroNormativo")
+        Dim p = Premi(q.tbarQuadroNormativo, "btnNuovoQuadroNormativo")
         Dim e = Attendi(Of FrmEditQuadroNormativo)()
         Assert.Equal(CStr(35 + AppPreferenze.incrOrdine), Esegui(Function() e.txtOrdine.Text))
         Esegui(Sub() e.btnAnnulla.PerformClick())
