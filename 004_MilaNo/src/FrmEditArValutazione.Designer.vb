@@ -161,7 +161,6 @@ Partial Public Class FrmEditArValutazione
         'btnIncollaTutto
         '
         Me.btnIncollaTutto.Anchor = (System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right)
-        Me.btnIncollaTutto.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnIncollaTutto.Location = New System.Drawing.Point(288, 12)
         Me.btnIncollaTutto.Name = "btnIncollaTutto"
         Me.btnIncollaTutto.Size = New System.Drawing.Size(88, 24)
@@ -171,7 +170,6 @@ Partial Public Class FrmEditArValutazione
         'btnCopiaTutto
         '
         Me.btnCopiaTutto.Anchor = (System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right)
-        Me.btnCopiaTutto.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCopiaTutto.Location = New System.Drawing.Point(184, 12)
         Me.btnCopiaTutto.Name = "btnCopiaTutto"
         Me.btnCopiaTutto.Size = New System.Drawing.Size(88, 24)

@@ -38,8 +38,8 @@ Partial Public Class FrmEditArValutazione
     Private Sub FrmEditArValutazione_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         'Annulla evento Closing Form
         If flagannullachiusuraform Then
-            ' Cancel only the close caused by a copy or paste button, then clear the flag so
-            ' Annulla, Esc or the save can close the form afterwards.
+            ' Cancel one close, then clear the flag so Annulla, Esc or the save can close the
+            ' form afterwards.
             e.Cancel = True
             flagannullachiusuraform = False
         End If
@@ -230,23 +230,13 @@ Partial Public Class FrmEditArValutazione
 #End Region
 #Region " Gestione Copia/Incolla "
     ''' <summary>
-    ''' Both Copia Tutto and Incolla Tutto have DialogResult Cancel, so clicking them would also
-    ''' close the dialog. This flag tells the Closing handler to cancel that one close.
+    ''' Copia Tutto and Incolla Tutto carry no dialog result, so the dialog stays open.
     ''' </summary>
     Private Sub btnCopiaTutto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopiaTutto.Click
-        ' Evita annullamento copia incolla 
-        flagannullachiusuraform = True
-
         ' Copia tutto negli Appunti
         CopiaTutto()
     End Sub
-    ''' <summary>
-    ''' Same as for Copia Tutto: keeps the dialog open after pasting.
-    ''' </summary>
     Private Sub btnIncollaTutto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnIncollaTutto.Click
-        ' Evita annullamento copia incolla 
-        flagannullachiusuraform = True
-
         ' Incolla tutto dagli Appunti
         IncollaTutto()
     End Sub

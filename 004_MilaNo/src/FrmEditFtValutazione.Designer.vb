@@ -160,7 +160,6 @@ Partial Class FrmEditFtValutazione
         'btnCopiaTutto
         '
         Me.btnCopiaTutto.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCopiaTutto.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCopiaTutto.Location = New System.Drawing.Point(184, 12)
         Me.btnCopiaTutto.Name = "btnCopiaTutto"
         Me.btnCopiaTutto.Size = New System.Drawing.Size(88, 24)
@@ -170,7 +169,6 @@ Partial Class FrmEditFtValutazione
         'btnIncollaTutto
         '
         Me.btnIncollaTutto.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnIncollaTutto.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnIncollaTutto.Location = New System.Drawing.Point(288, 12)
         Me.btnIncollaTutto.Name = "btnIncollaTutto"
         Me.btnIncollaTutto.Size = New System.Drawing.Size(88, 24)

@@ -44,9 +44,8 @@ Public Class FrmEditFtValutazione
     Private Sub FrmEditFtValutazione_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' controllo se annullare chiusura form
         If flagannullachiusuraform Then
-            ' Copia Tutto and Incolla Tutto carry DialogResult Cancel, so clicking them would
-            ' close this modal dialog. The flag cancels that one close and is reset at once, so
-            ' Annulla, Ok or the window button still close normally.
+            ' The flag cancels one close and is reset at once, so Annulla, Ok or the window
+            ' button still close normally. Copia Tutto and Incolla Tutto carry no dialog result.
             e.Cancel = True
             flagannullachiusuraform = False
         End If
@@ -199,14 +198,10 @@ Public Class FrmEditFtValutazione
 #Region "Copia e Incolla TUTTO"
 
     Private Sub btnCopiaTutto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopiaTutto.Click
-        ' forzo l'annullamento dell'exit
-        flagannullachiusuraform = True
         CopiaTutto()
     End Sub
 
     Private Sub btnIncollaTutto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIncollaTutto.Click
-        ' forzo l'annullamento dell'exit
-        flagannullachiusuraform = True
         IncollaTutto()
     End Sub
 

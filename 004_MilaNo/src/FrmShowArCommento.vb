@@ -82,9 +82,7 @@ Public Class FrmShowArCommento
     End Sub
 
     Private Sub btnCopiaTutto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopiaTutto.Click
-        ' This must be set on every click, before the form starts closing, or the window shuts
-        ' after copying.
-        flagannullachiusuraform = True
+        ' Copia Tutto carries no dialog result, so the window stays open after copying.
         Me.CopiaTutto()
     End Sub
 

@@ -350,7 +350,6 @@ Partial Public Class FrmValutazioneAssistita
         'btnIndietro
         '
         Me.btnIndietro.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnIndietro.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnIndietro.Location = New System.Drawing.Point(400, 12)
         Me.btnIndietro.Name = "btnIndietro"
         Me.btnIndietro.Size = New System.Drawing.Size(88, 24)
@@ -359,7 +358,6 @@ Partial Public Class FrmValutazioneAssistita
         '
         'btnSalva
         '
-        Me.btnSalva.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnSalva.Location = New System.Drawing.Point(128, 12)
         Me.btnSalva.Name = "btnSalva"
         Me.btnSalva.Size = New System.Drawing.Size(112, 24)
@@ -368,7 +366,6 @@ Partial Public Class FrmValutazioneAssistita
         '
         'btnAzzera
         '
-        Me.btnAzzera.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAzzera.Location = New System.Drawing.Point(8, 12)
         Me.btnAzzera.Name = "btnAzzera"
         Me.btnAzzera.Size = New System.Drawing.Size(112, 24)
@@ -378,7 +375,6 @@ Partial Public Class FrmValutazioneAssistita
         'btnAvanti
         '
         Me.btnAvanti.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnAvanti.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAvanti.Location = New System.Drawing.Point(496, 12)
         Me.btnAvanti.Name = "btnAvanti"
         Me.btnAvanti.Size = New System.Drawing.Size(88, 24)

@@ -86,10 +86,8 @@ Public Class FrmValutazioneAssistita
 
     Private Sub FrmValutazioneAssistita_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        ' Every button on this form has DialogResult.Cancel, so on a modal form each click also
-        ' asks the form to close. Handlers that must keep the form open set this flag first. The
-        ' close is then refused here once and the flag is cleared, so a later close from the title
-        ' bar still goes through.
+        ' A raised flag refuses one close and is cleared, so a later close from the title bar still
+        ' goes through. Only Annulla carries a dialog result; the other buttons never close the form.
         If flagannullachiusuraform Then
             'Tutte le chiusure della form devono passare attraverso l'evento cancel sul pulsante Esci (annulla)
             e.Cancel = True
@@ -136,17 +134,11 @@ Public Class FrmValutazioneAssistita
 
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
 
-        ' Set before the work so the close requested by the button's DialogResult is refused.
-        ' GestoreFineValutazione clears it again when the last step closes the form itself.
-        flagannullachiusuraform = True
-
         GestioneAvanti()
 
     End Sub
 
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
-
-        flagannullachiusuraform = True
 
         GestioneIndietro()
 
@@ -164,16 +156,12 @@ Public Class FrmValutazioneAssistita
 
     Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
 
-        ' If the user answers No to the confirmation, the flag stays set and the form stays open.
-        flagannullachiusuraform = True
-
+        ' If the user answers No to the confirmation, the form stays open.
         GestioneSalvaInterrompiValutazione()
 
     End Sub
 
     Private Sub btnAzzera_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAzzera.Click
-
-        flagannullachiusuraform = True
 
         GestioneAzzeraValutazione()
 

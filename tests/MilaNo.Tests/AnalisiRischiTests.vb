@@ -116,24 +116,55 @@ Public Class AnalisiRischiTests
     End Sub
 
     <Fact>
+    Sub ValutazioneCopiataEIncollata()
+        Dim f As frmMain = Finestra
+        NuovoDocumento()
+        ApriComma("RV111_1", "analisi", "valutazione")
+        Dim r As IAsyncResult = Premi(f.tbarAnalisiRischiValutazione, "btnNuovoArValutazione")
+        Dim d As FrmEditArValutazione = Attendi(Of FrmEditArValutazione)()
+        ' A text holding the clipboard's own tag comes back as it was.
+        Dim testi() As String = {"riga 1" & vbCrLf & "#DSVF3A riga 2", "c", ""}
+        Esegui(Sub()
+                   d.txtNonConformita.Text = testi(0)
+                   d.txtConformita.Text = testi(1)
+               End Sub)
+        Esegui(Sub() d.btnCopiaTutto.PerformClick())
+        Esegui(Sub()
+                   d.txtNonConformita.Text = ""
+                   d.txtConformita.Text = ""
+               End Sub)
+        Dim s As IAsyncResult = Avvia(Sub() d.btnIncollaTutto.PerformClick())
+        Rispondi(DialogResult.Yes)
+        Fine(s)
+        Esegui(Sub()
+                   Assert.Equal(testi, {d.txtNonConformita.Text, d.txtConformita.Text, d.txtNonApplicabilita.Text})
+                   d.btnAnnulla.PerformClick()
+               End Sub)
+        Fine(r)
+    End Sub
+
+    <Fact>
     Sub ValutazioneAssistitaAvantiIndietro()
         Dim f As frmMain = Finestra
         Dim doc As String = NuovoDocumento()
         ApriComma("RV111_1", "analisi", "riepilogo")
         ' Yes leads to the question with multiple answers; back; yes again; two answers of the first group end it.
-        Dialogo(Of FrmValutazioneAssistita)(f.tbarAnalisiRischiRiepilogo, "btnValutazioneAssistitaArRiepilogo",
-            Sub(d)
-                d.chkSi.Checked = True
-                d.btnAvanti.PerformClick()
-                Assert.True(d.utcValutazioneAssistita.Tabs("multipla").Visible)
-                d.btnIndietro.PerformClick()
-                Assert.True(d.utcValutazioneAssistita.Tabs("singola").Visible)
-                d.chkSi.Checked = True
-                d.btnAvanti.PerformClick()
-                d.grdRisposteMultiple.Rows(0).Cells("varStato").Value = True
-                d.grdRisposteMultiple.Rows(1).Cells("varStato").Value = True
-                d.btnAvanti.PerformClick()
-            End Sub)
+        ' Each click is a step of its own, as a user's, so the wizard must stay open between them.
+        Dim r As IAsyncResult = Premi(f.tbarAnalisiRischiRiepilogo, "btnValutazioneAssistitaArRiepilogo")
+        Dim d As FrmValutazioneAssistita = Attendi(Of FrmValutazioneAssistita)()
+        Esegui(Sub() d.chkSi.Checked = True)
+        Esegui(Sub() d.btnAvanti.PerformClick())
+        Esegui(Sub() Assert.True(d.Visible AndAlso d.utcValutazioneAssistita.Tabs("multipla").Visible))
+        Esegui(Sub() d.btnIndietro.PerformClick())
+        Esegui(Sub() Assert.True(d.Visible AndAlso d.utcValutazioneAssistita.Tabs("singola").Visible))
+        Esegui(Sub() d.chkSi.Checked = True)
+        Esegui(Sub() d.btnAvanti.PerformClick())
+        Esegui(Sub()
+                   d.grdRisposteMultiple.Rows(0).Cells("varStato").Value = True
+                   d.grdRisposteMultiple.Rows(1).Cells("varStato").Value = True
+                   d.btnAvanti.PerformClick()
+               End Sub)
+        Fine(r)
         Riapri(doc)
         ApriComma("RV111_1", "analisi", "riepilogo")
         Esegui(Sub()
@@ -143,6 +174,39 @@ Public Class AnalisiRischiTests
                    Assert.Contains("Risultato: Conforme", f.lsvRiepilogoAr.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
                End Sub)
         Assert.Equal({2L, 2L, 2L}, Conta("ArVAElementi", "ArVARisposte", "ArVASequenza"))
+    End Sub
+
+    <Fact>
+    Sub ValutazioneAssistitaSalvataEAzzerata()
+        Dim f As frmMain = Finestra
+        Dim doc As String = NuovoDocumento()
+        ApriComma("RV111_1", "analisi", "riepilogo")
+        ' Saved halfway: incomplete, no result, the sequence dropped, the answers kept.
+        Dim r As IAsyncResult = Premi(f.tbarAnalisiRischiRiepilogo, "btnValutazioneAssistitaArRiepilogo")
+        Dim d As FrmValutazioneAssistita = Attendi(Of FrmValutazioneAssistita)()
+        Esegui(Sub()
+                   d.chkSi.Checked = True
+                   d.btnAvanti.PerformClick()
+               End Sub)
+        Dim s As IAsyncResult = Avvia(Sub() d.btnSalva.PerformClick())
+        Assert.Contains("Confermare il salvataggio", Rispondi(DialogResult.Yes))
+        Fine(s)
+        Fine(r)
+        Riapri(doc)
+        ApriComma("RV111_1", "analisi", "riepilogo")
+        Esegui(Sub()
+                   Dim va = dlSalvataggio.dsSalvataggio.ArValutazioneAssistita.FindBycomCodice("RV111_1")
+                   Assert.Equal({2, 0}, {va.araStato, va.araRisultato})
+               End Sub)
+        Assert.Equal({1L, 0L}, Conta("ArVAElementi", "ArVASequenza"))
+        ' Reset: every row of the comma's evaluation goes.
+        r = Premi(f.tbarAnalisiRischiRiepilogo, "btnValutazioneAssistitaArRiepilogo")
+        d = Attendi(Of FrmValutazioneAssistita)()
+        s = Avvia(Sub() d.btnAzzera.PerformClick())
+        Assert.Contains("azzeramento", Rispondi(DialogResult.Yes))
+        Fine(s)
+        Fine(r)
+        Assert.Equal({0L, 0L, 0L, 0L}, Conta("ArValutazioneAssistita", "ArVAElementi", "ArVARisposte", "ArVASequenza"))
     End Sub
 
     ''' <summary>Counts the rows of the document's tables, as they are in the file.</summary>
