@@ -467,9 +467,10 @@ Partial Public Class ClassMain
         Dim myReturn As String = ""
 
         Try
-            ' se è testo lo prendo
-            If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
-                myReturn = Clipboard.GetDataObject().GetData(DataFormats.Text).ToString()
+            ' se è testo lo prendo; as Unicode text, since Mono gives the Text format as ASCII and
+            ' accented letters would come back as "?"
+            If Clipboard.GetDataObject().GetDataPresent(DataFormats.UnicodeText) Then
+                myReturn = Clipboard.GetDataObject().GetData(DataFormats.UnicodeText).ToString()
             Else
                 myReturn = ""
             End If

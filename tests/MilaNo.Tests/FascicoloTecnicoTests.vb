@@ -53,6 +53,27 @@ Public Class FascicoloTecnicoTests
     End Sub
 
     <Fact>
+    Sub EsempioCopiatoEIncollatoInUnaValutazione()
+        Dim f As frmMain = Finestra
+        NuovoDocumento()
+        ApriComma("RV111_1", "fascicolo", "esempi")
+        Esegui(Sub() f.grdEsempiFt.ActiveRow = f.grdEsempiFt.Rows(0))
+        Fine(Premi(f.tbarFascicoloTecnicoEsempi, "btnCopiaFtEsempi"))
+        ApriComma("RV111_1", "fascicolo", "valutazione")
+        Dim r As IAsyncResult = Premi(f.tbarFascicoloTecnicoValutazione, "btnNuovoFtValutazione")
+        Dim d As FrmEditFtValutazione = Attendi(Of FrmEditFtValutazione)()
+        Dim s As IAsyncResult = Avvia(Sub() d.btnIncollaTutto.PerformClick())
+        Rispondi(DialogResult.Yes)
+        Fine(s)
+        Esegui(Sub()
+                   Assert.Equal({"Il manuale è allegato.", "Copia nel quadro elettrico.", "Nessuna osservazione."}, {d.txtConformita.Text, d.txtSicurezza.Text, d.txtCommento.Text})
+                   d.btnOk.PerformClick()
+               End Sub)
+        Fine(r)
+        Assert.Equal({"Il manuale è allegato."}, Colonna(f.grdValutazioneFt, "ftvEC"))
+    End Sub
+
+    <Fact>
     Sub AllegatiNuovoDallArchivioModificatoEliminato()
         Dim f As frmMain = Finestra
         Dim doc As String = NuovoDocumento()
