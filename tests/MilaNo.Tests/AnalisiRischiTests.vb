@@ -228,11 +228,17 @@ Public Class AnalisiRischiTests
                 d.btnAvanti.PerformClick()
             End Sub)
         ApriComma("RV111_1", "analisi", "commenti")
-        Dialogo(Of FrmShowArCommento)(f.tbarAnalisiRischiCommenti, "btnVisualizzaArCommenti",
-            Sub(d)
-                Assert.Contains("Il manuale manca.", d.txtNonConformita.Text)
-                d.btnChiudi.PerformClick()
-            End Sub)
+        Dim r As IAsyncResult = Premi(f.tbarAnalisiRischiCommenti, "btnVisualizzaArCommenti")
+        Dim v As FrmShowArCommento = Attendi(Of FrmShowArCommento)()
+        Esegui(Sub() Assert.Contains("Il manuale manca.", v.txtNonConformita.Text))
+        ' Copied as an evaluation text's three parts; the window stays open.
+        Esegui(Sub() v.btnCopiaTutto.PerformClick())
+        Esegui(Sub()
+                   Assert.True(v.Visible)
+                   Assert.Equal(ClassMain.GetCD().cliTesto01, v.txtNonConformita.Text)
+                   v.btnChiudi.PerformClick()
+               End Sub)
+        Fine(r)
     End Sub
 
     <Fact>
@@ -267,6 +273,12 @@ Public Class AnalisiRischiTests
                 Assert.NotNull(a.pbxAnteprima.Image)
                 a.btnChiudi.PerformClick()
             End Sub)
+        ' Opened with the program that the system gives, as the program's own start of the file and of its folder.
+        Assert.Equal({"""" & foto & """", """" & Path.GetDirectoryName(foto) & """"},
+                     Avviati(Sub()
+                                 Fine(Premi(f.tbarAnalisiRischiImmagini, "btnApriFileArImmagini"))
+                                 Fine(Premi(f.tbarAnalisiRischiImmagini, "btnApriCartellaArImmagini"))
+                             End Sub).Select(Function(x) x.Split("|"c)(0)))
         Conferma(Premi(f.tbarAnalisiRischiImmagini, "btnEliminaArImmagini"))
         Riapri(doc)
         ApriComma("RV111_1", "analisi", "immagini")

@@ -143,6 +143,12 @@ Public Class FascicoloTecnicoTests
                 Assert.NotNull(a.pbxAnteprima.Image)
                 a.btnChiudi.PerformClick()
             End Sub)
+        ' Opened with the program that the system gives, as the program's own start of the file and of its folder.
+        Assert.Equal({"""" & foto & """", """" & Path.GetDirectoryName(foto) & """"},
+                     Avviati(Sub()
+                                 Fine(Premi(f.tbarFascicoloTecnicoImmagini, "btnApriFileFtImmagini"))
+                                 Fine(Premi(f.tbarFascicoloTecnicoImmagini, "btnApriCartellaFtImmagini"))
+                             End Sub).Select(Function(x) x.Split("|"c)(0)))
         Conferma(Premi(f.tbarFascicoloTecnicoImmagini, "btnEliminaFtImmagini"))
         Riapri(doc)
         ApriComma("RV111_1", "fascicolo", "immagini")
