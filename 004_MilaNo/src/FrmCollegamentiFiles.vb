@@ -5,8 +5,8 @@ Imports System.ComponentModel
 Public Class FrmCollegamentiFiles
 
     ''' <summary>
-    ''' Every bottom button has DialogResult Cancel, so any click closes the dialog; setting this
-    ''' flag makes the Closing handler cancel that one close.
+    ''' Vai a and Annulla have DialogResult Cancel, so their click closes the dialog; setting this
+    ''' flag makes the Closing handler cancel that one close. Compatibilità carries none.
     ''' </summary>
     Private flagannullachiusuraform As Boolean = False
     Private Sub FrmCollegamentiFiles_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -100,8 +100,7 @@ Public Class FrmCollegamentiFiles
 
     Private Sub btnCompatibilitaFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompatibilitaFiles.Click
 
-        ' Set before asking, so the dialog stays open whether the user answers Yes or No.
-        flagannullachiusuraform = True
+        ' The dialog stays open whether the user answers Yes or No.
         Dim risp As DialogResult = MessageBox.Show(Me, "Questa operazione potrebbe richiedere qualche minuto per essere completata, procedere con l'operazione?", ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
 
         If risp = DialogResult.Yes Then

@@ -341,7 +341,6 @@ Partial Class FrmConvertiDocumento
         'btnIndietro
         '
         Me.btnIndietro.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnIndietro.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnIndietro.Location = New System.Drawing.Point(280, 16)
         Me.btnIndietro.Name = "btnIndietro"
         Me.btnIndietro.Size = New System.Drawing.Size(88, 24)
@@ -351,7 +350,6 @@ Partial Class FrmConvertiDocumento
         'btnAvanti
         '
         Me.btnAvanti.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnAvanti.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAvanti.Location = New System.Drawing.Point(384, 16)
         Me.btnAvanti.Name = "btnAvanti"
         Me.btnAvanti.Size = New System.Drawing.Size(88, 24)

@@ -12,8 +12,8 @@ Public Class FrmConvertiDocumento
     ''' </summary>
     Private statoConversione As ClassMain.StrConversione
     ''' <summary>
-    ''' Back and Forward set this flag to cancel the close that their DialogResult causes. The
-    ''' Closing handler uses it once and clears it.
+    ''' A raised flag cancels one close; the Closing handler uses it once and clears it. Back and
+    ''' Forward carry no dialog result, so they never close the wizard.
     ''' </summary>
     Private flagannullachiusuraform As Boolean = False
 
@@ -32,10 +32,7 @@ Public Class FrmConvertiDocumento
 
         'Verifica di sicurezza
         If flagannullachiusuraform Then
-            ' Back and Forward set the flag because, like every button in the bottom panel, they
-            ' carry DialogResult Cancel. On a form shown as a dialog, that closes the form.
-            ' Cancelling here keeps the wizard open for the next step. The flag is cleared so that
-            ' only this one close is refused.
+            ' The flag is cleared so that only this one close is refused.
             e.Cancel = True
             flagannullachiusuraform = False
         End If
@@ -65,10 +62,8 @@ Public Class FrmConvertiDocumento
 
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
         Try
-            ' The flag is set before the step changes so that the close caused by this button's
-            ' DialogResult is cancelled. The buttons keep the step between 1 and 3, because Back
-            ' is disabled on step 1 and Forward on step 3.
-            flagannullachiusuraform = True
+            ' The buttons keep the step between 1 and 3, because Back is disabled on step 1 and
+            ' Forward on step 3.
             statoConversione.conSequenzaWizard = statoConversione.conSequenzaWizard - 1
             ControllerWizard()
         Catch ex As Exception
@@ -78,9 +73,7 @@ Public Class FrmConvertiDocumento
 
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
         Try
-            ' This works the same way as Back. Forward is disabled on step 3, so the step never
-            ' exceeds 3.
-            flagannullachiusuraform = True
+            ' Forward is disabled on step 3, so the step never exceeds 3.
             statoConversione.conSequenzaWizard = statoConversione.conSequenzaWizard + 1
             ControllerWizard()
         Catch ex As Exception

@@ -421,7 +421,6 @@ Option Explicit On
         'btnIndietro
         '
         Me.btnIndietro.Anchor = (System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right)
-        Me.btnIndietro.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnIndietro.Location = New System.Drawing.Point(280, 16)
         Me.btnIndietro.Name = "btnIndietro"
         Me.btnIndietro.Size = New System.Drawing.Size(88, 24)
@@ -431,7 +430,6 @@ Option Explicit On
         'btnAvanti
         '
         Me.btnAvanti.Anchor = (System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right)
-        Me.btnAvanti.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAvanti.Location = New System.Drawing.Point(384, 16)
         Me.btnAvanti.Name = "btnAvanti"
         Me.btnAvanti.Size = New System.Drawing.Size(88, 24)

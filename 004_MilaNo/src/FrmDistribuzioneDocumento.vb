@@ -64,7 +64,6 @@ Public Class FrmDistribuzioneDocumento
 
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
         Try
-            flagannullachiusuraform = True
             statoDistribuzione.disSequenzaWizard = statoDistribuzione.disSequenzaWizard - 1
             ControllerWizard()
         Catch ex As Exception
@@ -74,10 +73,7 @@ Public Class FrmDistribuzioneDocumento
 
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
         Try
-            ' The Avanti, Indietro and Annulla buttons all carry DialogResult.Cancel, so a click
-            ' on any of them also closes the form when it is shown modally. Setting the flag here
-            ' makes the Closing handler cancel that one close and keep the wizard open.
-            flagannullachiusuraform = True
+            ' Avanti and Indietro carry no dialog result, so the wizard stays open.
             statoDistribuzione.disSequenzaWizard = statoDistribuzione.disSequenzaWizard + 1
             ControllerWizard()
         Catch ex As Exception

@@ -178,10 +178,8 @@ Public Class FrmImportaVersionePrecedente
     End Sub
 
     ''' <summary>
-    ''' All four bottom buttons carry DialogResult.Cancel, so on a form shown with ShowDialog each
-    ''' of them also closes it after its Click handler has run. Avanti and Indietro set
-    ''' flagannullachiusuraform so that the close they trigger is cancelled once, and the flag is
-    ''' cleared for the next click.
+    ''' A raised flagannullachiusuraform cancels one close and is cleared for the next. Avanti and
+    ''' Indietro carry no dialog result, so they never close the wizard.
     ''' </summary>
     Private Sub FrmImportaVersionePrecedente_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
@@ -267,8 +265,6 @@ Public Class FrmImportaVersionePrecedente
     Private Sub btnIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIndietro.Click
 
         Try
-            ' Cancels the close that this button's DialogResult.Cancel would otherwise cause.
-            flagannullachiusuraform = True
             ' Avanti is disabled on step 5 and Indietro on step 1, which keeps the step within
             ' 1..5. ControllerWizard has no case outside that range, so every tab would stay
             ' hidden.
@@ -282,7 +278,6 @@ Public Class FrmImportaVersionePrecedente
     Private Sub btnAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvanti.Click
 
         Try
-            flagannullachiusuraform = True
             statoImportazione.impSequenzaWizard = statoImportazione.impSequenzaWizard + 1
             ControllerWizard()
         Catch objException As Exception

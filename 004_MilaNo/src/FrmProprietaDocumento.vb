@@ -5,8 +5,8 @@
 Public Class FrmProprietaDocumento
 
     ''' <summary>
-    ''' Set only by btnModificaTipologia so the one Closing its Cancel DialogResult triggers is
-    ''' cancelled; Closing resets it.
+    ''' A raised flag cancels one close; Closing resets it. btnModificaTipologia carries no dialog
+    ''' result, so it never closes the dialog.
     ''' </summary>
     Dim flagannullachiusuraform As Boolean = False
 
@@ -117,9 +117,6 @@ Public Class FrmProprietaDocumento
 
     Private Sub btnModificaTipologia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificaTipologia.Click
         Try
-            ' The designer gives this button DialogResult Cancel, which would close the dialog;
-            ' the flag cancels that close.
-            flagannullachiusuraform = True
             Dim frmedittipologia As New FrmEditTipologiaFile
             frmedittipologia.ShowDialog()
             'mostra le proprietà

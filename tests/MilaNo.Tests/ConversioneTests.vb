@@ -124,14 +124,17 @@ Friend Module ProcedureGuidate
         Try
             Dim r As IAsyncResult = Clic(menu)
             Dim f As T = Attendi(Of T)()
+            Dim c = Function(n As String) f.Controls.Find(n, True)(0)
+            Esegui(Sub()
+                       For i As Integer = 0 To campi.Length - 1 Step 2
+                           c(campi(i)).Text = campi(i + 1)
+                       Next
+                   End Sub)
+            ' Each click a step of its own, as a user's: the wizard stays open between them.
+            For i As Integer = 2 To pagine
+                Esegui(Sub() DirectCast(c("btnAvanti"), Button).PerformClick())
+            Next
             Dim log As String = Esegui(Function()
-                                           Dim c = Function(n As String) f.Controls.Find(n, True)(0)
-                                           For i As Integer = 0 To campi.Length - 1 Step 2
-                                               c(campi(i)).Text = campi(i + 1)
-                                           Next
-                                           For i As Integer = 2 To pagine
-                                               DirectCast(c("btnAvanti"), Button).PerformClick()
-                                           Next
                                            DirectCast(c("btnAvviaOperazione"), Button).PerformClick()
                                            Dim testo As String = c("txtLog").Text
                                            DirectCast(c(If(c("btnFine").Enabled, "btnFine", "btnAnnulla")), Button).PerformClick()

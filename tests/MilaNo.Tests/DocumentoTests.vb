@@ -292,7 +292,10 @@ Public Class DocumentoTests
         Rispondi(DialogResult.Yes)
         Assert.Equal("Sono stati rilevati degli errori durante l'operazione", Rispondi())
         Fine(c)
-        Assert.Equal("Non supportato", Esegui(Function() d.lsvFiles.Items(1).Text))
+        Esegui(Sub()
+                   Assert.True(d.Visible)
+                   Assert.Equal("Non supportato", d.lsvFiles.Items(1).Text)
+               End Sub)
         AppRegistrazione.regModalita = "Registrato"
         Try
             Esegui(Sub()
