@@ -67,6 +67,12 @@ Public Class FascicoloTecnicoTests
         Fine(s)
         Esegui(Sub()
                    Assert.Equal({"Il manuale è allegato.", "Copia nel quadro elettrico.", "Nessuna osservazione."}, {d.txtConformita.Text, d.txtSicurezza.Text, d.txtCommento.Text})
+                   d.txtCommento.Text = "Visto"
+               End Sub)
+        ' The evaluation's own copy; the dialog stays open.
+        Esegui(Sub() d.btnCopiaTutto.PerformClick())
+        Esegui(Sub()
+                   Assert.Equal("Visto", ClassMain.GetCD().cliTesto03)
                    d.btnOk.PerformClick()
                End Sub)
         Fine(r)
