@@ -49,6 +49,27 @@ Friend Module Commi
         Return Esegui(Function() griglia.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CStr(r.Cells(nome).Value)).ToArray())
     End Function
 
+    ''' <summary>On the comma's images of that tab ("analisi" or "fascicolo"), whose tools are named with the sigla (Ar or Ft): previews the first,
+    ''' opens its file and folder, deletes it and finds it gone after the document is opened again.</summary>
+    Friend Sub ImmagineApertaEliminata(scheda As String, barra As ToolBar, sigla As String, griglia As Infragistics.Win.UltraWinGrid.UltraGrid, colonnaFile As String, foto As String, doc As String)
+        Esegui(Sub() griglia.ActiveRow = griglia.Rows(0))
+        Dialogo(Of FrmAnteprimaImmagini)(barra, "btnAnteprima" & sigla & "Immagini",
+            Sub(a)
+                Assert.NotNull(a.pbxAnteprima.Image)
+                a.btnChiudi.PerformClick()
+            End Sub)
+        ' Opened with the program that the system gives, as the program's own start of the file and of its folder.
+        Assert.Equal({"""" & foto & """", """" & Path.GetDirectoryName(foto) & """"},
+                     Avviati(Sub()
+                                 Fine(Premi(barra, "btnApriFile" & sigla & "Immagini"))
+                                 Fine(Premi(barra, "btnApriCartella" & sigla & "Immagini"))
+                             End Sub).Select(Function(x) x.Split("|"c)(0)))
+        Conferma(Premi(barra, "btnElimina" & sigla & "Immagini"))
+        Riapri(doc)
+        ApriComma("RV111_1", scheda, "immagini")
+        Assert.Empty(Colonna(griglia, colonnaFile))
+    End Sub
+
     ''' <summary>Makes a small picture in the folder and gives its path.</summary>
     Friend Function Immagine(cartella As String) As String
         Dim p As String = Path.Combine(cartella, "foto.png")
@@ -267,22 +288,7 @@ Public Class AnalisiRischiTests
         ApriComma("RV111_1", "analisi", "immagini")
         Assert.Equal({"foto.png"}, Colonna(f.grdImmaginiAr, "ariFile"))
         Assert.Equal({"Vista frontale"}, Colonna(f.grdImmaginiAr, "ariDidascalia"))
-        Esegui(Sub() f.grdImmaginiAr.ActiveRow = f.grdImmaginiAr.Rows(0))
-        Dialogo(Of FrmAnteprimaImmagini)(f.tbarAnalisiRischiImmagini, "btnAnteprimaArImmagini",
-            Sub(a)
-                Assert.NotNull(a.pbxAnteprima.Image)
-                a.btnChiudi.PerformClick()
-            End Sub)
-        ' Opened with the program that the system gives, as the program's own start of the file and of its folder.
-        Assert.Equal({"""" & foto & """", """" & Path.GetDirectoryName(foto) & """"},
-                     Avviati(Sub()
-                                 Fine(Premi(f.tbarAnalisiRischiImmagini, "btnApriFileArImmagini"))
-                                 Fine(Premi(f.tbarAnalisiRischiImmagini, "btnApriCartellaArImmagini"))
-                             End Sub).Select(Function(x) x.Split("|"c)(0)))
-        Conferma(Premi(f.tbarAnalisiRischiImmagini, "btnEliminaArImmagini"))
-        Riapri(doc)
-        ApriComma("RV111_1", "analisi", "immagini")
-        Assert.Empty(Colonna(f.grdImmaginiAr, "ariFile"))
+        ImmagineApertaEliminata("analisi", f.tbarAnalisiRischiImmagini, "Ar", f.grdImmaginiAr, "ariFile", foto, doc)
     End Sub
 
     <Fact>

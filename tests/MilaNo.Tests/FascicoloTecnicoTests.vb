@@ -143,22 +143,7 @@ Public Class FascicoloTecnicoTests
         ApriComma("RV111_1", "fascicolo", "immagini")
         Assert.Equal({"foto.png"}, Colonna(f.grdImmaginiFt, "ftiFile"))
         Assert.Equal({"Targa"}, Colonna(f.grdImmaginiFt, "ftiDidascalia"))
-        Esegui(Sub() f.grdImmaginiFt.ActiveRow = f.grdImmaginiFt.Rows(0))
-        Dialogo(Of FrmAnteprimaImmagini)(f.tbarFascicoloTecnicoImmagini, "btnAnteprimaFtImmagini",
-            Sub(a)
-                Assert.NotNull(a.pbxAnteprima.Image)
-                a.btnChiudi.PerformClick()
-            End Sub)
-        ' Opened with the program that the system gives, as the program's own start of the file and of its folder.
-        Assert.Equal({"""" & foto & """", """" & Path.GetDirectoryName(foto) & """"},
-                     Avviati(Sub()
-                                 Fine(Premi(f.tbarFascicoloTecnicoImmagini, "btnApriFileFtImmagini"))
-                                 Fine(Premi(f.tbarFascicoloTecnicoImmagini, "btnApriCartellaFtImmagini"))
-                             End Sub).Select(Function(x) x.Split("|"c)(0)))
-        Conferma(Premi(f.tbarFascicoloTecnicoImmagini, "btnEliminaFtImmagini"))
-        Riapri(doc)
-        ApriComma("RV111_1", "fascicolo", "immagini")
-        Assert.Empty(Colonna(f.grdImmaginiFt, "ftiFile"))
+        ImmagineApertaEliminata("fascicolo", f.tbarFascicoloTecnicoImmagini, "Ft", f.grdImmaginiFt, "ftiFile", foto, doc)
     End Sub
 
     <Fact>
