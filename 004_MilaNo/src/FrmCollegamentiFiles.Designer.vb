@@ -99,7 +99,6 @@ Partial Class FrmCollegamentiFiles
         'btnVaiA
         '
         Me.btnVaiA.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnVaiA.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnVaiA.Location = New System.Drawing.Point(392, 12)
         Me.btnVaiA.Name = "btnVaiA"
         Me.btnVaiA.Size = New System.Drawing.Size(88, 24)

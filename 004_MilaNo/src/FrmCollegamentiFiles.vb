@@ -4,11 +4,6 @@ Imports System.ComponentModel
 
 Public Class FrmCollegamentiFiles
 
-    ''' <summary>
-    ''' Vai a and Annulla have DialogResult Cancel, so their click closes the dialog; setting this
-    ''' flag makes the Closing handler cancel that one close. Compatibilità carries none.
-    ''' </summary>
-    Private flagannullachiusuraform As Boolean = False
     Private Sub FrmCollegamentiFiles_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         Width = ClassMain.ResizeFormOrizDaPreferenze(Width, MinimumSize.Width, MaximumSize.Width, 300)
@@ -81,11 +76,7 @@ Public Class FrmCollegamentiFiles
                     ClassMain.AppStato.tipoSelezionatoCollegamentiFiles = strcontrollofiles.cfTipo
 
                     Me.Close()
-                Else
-                    flagannullachiusuraform = True
                 End If
-            Else
-                flagannullachiusuraform = True
             End If
 
         Catch ex As Exception
@@ -126,13 +117,6 @@ Public Class FrmCollegamentiFiles
 
     End Sub
 
-    Private Sub FrmCollegamentiFiles_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
-        If flagannullachiusuraform Then
-            e.Cancel = True
-            ' Reset so the next close request goes through.
-            flagannullachiusuraform = False
-        End If
-    End Sub
 
 
 End Class

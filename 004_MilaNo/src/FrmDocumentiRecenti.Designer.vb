@@ -105,7 +105,6 @@ Partial Class FrmDocumentiRecenti
         'btnApriFile
         '
         Me.btnApriFile.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnApriFile.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnApriFile.Location = New System.Drawing.Point(392, 12)
         Me.btnApriFile.Name = "btnApriFile"
         Me.btnApriFile.Size = New System.Drawing.Size(88, 24)

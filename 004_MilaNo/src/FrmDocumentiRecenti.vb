@@ -6,11 +6,6 @@ Public Class FrmDocumentiRecenti
     Inherits System.Windows.Forms.Form
 
 
-    ''' <summary>
-    ''' Apri carries DialogResult.Cancel, so the form closes after every click on it; when nothing
-    ''' is selected this flag lets Closing cancel that close once.
-    ''' </summary>
-    Private flagannullachiusuraform As Boolean = False
 
     Private htFiles As New Hashtable
 
@@ -40,11 +35,7 @@ Public Class FrmDocumentiRecenti
                     ' straight to its full path.
                     ClassMain.AppStato.drDocumentoRecente = htFiles(ix).ToString
                     Me.Close()
-                Else
-                    flagannullachiusuraform = True
                 End If
-            Else
-                flagannullachiusuraform = True
             End If
         Catch ex As Exception
             ' On any failure no path is handed to the application.
@@ -57,13 +48,6 @@ Public Class FrmDocumentiRecenti
             Me.Close()
         Catch ex As Exception
         End Try
-    End Sub
-    Private Sub FrmDocumentiRecenti_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        If flagannullachiusuraform Then
-            e.Cancel = True
-            ' Reset so the next close request, from Chiudi or the title bar, goes through.
-            flagannullachiusuraform = False
-        End If
     End Sub
 
     Private Sub lsvFiles_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lsvFiles.DoubleClick

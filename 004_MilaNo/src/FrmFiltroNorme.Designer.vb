@@ -113,7 +113,6 @@ Partial Class FrmFiltroNorme
         'btnMostraFiltro
         '
         Me.btnMostraFiltro.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
-        Me.btnMostraFiltro.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnMostraFiltro.Location = New System.Drawing.Point(114, 12)
         Me.btnMostraFiltro.Name = "btnMostraFiltro"
         Me.btnMostraFiltro.Size = New System.Drawing.Size(88, 24)

@@ -11,7 +11,6 @@ Public Class FrmFiltroNorme
 
     End Sub
 
-    Private flagannullachiusuraform As Boolean = False
     Private Sub FrmFiltroNorme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             txtFiltro.Text = ClassMain.AppStato.filtroArchivioTesto
@@ -32,11 +31,6 @@ Public Class FrmFiltroNorme
                 ClassMain.AppStato.filtroArchivioTesto = txtFiltro.Text
                 ClassMain.AppStato.filtroArchivioAzione = "OK"
                 Me.Close()
-            Else
-                ' When shown with ShowDialog, this button's DialogResult closes the form after the
-                ' handler; the flag makes Closing cancel that close, so an empty filter keeps the
-                ' dialog open.
-                flagannullachiusuraform = True
             End If
         Catch ex As Exception
         End Try
@@ -47,13 +41,6 @@ Public Class FrmFiltroNorme
             Me.Close()
         Catch ex As Exception
         End Try
-    End Sub
-    Private Sub FrmFiltroNorme_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        If flagannullachiusuraform Then
-            e.Cancel = True
-            ' Reset so the next close, from Chiudi or Escape, goes through.
-            flagannullachiusuraform = False
-        End If
     End Sub
 
     Private Sub utcFiltroNorme_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles utcFiltroNorme.GotFocus

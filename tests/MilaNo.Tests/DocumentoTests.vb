@@ -141,6 +141,9 @@ Public Class DocumentoTests
         Try
             r = Clic("mnuDocumentiRecenti")
             Dim d As FrmDocumentiRecenti = Attendi(Of FrmDocumentiRecenti)()
+            ' Apri with no row chosen keeps the dialog open.
+            Esegui(Sub() d.btnApriFile.PerformClick())
+            Assert.True(Esegui(Function() d.Visible))
             Esegui(Sub()
                        Assert.Equal(primo, d.lsvFiles.Items(1).SubItems(2).Text)
                        d.lsvFiles.Items(1).Selected = True
@@ -296,8 +299,14 @@ Public Class DocumentoTests
                    Assert.True(d.Visible)
                    Assert.Equal("Non supportato", d.lsvFiles.Items(1).Text)
                End Sub)
+        ' Vai a keeps the dialog open after the demo message, and with no row chosen.
+        Dim v As IAsyncResult = Avvia(Sub() d.btnVaiA.PerformClick())
+        Assert.Equal("Funzione non disponibile in Versione Demo", Rispondi())
+        Fine(v)
         AppRegistrazione.regModalita = "Registrato"
         Try
+            Esegui(Sub() d.btnVaiA.PerformClick())
+            Assert.True(Esegui(Function() d.Visible))
             Esegui(Sub()
                        d.lsvFiles.Items(0).Selected = True
                        d.btnVaiA.PerformClick()

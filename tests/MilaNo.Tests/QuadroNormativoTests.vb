@@ -95,6 +95,8 @@ Public Class QuadroNormativoTests
             ' Only the harmonised norm is in the norms' archive; the filter hides it, Mostra tutto shows it again.
             Assert.Equal({"UNI EN ISO 12100 Rev. (2010)"}, Colonna(a.grdArchivioNorme, "norRiferimentoCompleto"))
             Dim f = Premi(a.tbarArchivio, "btnFiltro")
+            ' An empty filter keeps the dialog open for the next try.
+            Fine(Compila(Of FrmFiltroNorme)("btnMostraFiltro", "txtFiltro", ""))
             Fine(Compila(Of FrmFiltroNorme)("btnMostraFiltro", "txtFiltro", "9999"))
             Fine(f)
             Assert.Equal(0, Esegui(Function() a.grdArchivioNorme.Rows.VisibleRowCount))
