@@ -231,7 +231,7 @@ Partial Public Class ClassMain
             Dim strDoc As StrDocumentazioni = Documentazioni.Item(indice)
             If strDoc.docTipo = "PDF" Then
                 ' Process.Start opens the file with the program associated with its extension.
-                System.Diagnostics.Process.Start(RacchiudiDoppiApici(strDoc.docFile))
+                System.Diagnostics.Process.Start(strDoc.docFile)
             End If
         Catch ex As Exception
 

@@ -60,9 +60,8 @@ Public Class FrmTooltip
 
     Private Sub MostraAiuto()
         Try
-            ' The existence check uses the unquoted path; quotes are added only for Process.Start.
             If File.Exists(AppDefault.pathApp + "\" + AppPreImpostazioni.fileGuidaInLinea) Then
-                System.Diagnostics.Process.Start(RacchiudiDoppiApici(AppDefault.pathApp + "\" + AppPreImpostazioni.fileGuidaInLinea))
+                System.Diagnostics.Process.Start(AppDefault.pathApp + "\" + AppPreImpostazioni.fileGuidaInLinea)
             Else
                 MessageBox.Show("Aiuto non disponibile", AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             End If
@@ -77,12 +76,12 @@ Public Class FrmTooltip
         Try
             If File.Exists(AppDefault.pathApp + "\" + AppPreImpostazioni.fileTutorial) Then
                 Dim CompleteFileName As New ProcessStartInfo
-                CompleteFileName.FileName = RacchiudiDoppiApici(AppDefault.pathApp + "\" + AppPreImpostazioni.fileTutorial)
+                CompleteFileName.FileName = AppDefault.pathApp + "\" + AppPreImpostazioni.fileTutorial
                 CompleteFileName.Arguments = ""
                 ' Shell execution opens the tutorial with whatever program is associated with its
                 ' file type.
                 CompleteFileName.UseShellExecute = True
-                CompleteFileName.WorkingDirectory = RacchiudiDoppiApici(ScorporaFilePercorso(AppDefault.pathApp + "\" + AppPreImpostazioni.fileTutorial, 2))
+                CompleteFileName.WorkingDirectory = ScorporaFilePercorso(AppDefault.pathApp + "\" + AppPreImpostazioni.fileTutorial, 2)
 
                 System.Diagnostics.Process.Start(CompleteFileName)
             Else

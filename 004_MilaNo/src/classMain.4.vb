@@ -433,15 +433,15 @@ Partial Public Class ClassMain
                 ' The working directory is set only when it exists. Otherwise the process starts
                 ' with the default one.
                 If cartelladilavoro <> "" And Directory.Exists(cartelladilavoro) Then
-                    ' Quoting keeps paths with spaces as a single file name or argument.
-                    startInfo.FileName = RacchiudiDoppiApici(exedaeseguire)
+                    ' Quoting keeps a path with spaces as a single argument.
+                    startInfo.FileName = exedaeseguire
                     startInfo.Arguments = RacchiudiDoppiApici(filedalanciare)
                     startInfo.UseShellExecute = True
-                    startInfo.WorkingDirectory = RacchiudiDoppiApici(cartelladilavoro)
+                    startInfo.WorkingDirectory = cartelladilavoro
                     System.Diagnostics.Process.Start(startInfo)
                     result = True
                 Else
-                    startInfo.FileName = RacchiudiDoppiApici(exedaeseguire)
+                    startInfo.FileName = exedaeseguire
                     startInfo.Arguments = RacchiudiDoppiApici(filedalanciare)
                     startInfo.UseShellExecute = True
                     System.Diagnostics.Process.Start(startInfo)
@@ -454,13 +454,13 @@ Partial Public Class ClassMain
                 If filedalanciare <> "" And File.Exists(filedalanciare) Then
                     verifica = True
                     If cartelladilavoro <> "" And Directory.Exists(cartelladilavoro) Then
-                        startInfo.FileName = RacchiudiDoppiApici(filedalanciare)
+                        startInfo.FileName = filedalanciare
                         startInfo.UseShellExecute = True
-                        startInfo.WorkingDirectory = RacchiudiDoppiApici(cartelladilavoro)
+                        startInfo.WorkingDirectory = cartelladilavoro
                         System.Diagnostics.Process.Start(startInfo)
                         result = True
                     Else
-                        startInfo.FileName = RacchiudiDoppiApici(filedalanciare)
+                        startInfo.FileName = filedalanciare
                         startInfo.UseShellExecute = True
                         System.Diagnostics.Process.Start(startInfo)
                         result = True
@@ -481,7 +481,7 @@ Partial Public Class ClassMain
 
         Try
             If cartelladalanciare <> "" And Directory.Exists(cartelladalanciare) Then
-                startInfo.FileName = RacchiudiDoppiApici(cartelladalanciare)
+                startInfo.FileName = cartelladalanciare
                 startInfo.UseShellExecute = True
                 System.Diagnostics.Process.Start(startInfo)
                 result = True

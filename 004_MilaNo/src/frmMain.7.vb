@@ -161,10 +161,9 @@ Partial Public Class frmMain
     Private Sub MostraAiuto()
         Try
             ' The file is checked first so a missing guide shows a warning instead of an exception
-            ' that the Catch would swallow. The check uses the plain path, while Start receives it
-            ' through RacchiudiDoppiApici.
+            ' that the Catch would swallow.
             If File.Exists(ClassMain.AppDefault.pathApp & "\" & ClassMain.AppPreImpostazioni.fileGuidaInLinea) Then
-                System.Diagnostics.Process.Start(ClassMain.RacchiudiDoppiApici(ClassMain.AppDefault.pathApp & "\" & ClassMain.AppPreImpostazioni.fileGuidaInLinea))
+                System.Diagnostics.Process.Start(ClassMain.AppDefault.pathApp & "\" & ClassMain.AppPreImpostazioni.fileGuidaInLinea)
             Else
                 MessageBox.Show("Aiuto non disponibile", ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             End If

@@ -108,16 +108,16 @@ Partial Public Class frmMain
             ' The program runs only when abilitaProgrammaEsterno is exactly 1. Any other value
             ' shows the "not enabled" warning.
             If AppPreferenze.abilitaProgrammaEsterno = 1 Then
-                ' The stored path is checked as it stands, before RacchiudiDoppiApici is applied.
+                ' The stored path is checked as it stands.
                 ' File.Exists returns False instead of throwing for an empty or invalid path, so
                 ' such values reach the "not configured" warning.
                 If File.Exists(AppPreferenze.abilitaProgrammaEsternoApp) = True Then
                     Dim programmaEsterno As System.Diagnostics.ProcessStartInfo = New System.Diagnostics.ProcessStartInfo()
-                    programmaEsterno.FileName = RacchiudiDoppiApici(AppPreferenze.abilitaProgrammaEsternoApp)
+                    programmaEsterno.FileName = AppPreferenze.abilitaProgrammaEsternoApp
                     programmaEsterno.Arguments = AppPreferenze.abilitaProgrammaEsternoPar
                     ' With shell execution the arguments string is passed unchanged.
                     programmaEsterno.UseShellExecute = True
-                    programmaEsterno.WorkingDirectory = RacchiudiDoppiApici(ScorporaFilePercorso(AppPreferenze.abilitaProgrammaEsternoApp, 2))
+                    programmaEsterno.WorkingDirectory = ScorporaFilePercorso(AppPreferenze.abilitaProgrammaEsternoApp, 2)
                     ' Process.Start does not wait for the program to exit, and nothing here tracks
                     ' the started process.
                     System.Diagnostics.Process.Start(programmaEsterno)

@@ -114,12 +114,10 @@ Partial Public Class frmMain
             If AppPreferenze.abilitaNorme = 1 Then
                 If System.IO.File.Exists(AppPreferenze.abilitaNormeApp) Then
                     Dim startInfo As New ProcessStartInfo()
-                    ' The path is wrapped in double quotes, so a path with spaces reaches the
-                    ' shell as one argument.
-                    startInfo.FileName = RacchiudiDoppiApici(AppPreferenze.abilitaNormeApp)
+                    startInfo.FileName = AppPreferenze.abilitaNormeApp
                     startInfo.Arguments = AppPreferenze.abilitaNormePar
                     startInfo.UseShellExecute = True
-                    startInfo.WorkingDirectory = RacchiudiDoppiApici(ScorporaFilePercorso(AppPreferenze.abilitaNormeApp, 2))
+                    startInfo.WorkingDirectory = ScorporaFilePercorso(AppPreferenze.abilitaNormeApp, 2)
                     Process.Start(startInfo)
                 Else
                     MessageBox.Show("Il Collegamento alle Norme non è configurato correttamente nelle preferenze del software", AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)

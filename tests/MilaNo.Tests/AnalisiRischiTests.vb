@@ -58,12 +58,20 @@ Friend Module Commi
                 Assert.NotNull(a.pbxAnteprima.Image)
                 a.btnChiudi.PerformClick()
             End Sub)
-        ' Opened with the program that the system gives, as the program's own start of the file and of its folder.
-        Assert.Equal({"""" & foto & """", """" & Path.GetDirectoryName(foto) & """"},
-                     Avviati(Sub()
-                                 Fine(Premi(barra, "btnApriFile" & sigla & "Immagini"))
-                                 Fine(Premi(barra, "btnApriCartella" & sigla & "Immagini"))
-                             End Sub).Select(Function(x) x.Split("|"c)(0)))
+        ' The file opens with the viewer chosen in Preferences; the folder with what the system gives, caught as the program's own start.
+        Dim viewer As String = Path.Combine(Path.GetDirectoryName(foto), "viewer.sh")
+        Script(viewer)
+        Esegui(Sub()
+                   AppPreferenze.showFileImmaginiTipo = 2
+                   AppPreferenze.showFileImmaginiProgramma = viewer
+               End Sub)
+        Try
+            Fine(Premi(barra, "btnApriFile" & sigla & "Immagini"))
+        Finally
+            Esegui(Sub() AppPreferenze.showFileImmaginiTipo = 1)
+        End Try
+        Assert.StartsWith(foto & "|", Eseguito(viewer))
+        Assert.Equal({Path.GetDirectoryName(foto)}, Avviati(Sub() Fine(Premi(barra, "btnApriCartella" & sigla & "Immagini"))).Select(Function(x) x.Split("|"c)(0)))
         Conferma(Premi(barra, "btnElimina" & sigla & "Immagini"))
         Riapri(doc)
         ApriComma("RV111_1", scheda, "immagini")

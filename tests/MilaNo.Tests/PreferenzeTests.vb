@@ -196,7 +196,7 @@ Public Class PreferenzeTests
                                                          Fine(Clic("mnuAiuto"))
                                                      End Sub)
             Dim doc As String = Esegui(Function() AppDefault.pathDocumentazione)
-            Assert.Equal({"""" & doc & "\guida.pdf""", "http://www.vendor.example", "http://www.vendor.example", """" & cart & "\aiuto.chm"""}, aperti.Select(Function(x) x.Split("|"c)(0)))
+            Assert.Equal({doc & "\guida.pdf", "http://www.vendor.example", "http://www.vendor.example", cart & "\aiuto.chm"}, aperti.Select(Function(x) x.Split("|"c)(0)))
         Finally
             Esegui(Sub() AppDefault.pathApp = app)
         End Try
@@ -235,9 +235,9 @@ Public Class PreferenzeTests
             r = Clic("btnProgrammaEsterno")
             Assert.Equal("Il Programma Esterno non è configurato correttamente nelle preferenze del software", Rispondi())
             Fine(r)
-            File.WriteAllText(programma, "")
-            Dim aperti As List(Of String) = Avviati(Sub() Fine(Clic("btnProgrammaEsterno")))
-            Assert.Equal("""" & programma & """|-x|""" & Path.GetDirectoryName(programma) & """", String.Join(" ; ", aperti))
+            Script(programma)
+            Fine(Clic("btnProgrammaEsterno"))
+            Assert.Equal("-x|" & Path.GetDirectoryName(programma), Eseguito(programma))
         Finally
             Esegui(Sub()
                        AppPreferenze.abilitaProgrammaEsterno = 0
@@ -268,13 +268,14 @@ Public Class PreferenzeTests
             Assert.Equal("Tutorial non disponibile", Rispondi())
             Fine(c)
             File.WriteAllText(Path.Combine(cart, "aiuto.chm"), "")
-            File.WriteAllText(Path.Combine(cart, "tutorial.exe"), "")
+            Script(Path.Combine(cart, "tutorial.exe"))
             Dim aperti As List(Of String) = Avviati(Sub() Esegui(Sub()
                                                                        AppDefault.pathApp = cart
                                                                        t.btnGuida.PerformClick()
-                                                                       t.btnTutorial.PerformClick()
                                                                    End Sub))
-            Assert.Equal("""" & cart & "\aiuto.chm""|| ; """ & cart & "\tutorial.exe""||""" & cart & """", String.Join(" ; ", aperti))
+            Assert.Equal(cart & "\aiuto.chm||", String.Join(" ; ", aperti))
+            Esegui(Sub() t.btnTutorial.PerformClick())
+            Assert.Equal("|" & cart, Eseguito(Path.Combine(cart, "tutorial.exe")))
             ' "Don't show again", then the window's own button.
             Esegui(Sub()
                        t.chkNonMostrareSuggerimenti.Checked = True
@@ -379,6 +380,21 @@ Friend Module AvviiRegistrati
         Finally
             registro = Nothing
         End Try
+    End Function
+
+    ''' <summary>Writes an executable script there that, run, leaves its arguments and its working folder in a marker file.</summary>
+    Friend Sub Script(percorso As String)
+        File.WriteAllText(percorso, "#!/bin/sh" & vbLf & "echo ""$*|$(pwd)"" > ""$0.fatto""" & vbLf)
+        Process.Start("chmod", "+x """ & percorso & """").WaitForExit()
+    End Sub
+
+    ''' <summary>Waits for the marker of the script there and gives its line ("arguments|folder").</summary>
+    Friend Function Eseguito(percorso As String) As String
+        For i As Integer = 1 To 200
+            If File.Exists(percorso & ".fatto") AndAlso File.ReadAllText(percorso & ".fatto").EndsWith(vbLf) Then Return File.ReadAllText(percorso & ".fatto").TrimEnd()
+            Thread.Sleep(50)
+        Next
+        Throw New TimeoutException("Non eseguito: " & percorso)
     End Function
 
     Public Function Registra(__instance As Process, ByRef __result As Boolean) As Boolean

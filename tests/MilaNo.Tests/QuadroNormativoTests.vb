@@ -150,7 +150,7 @@ Public Class QuadroNormativoTests
     End Function
 
     <Fact>
-    Sub CollegamentoNormeAvvisaSenzaPreferenze()
+    Sub CollegamentoNormeAvvisaSenzaPreferenzeOAvviaIlProgramma()
         Dim f As frmMain = Finestra
         Dim app As String = Path.Combine(Cartella(), "norme.exe")
         Try
@@ -163,7 +163,12 @@ Public Class QuadroNormativoTests
             p = Premi(f.tbarNorme, "btnCollegamentoNormeNorme")
             Assert.Contains("non è configurato", Rispondi())
             Fine(p)
+            Script(app)
+            AppPreferenze.abilitaNormePar = "-n ""a b"""
+            Fine(Premi(f.tbarNorme, "btnCollegamentoNormeNorme"))
+            Assert.Equal("-n a b|" & Path.GetDirectoryName(app), Eseguito(app))
         Finally
+            AppPreferenze.abilitaNormePar = ""
             AppPreferenze.abilitaNorme = 0
         End Try
     End Sub
