@@ -484,7 +484,7 @@ Partial Public Class ClassMain
         Try
             If Not (inputString = "") Then
                 InputTrasformato = CodificaXML(inputString)
-                InputTrasformato = Replace(InputTrasformato, Environment.NewLine, "</w:t></w:r></w:p><w:p><w:r><w:t>")
+                InputTrasformato = "<w:r><w:t>" & Replace(InputTrasformato, Environment.NewLine, "</w:t></w:r></w:p><w:p><w:r><w:t>") & "</w:t></w:r>"
             End If
             ' Costruiamo il file
             If Not (fileImmagine = "") Then

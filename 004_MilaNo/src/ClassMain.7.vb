@@ -341,8 +341,9 @@ Partial Public Class ClassMain
         Dim IsOk As Boolean = False
         Try
 
-            ' This only checks that the file loads as an image. The size limits play no part.
-            Dim Media As Image = Image.FromFile(FileName)
+            ' This only checks that the file loads as an image. The size limits play no part. It is
+            ' read through a stream, which also takes a folder and file joined with "\" on Linux.
+            Dim Media As Image = Image.FromStream(IO.File.OpenRead(FileName))
             IsOk = True
 
         Catch ex As Exception

@@ -462,7 +462,7 @@ Partial Public Class ClassMain
                         ' The _ds directory path is built only when both parts returned by
                         ' ScorporaFilePercorso are non-empty. Otherwise it stays "".
                         If ScorporaFilePercorso(filesalvataggio, 1) <> "" And ScorporaFilePercorso(filesalvataggio, 2) <> "" Then
-                            appmodulovalutativo.percorsodirectorydsmodulosalvataggio = ScorporaFilePercorso(filesalvataggio, 2) + "\" + ScorporaFilePercorso(filesalvataggio, 1) + "_ds"
+                            appmodulovalutativo.percorsodirectorydsmodulosalvataggio = Path.Combine(ScorporaFilePercorso(filesalvataggio, 2), ScorporaFilePercorso(filesalvataggio, 1) + "_ds")
                         End If
                     End While
                 Catch ex As Exception

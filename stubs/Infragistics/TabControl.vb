@@ -1,6 +1,6 @@
 ' Stands in for the tab control of the Infragistics Windows Forms suite (Infragistics.Win.UltraWinTabControl,
 ' and the layout enum of Infragistics.Win.UltraWinTabs), written from the calls that 004_MilaNo makes.
-' A row of buttons picks the page shown below it.
+' Rows of buttons, wrapping as the width needs, pick the page shown below them.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 
@@ -131,7 +131,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         Implements ISupportInitialize
 
         Private Const StripHeight As Integer = 26
-        Private ReadOnly strip As New FlowLayoutPanel With {.WrapContents = False}
+        Private ReadOnly strip As New FlowLayoutPanel With {.WrapContents = True}
         Private sel As UltraTab
         Private themes As DefaultableBoolean
 
@@ -200,9 +200,11 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Sub
 
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
-            strip.SetBounds(0, 0, Width, StripHeight)
+            ' The headers wrap into as many rows as the width needs, so every tab can be clicked.
+            Dim h As Integer = Math.Max(StripHeight, strip.GetPreferredSize(New Size(Width, 0)).Height)
+            strip.SetBounds(0, 0, Width, h)
             If sel IsNot Nothing AndAlso sel.TabPage IsNot Nothing Then
-                sel.TabPage.SetBounds(0, StripHeight, Width, Math.Max(0, Height - StripHeight))
+                sel.TabPage.SetBounds(0, h, Width, Math.Max(0, Height - h))
             End If
             MyBase.OnLayout(levent)
         End Sub

@@ -274,22 +274,27 @@ Public Class DocumentoTests
         Assert.Equal("COM,RV111_2,SEV,1,CAV,1.1,REV,1.1.1", Esegui(Function() f.ObjTree.SelectedNode.Tag))
     End Sub
 
-    ''' <summary>Linked files: missing, found in the _ds folder, not an image; "Vai a" goes to the comma.</summary>
+    ''' <summary>Linked files: a real JPEG as cover and header, one missing, one found in the _ds folder that is no image; "Vai a" goes to the comma.</summary>
     <Fact>
     Sub CollegamentiFiles()
         Dim f As frmMain = Finestra
         Dim doc As String = NuovoDocumento()
         Dim ds As String = Path.Combine(Path.GetDirectoryName(doc), "prova_ds")
         Directory.CreateDirectory(ds)
-        File.WriteAllText(Path.Combine(ds, "foto.png"), "non un'immagine")
-        Sql(doc, "INSERT INTO ArImmagini(comCodice, ariOrdine, ariFile, ariPercorso, ariDidascalia) VALUES ('RV111_2', 1, 'manca.png', '/nessuna', ''), ('RV112_1', 1, 'foto.png', '/nessuna', '')")
+        File.WriteAllText(Path.Combine(ds, "foto.jpg"), "non un'immagine")
+        Using b As New Bitmap(8, 8)
+            b.Save(Path.Combine(ds, "copertina.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        Sql(doc, "INSERT INTO Copertine(copCodice, copFile, copPercorso) VALUES ('copertina', 'copertina.jpg', '')")
+        Sql(doc, "INSERT INTO Intestazioni(intCodice, intFile, intPercorso) VALUES ('intestazione', 'copertina.jpg', '')")
+        Sql(doc, "INSERT INTO ArImmagini(comCodice, ariOrdine, ariFile, ariPercorso, ariDidascalia) VALUES ('RV111_2', 1, 'manca.png', '/nessuna', ''), ('RV112_1', 1, 'foto.jpg', '/nessuna', '')")
         Dim r As IAsyncResult = Clic("btnCollegamentiFiles")
         Dim d As FrmCollegamentiFiles = Attendi(Of FrmCollegamentiFiles)()
         Esegui(Sub()
-                   Assert.Equal("Non trovato", d.lsvFiles.Items(0).Text)
-                   Assert.Equal(Color.LightPink, d.lsvFiles.Items(0).BackColor)
-                   Assert.Equal("Ok", d.lsvFiles.Items(1).Text)
-                   Assert.EndsWith("prova_ds", d.lsvFiles.Items(1).SubItems(4).Text)
+                   Assert.Equal("Non trovato", d.lsvFiles.Items(2).Text)
+                   Assert.Equal(Color.LightPink, d.lsvFiles.Items(2).BackColor)
+                   Assert.Equal("Ok", d.lsvFiles.Items(3).Text)
+                   Assert.EndsWith("prova_ds", d.lsvFiles.Items(3).SubItems(4).Text)
                End Sub)
         Dim c As IAsyncResult = Avvia(Sub() d.btnCompatibilitaFiles.PerformClick())
         Rispondi(DialogResult.Yes)
@@ -297,7 +302,7 @@ Public Class DocumentoTests
         Fine(c)
         Esegui(Sub()
                    Assert.True(d.Visible)
-                   Assert.Equal("Non supportato", d.lsvFiles.Items(1).Text)
+                   Assert.Equal({"Ok", "Ok", "Non trovato", "Non supportato"}, d.lsvFiles.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text))
                End Sub)
         ' Vai a keeps the dialog open after the demo message, and with no row chosen.
         Dim v As IAsyncResult = Avvia(Sub() d.btnVaiA.PerformClick())
@@ -308,7 +313,7 @@ Public Class DocumentoTests
             Esegui(Sub() d.btnVaiA.PerformClick())
             Assert.True(Esegui(Function() d.Visible))
             Esegui(Sub()
-                       d.lsvFiles.Items(0).Selected = True
+                       d.lsvFiles.Items(2).Selected = True
                        d.btnVaiA.PerformClick()
                        AppRegistrazione.regModalita = "Demo"
                    End Sub)

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Runtime.InteropServices
 Imports System.Xml.Linq
 
 ''' <summary>The print wizard (FrmStampa): each of the five reports written from a document with data in each part.</summary>
@@ -19,6 +18,7 @@ Public Class StampaTests
         Next
         ' The pictures of cover, comma and header are linked.
         Assert.Equal(3, Xml("AR").Descendants(XNamespace.Get("urn:schemas-microsoft-com:vml") + "imagedata").Count())
+        Intestazione("AR")
     End Sub
 
     <Fact>
@@ -38,6 +38,7 @@ Public Class StampaTests
         Assert.Contains("""Arial""", x)
         Assert.DoesNotContain("Times New Roman", x)
         Assert.Empty(Xml("FT").Descendants(XNamespace.Get("urn:schemas-microsoft-com:vml") + "imagedata"))
+        Intestazione("FT")
     End Sub
 
     <Fact>
@@ -51,21 +52,28 @@ Public Class StampaTests
         Next
         Assert.DoesNotContain("2006/42/CE", t)
         Assert.Contains("w:fill=""FF9900""", File.ReadAllText(Path.Combine(CartellaStampa, "AC.xml")))
+        Intestazione("AC")
     End Sub
 
     <Fact>
-    Sub StampaAnalisiDiCriticitaCompleta()
-        Documento(False)
+    Sub StampaAnalisiDiCriticitaCompletaConLeImmaginiNellaCartellaDs()
+        Documento(True)
+        ' The picture is no longer where its rows point, but in the document's _ds folder.
+        Directory.CreateDirectory(Path.Combine(CartellaStampa, "prova_ds"))
+        File.Move(Path.Combine(CartellaStampa, "foto.png"), Path.Combine(CartellaStampa, "prova_ds", "foto.png"))
         Stampa("btnStampa", "VR")
         Dim t As String = Testo("VR")
         For Each v As String In {"Completa", "R1", "Costruttore: Officine <Rossi>", "2006/42/CE", "EN ISO 12100", "Istruzioni", "Schiacciamento delle mani", "Rischio residuo basso"}
             Assert.Contains(v, t)
         Next
+        ' The pictures of cover and header are linked.
+        Assert.Equal(2, Xml("VR").Descendants(XNamespace.Get("urn:schemas-microsoft-com:vml") + "imagedata").Count())
+        Intestazione("VR")
     End Sub
 
     <Fact>
     Sub StampaToDoList()
-        Documento(False)
+        Documento(True)
         AppPreferenze.showFileStampa = 1
         Try
             ' The preference ticks "apri file" when the wizard opens.
@@ -77,6 +85,7 @@ Public Class StampaTests
         For Each v As String In {"ToDo List", "Aggiornare il manuale", "Bianchi", "Verdi", "02/02/2026", "Aperto", "Alta", "Entro marzo"}
             Assert.Contains(v, t)
         Next
+        Intestazione("TD")
     End Sub
 
     <Fact>
@@ -104,10 +113,6 @@ Public Class StampaTests
     ' A document with data in every part, and the print wizard run through to its end.
     Private Shared CartellaStampa As String
 
-    <DllImport("libc")>
-    Private Shared Function symlink(destinazione As String, nome As String) As Integer
-    End Function
-
     ''' <summary>Writes one row through the document's adapter, as the edit dialogs do.</summary>
     Private Shared Sub Riga(da As Object, ParamArray campi() As Object)
         Dim t As DataTable = dlSalvataggio.dsSalvataggio.Tables(da.TableMappings(0).DataSetTable)
@@ -129,12 +134,10 @@ Public Class StampaTests
         Using b As New Bitmap(40, 30)
             b.Save(foto, Imaging.ImageFormat.Png)
         End Using
-        ' The program joins folder and file with "\"; the picture is found there also by the image library.
-        symlink(foto, CartellaStampa & "\foto.png")
         Dim img As String = If(immagini, "foto.png", "")
         Esegui(Sub()
                    Riga(dlSalvataggio.daCopertine, "copCodice", "copertina", "copTitolo", "Pressa P10", "copAzienda", "Officine Rossi & C.", "copFile", img, "copPercorso", CartellaStampa)
-                   Riga(dlSalvataggio.daIntestazioni, "intCodice", "intestazione", "intAzienda", If(immagini, "", "Officine Rossi"), "intData", "01/02/2026", "intDocumentoNumero", "DOC-7", "intRevisioneNumero", "R3", "intFile", img, "intPercorso", CartellaStampa)
+                   Riga(dlSalvataggio.daIntestazioni, "intCodice", "intestazione", "intAzienda", "Officine Rossi", "intData", "01/02/2026", "intDocumentoNumero", "DOC-7", "intRevisioneNumero", "R3", "intFile", img, "intPercorso", CartellaStampa)
                    Riga(dlSalvataggio.daRevisioni, "revNumero", "R1", "revData", "05/01/2026", "revNote", "Prima stesura" & Environment.NewLine & "seconda riga", "revPreparato", "Bianchi", "revVerificato", "Verdi", "revApprovato", "Neri", "revOrdine", 1)
                    Riga(dlSalvataggio.daDirettive, "dirRiferimento", "2006/42/CE", "dirTitolo", "Direttiva macchine", "dirTipo", "U", "dirOrdine", 1)
                    Riga(dlSalvataggio.daDisposizioni, "disRiferimento", "D.Lgs. 81/08", "disTitolo", "Testo unico sicurezza", "disTipo", "L", "disOrdine", 1)
@@ -194,6 +197,12 @@ Public Class StampaTests
     Private Shared Function Xml(tipo As String) As XDocument
         Return XDocument.Load(Path.Combine(CartellaStampa, tipo & ".xml"))
     End Function
+
+    ''' <summary>The report's header holds the company in a text run.</summary>
+    Private Shared Sub Intestazione(tipo As String)
+        Dim w As XNamespace = "http://schemas.microsoft.com/office/word/2003/wordml"
+        Assert.Contains("Officine Rossi", Xml(tipo).Descendants(w + "hdr").Descendants(w + "t").Select(Function(t) t.Value))
+    End Sub
 
     ''' <summary>The report's text runs, one a line.</summary>
     Private Shared Function Testo(tipo As String) As String
