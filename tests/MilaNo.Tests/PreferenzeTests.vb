@@ -411,7 +411,8 @@ Friend Module AvviiRegistrati
     ''' <summary>Waits for the marker of the script there and gives its line ("arguments|folder").</summary>
     Friend Function Eseguito(percorso As String) As String
         For i As Integer = 1 To 200
-            If File.Exists(percorso & ".fatto") AndAlso File.ReadAllText(percorso & ".fatto").EndsWith(vbLf) Then Return File.ReadAllText(percorso & ".fatto").TrimEnd()
+            Dim riga As String = If(File.Exists(percorso & ".fatto"), File.ReadAllText(percorso & ".fatto"), "")
+            If riga.EndsWith(vbLf) Then Return riga.TrimEnd()
             Thread.Sleep(50)
         Next
         Throw New TimeoutException("Non eseguito: " & percorso)
