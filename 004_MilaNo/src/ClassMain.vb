@@ -333,7 +333,7 @@ Partial Public Class ClassMain
             If System.IO.File.Exists(AppDefault.pathApp & "\" & AppPersonalizzazioni.perImg) = True Then
 
                 ' Image.FromFile keeps the image file open for as long as the image is alive.
-                SplashForm.BackgroundImage = System.Drawing.Image.FromFile(AppDefault.pathApp & "\" & AppPersonalizzazioni.perImg)
+                SplashForm.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Path.Combine(AppDefault.pathApp, AppPersonalizzazioni.perImg))
 
                 dtsplash = Now
                 ' perTim must convert with CInt, because nothing here catches the exception a

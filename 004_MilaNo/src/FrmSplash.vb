@@ -12,7 +12,7 @@ Public Class FrmSplash
         ' If bgs.bgs exists beside the executable it replaces the designer background image;
         ' otherwise the form is filled white.
         If System.IO.File.Exists(Application.StartupPath & "\bgs.bgs") Then
-            Me.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\bgs.bgs")
+            Me.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Path.Combine(Application.StartupPath, "bgs.bgs"))
         Else
             Me.BackColor = System.Drawing.Color.White
         End If

@@ -23,4 +23,22 @@ Public Class AvvioTests
                    Assert.False(f.UltraToolbarsManagerMain.Tools("btndoc02").SharedProps.Visible)
                End Sub)
     End Sub
+
+    <Fact>
+    Sub SplashConLImmagineBgsAccantoAlProgramma()
+        Dim percorso As String = System.IO.Path.Combine(Application.StartupPath, "bgs.bgs")
+        Using b As New Bitmap(40, 30)
+            b.Save(percorso, Imaging.ImageFormat.Png)
+        End Using
+        Try
+            Esegui(Sub()
+                       Using s As New FrmSplash
+                           s.Show()
+                           Assert.Equal(New Size(40, 30), s.BackgroundImage.Size)
+                       End Using
+                   End Sub)
+        Finally
+            System.IO.File.Delete(percorso)
+        End Try
+    End Sub
 End Class
