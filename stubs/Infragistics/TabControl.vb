@@ -1,6 +1,6 @@
 ' Stands in for the tab control of the Infragistics Windows Forms suite (Infragistics.Win.UltraWinTabControl,
 ' and the layout enum of Infragistics.Win.UltraWinTabs), written from the calls that 004_MilaNo makes.
-' Rows of buttons, wrapping as the width needs, pick the page shown below them.
+' A row of buttons picks the page shown below it; where they don't fit, two arrows at its right end scroll it.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 
@@ -131,7 +131,12 @@ Namespace Infragistics.Win.UltraWinTabControl
         Implements ISupportInitialize
 
         Private Const StripHeight As Integer = 26
-        Private ReadOnly strip As New FlowLayoutPanel With {.WrapContents = True}
+        Private Const ArrowWidth As Integer = 18
+        Private ReadOnly strip As New Panel
+        Private ReadOnly row As New FlowLayoutPanel With {.WrapContents = False}
+        Private ReadOnly indietro As New TabButton With {.Text = "<", .AutoSize = False}
+        Private ReadOnly avanti As New TabButton With {.Text = ">", .AutoSize = False}
+        Private primo As Integer
         Private sel As UltraTab
         Private themes As DefaultableBoolean
 
@@ -139,7 +144,10 @@ Namespace Infragistics.Win.UltraWinTabControl
 
         Public Sub New()
             Tabs = New UltraTabsCollection(Me)
-            Controls.Add(strip)
+            strip.Controls.Add(row)
+            Controls.AddRange({strip, indietro, avanti})
+            AddHandler indietro.Click, Sub(s, e) Scorri(primo > 0, -1)
+            AddHandler avanti.Click, Sub(s, e) Scorri(row.Right > strip.Width, 1)
             TabStop = True
         End Sub
 
@@ -171,7 +179,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Property
 
         Friend Sub TabAdded(t As UltraTab)
-            strip.Controls.Add(t.Button)
+            row.Controls.Add(t.Button)
             If sel Is Nothing AndAlso t.Visible Then sel = t
             ShowTabs()
         End Sub
@@ -199,12 +207,31 @@ Namespace Infragistics.Win.UltraWinTabControl
             PerformLayout()
         End Sub
 
+        ' A form's designer resumes layout without performing it, so the headers and page are placed once shown.
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            PerformLayout()
+        End Sub
+
+        ' Moves the row of headers by one header, back or forward, where it can.
+        Private Sub Scorri(puo As Boolean, passo As Integer)
+            If puo Then primo += passo
+            PerformLayout()
+        End Sub
+
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
-            ' The headers wrap into as many rows as the width needs, so every tab can be clicked.
-            Dim h As Integer = Math.Max(StripHeight, strip.GetPreferredSize(New Size(Width, 0)).Height)
-            strip.SetBounds(0, 0, Width, h)
+            ' The headers keep one row, so each page keeps its height; the row starts at header primo.
+            Dim larghezza As Integer = row.GetPreferredSize(Size.Empty).Width
+            Dim frecce As Integer = If(larghezza > Width, 2 * ArrowWidth, 0)
+            Dim mostrati = Tabs.Where(Function(t) t.Visible).Select(Function(t) t.Button).ToList()
+            primo = If(frecce = 0, 0, Math.Max(0, Math.Min(primo, mostrati.Count - 1)))
+            strip.SetBounds(0, 0, Width - frecce, StripHeight)
+            row.SetBounds(If(primo = 0, 0, mostrati(0).Left - mostrati(primo).Left), 0, larghezza, StripHeight)
+            ' Arrows not needed lie past the right edge: setting Visible here would stop later layouts on Mono.
+            indietro.SetBounds(Width - frecce, 0, ArrowWidth, StripHeight)
+            avanti.SetBounds(Width - frecce + ArrowWidth, 0, ArrowWidth, StripHeight)
             If sel IsNot Nothing AndAlso sel.TabPage IsNot Nothing Then
-                sel.TabPage.SetBounds(0, h, Width, Math.Max(0, Height - h))
+                sel.TabPage.SetBounds(0, StripHeight, Width, Math.Max(0, Height - StripHeight))
             End If
             MyBase.OnLayout(levent)
         End Sub

@@ -314,7 +314,12 @@ Public Class AnalisiRischiTests
         ApriComma("RV111_1", "analisi", "criticita")
         Dim r As IAsyncResult = Premi(f.tbarAnalisiRischiCriticita, "btnNuovoArCriticita")
         Dim d As FrmEditArCriticita = Attendi(Of FrmEditArCriticita)()
-        Esegui(Sub() d.utcEditCriticitaeAr.Tabs(1).Selected = True)
+        ' Each tab's header and page lie inside the dialog, as its designer made them; Pericolo stays open.
+        Esegui(Sub()
+                   For Each i As Integer In {0, 2, 3, 4, 5, 6, 1}
+                       Scheda(d, d.utcEditCriticitaeAr, i)
+                   Next
+               End Sub)
         For Each p As String In {"2", "1"}
             Dim pe As IAsyncResult = Avvia(Sub() d.btnPEPiu.PerformClick())
             Dim x As FrmEditPersoneEsposte = Attendi(Of FrmEditPersoneEsposte)()
@@ -327,13 +332,13 @@ Public Class AnalisiRischiTests
         Next
         Esegui(Sub()
                    d.lsvPersoneEsposte.Items(0).Selected = True
-                   d.btnPEMeno.PerformClick()
+                   Clicca(d, d.btnPEMeno)
                    Assert.Equal({"1TS"}, d.lsvPersoneEsposte.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
                    d.txtPericolo.Text = "Schiacciamento"
                    ' Class 5 + 5 + 5 at severity 1 before the measures, 2 + 5 + 5 after.
                    d.cboGravitaIn.Value = 1 : d.cboFrequenzaIn.Value = 5 : d.cboProbabilitaIn.Value = 5 : d.cboEvitabilitaIn.Value = 5
                    d.cboGravitaOut.Value = 1 : d.cboFrequenzaOut.Value = 2 : d.cboProbabilitaOut.Value = 5 : d.cboEvitabilitaOut.Value = 5
-                   d.utcEditCriticitaeAr.Tabs(2).Selected = True
+                   Scheda(d, d.utcEditCriticitaeAr, 2)
                    Assert.True(d.btnSILPL.Visible)
                End Sub)
         Dim sp As IAsyncResult = Avvia(Sub() d.btnSILPL.PerformClick())

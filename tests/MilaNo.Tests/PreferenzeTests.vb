@@ -18,7 +18,7 @@ Public Class PreferenzeTests
             ' Each tab opens by a click on its header; then one value on each tab, as a user types it.
             Esegui(Sub()
                        For i As Integer = 0 To p.utcPreferenze.Tabs.Count - 1
-                           Scheda(p, i)
+                           Scheda(p, p.utcPreferenze, i)
                        Next
                        p.txtIncremento.Text = "25"
                        p.chkRidimensionaFinestre.Checked = False
@@ -341,25 +341,8 @@ Public Class PreferenzeTests
 
     ''' <summary>Shows that tab of the preferences, as a user does, and presses the button on it.</summary>
     Private Shared Sub Premi(p As FrmPreferenze, indice As Integer, pulsante As Button)
-        Scheda(p, indice)
+        Scheda(p, p.utcPreferenze, indice)
         pulsante.PerformClick()
-    End Sub
-
-    ''' <summary>Clicks the middle of that tab's header on the window: what shows there must be that header, and its tab opens.</summary>
-    Private Shared Sub Scheda(p As FrmPreferenze, indice As Integer)
-        Dim t As Infragistics.Win.UltraWinTabControl.UltraTab = p.utcPreferenze.Tabs(indice)
-        Dim intestazione As Control = DirectCast(t.GetType().GetField("Button", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(t), Control)
-        Dim punto As Point = intestazione.PointToScreen(New Point(intestazione.Width \ 2, intestazione.Height \ 2))
-        Dim c As Control = p
-        Assert.True(p.ClientRectangle.Contains(p.PointToClient(punto)))
-        Do
-            Dim figlio As Control = c.GetChildAtPoint(c.PointToClient(punto), GetChildAtPointSkip.Invisible)
-            If figlio Is Nothing Then Exit Do
-            c = figlio
-        Loop
-        Assert.Same(intestazione, c)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-        Assert.True(t.Selected)
     End Sub
 
     ''' <summary>Answers the font or colour dialog once open: sets the choice as a user picks it, then presses OK.</summary>

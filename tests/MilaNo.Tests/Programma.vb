@@ -164,4 +164,52 @@ Friend Module Programma
         Directory.CreateDirectory(d)
         Return d
     End Function
+
+    ''' <summary>
+    ''' Clicks that tab's header on the window, after the row's arrows where the header is out of sight, and checks
+    ''' that its tab opens and that every control on its page lies inside what the window shows of the page.
+    ''' </summary>
+    Friend Sub Scheda(finestra As Form, schede As Infragistics.Win.UltraWinTabControl.UltraTabControl, indice As Integer)
+        Dim t As Infragistics.Win.UltraWinTabControl.UltraTab = schede.Tabs(indice)
+        Dim campo = Function(o As Object, n As String) DirectCast(o.GetType().GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o), Control)
+        Dim intestazione As Control = campo(t, "Button")
+        Dim striscia As Control = campo(schede, "strip")
+        For i As Integer = 1 To schede.Tabs.Count
+            Dim x As Integer = intestazione.PointToScreen(New Point(intestazione.Width \ 2, 0)).X
+            Dim vista As Rectangle = striscia.RectangleToScreen(striscia.ClientRectangle)
+            If x >= vista.Left AndAlso x < vista.Right Then Exit For
+            Clicca(finestra, campo(schede, If(x < vista.Left, "indietro", "avanti")))
+        Next
+        Clicca(finestra, intestazione)
+        Assert.True(t.Selected)
+        Dim pagina As Rectangle = t.TabPage.RectangleToScreen(t.TabPage.ClientRectangle)
+        Dim c As Control = t.TabPage
+        Do While c.Parent IsNot Nothing
+            c = c.Parent
+            pagina.Intersect(c.RectangleToScreen(c.ClientRectangle))
+        Loop
+        Dim coda As New Queue(Of Control)(t.TabPage.Controls.Cast(Of Control)())
+        Do While coda.Count > 0
+            c = coda.Dequeue()
+            If Not c.Visible Then Continue Do
+            Assert.True(pagina.Contains(c.Parent.RectangleToScreen(c.Bounds)), t.Text & ": " & c.Name)
+            For Each figlio As Control In c.Controls
+                coda.Enqueue(figlio)
+            Next
+        Loop
+    End Sub
+
+    ''' <summary>Clicks the middle of the control on the window: what shows there must be that control.</summary>
+    Friend Sub Clicca(finestra As Form, controllo As Control)
+        Dim punto As Point = controllo.PointToScreen(New Point(controllo.Width \ 2, controllo.Height \ 2))
+        Dim c As Control = finestra
+        Assert.True(finestra.ClientRectangle.Contains(finestra.PointToClient(punto)))
+        Do
+            Dim figlio As Control = c.GetChildAtPoint(c.PointToClient(punto), GetChildAtPointSkip.Invisible)
+            If figlio Is Nothing Then Exit Do
+            c = figlio
+        Loop
+        Assert.Same(controllo, c)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 End Module
