@@ -48,7 +48,8 @@ Partial Public Class ClassMain
             If keyApp IsNot Nothing Then
                 ' Esiste la chiave software
                 ' Creo la chiave dell'Azienda
-                keyApp.CreateSubKey(AppPreImpostazioni.registroNodoAzienda)
+                Using nodoCreato As Microsoft.Win32.RegistryKey = keyApp.CreateSubKey(AppPreImpostazioni.registroNodoAzienda)
+                End Using
                 keyApp.Close()
             End If
 
@@ -56,7 +57,8 @@ Partial Public Class ClassMain
             If keyApp IsNot Nothing Then
                 ' Esiste la chiave software
                 ' Creo la chiave dell'applicazione
-                keyApp.CreateSubKey(AppPreImpostazioni.registroNodoSoftware)
+                Using nodoCreato As Microsoft.Win32.RegistryKey = keyApp.CreateSubKey(AppPreImpostazioni.registroNodoSoftware)
+                End Using
                 keyApp.Close()
             End If
 
@@ -91,14 +93,16 @@ Partial Public Class ClassMain
                     keyApp = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
                     If keyApp IsNot Nothing Then
                         ' Creo la chiave dell'Azienda
-                        keyApp.CreateSubKey(AppPreImpostazioni.registroNodoAzienda)
+                        Using nodoCreato As Microsoft.Win32.RegistryKey = keyApp.CreateSubKey(AppPreImpostazioni.registroNodoAzienda)
+                        End Using
                         keyApp.Close()
                     End If
 
                     keyApp = Registry.CurrentUser.OpenSubKey("SOFTWARE\" & AppPreImpostazioni.registroNodoAzienda, True)
                     If keyApp IsNot Nothing Then
                         ' Creo la chiave dell'applicazione
-                        keyApp.CreateSubKey(AppPreImpostazioni.registroNodoSoftware)
+                        Using nodoCreato As Microsoft.Win32.RegistryKey = keyApp.CreateSubKey(AppPreImpostazioni.registroNodoSoftware)
+                        End Using
                         keyApp.Close()
                     End If
 
@@ -116,13 +120,15 @@ Partial Public Class ClassMain
                 keyApp = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
                 If keyApp IsNot Nothing Then
                     ' Creo la chiave dell'Azienda
-                    keyApp.CreateSubKey(AppPreImpostazioni.registroNodoAzienda)
+                    Using nodoCreato As Microsoft.Win32.RegistryKey = keyApp.CreateSubKey(AppPreImpostazioni.registroNodoAzienda)
+                    End Using
                     keyApp.Close()
                 End If
                 keyApp = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & AppPreImpostazioni.registroNodoAzienda, True)
                 If keyApp IsNot Nothing Then
                     ' Creo la chiave dell'applicazione
-                    keyApp.CreateSubKey(AppPreImpostazioni.registroNodoSoftware)
+                    Using nodoCreato As Microsoft.Win32.RegistryKey = keyApp.CreateSubKey(AppPreImpostazioni.registroNodoSoftware)
+                    End Using
                     keyApp.Close()
                 End If
                 keyApp = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & AppPreImpostazioni.registroNodoAzienda & "\" & AppPreImpostazioni.registroNodoSoftware, True)
@@ -514,10 +520,9 @@ Partial Public Class ClassMain
                 Case Else
 
             End Select
-            ' The result of SetClipboard is not checked, so a recognised tag returns True even
-            ' when the clipboard write failed.
+            ' A recognised tag returns True only when the clipboard write succeeded.
             If myReturn Then
-                SetClipboard(testoSetClip)
+                myReturn = SetClipboard(testoSetClip)
             End If
         Catch ex As Exception
             myReturn = False
