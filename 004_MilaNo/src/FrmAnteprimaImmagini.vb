@@ -20,6 +20,16 @@ Public Class FrmAnteprimaImmagini
 
     End Sub
 
+    Private Sub FrmAnteprimaImmagini_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+
+        ' *** RILASCIA L'IMMAGINE E IL FILE SU DISCO
+        If pbxAnteprima.Image IsNot Nothing Then
+            pbxAnteprima.Image.Dispose()
+            pbxAnteprima.Image = Nothing
+        End If
+
+    End Sub
+
     Private Sub AnteprimaImmagine()
 
         Dim appstrPercorsoReale As String
