@@ -16,7 +16,7 @@ Public Class FrmAnteprimaNorme
         Try
             'setta la dimensione della form in base alle preferenze
             Me.Width = ClassMain.ResizeFormOrizDaPreferenze(Me.Width, Me.MinimumSize.Width, Me.MaximumSize.Width, 200)
-            Me.Height = ClassMain.ResizeFormVertDaPreferenze(Me.Height, Me.MinimumSize.Height, Me.MinimumSize.Height, 200)
+            Me.Height = ClassMain.ResizeFormVertDaPreferenze(Me.Height, Me.MinimumSize.Height, Me.MaximumSize.Height, 200)
 
             'setta la posizione della form in base alle preferenze
             Me.Left = ClassMain.PosizioneFormOriz(Me.Left, Me.Width)
@@ -131,8 +131,8 @@ Public Class FrmAnteprimaNorme
             Dim filtroselect As String
             ' Norme and NormeParagrafi are matched on the same five key fields, each compared
             ' exactly, so an empty field matches only an empty value.
-            filtroselect = "norUnicei = '" & unicei_s & "' and norEn = '" & en_s & "' and norIso = '" & _
-                            iso_s & "' and norNumero = '" & numero_s & "' and norRevisione = '" & revisione_s & "'"
+            filtroselect = "norUnicei = '" & Replace(unicei_s, "'", "''") & "' and norEn = '" & Replace(en_s, "'", "''") & "' and norIso = '" & _
+                            Replace(iso_s, "'", "''") & "' and norNumero = '" & Replace(numero_s, "'", "''") & "' and norRevisione = '" & Replace(revisione_s, "'", "''") & "'"
 
             'crea lista delle norme ed imposta il filtro
             Dim dvnorme As New DataView(ClassMain.dlModulo.dsModulo.Tables("Norme"), filtroselect, _
@@ -169,8 +169,8 @@ Public Class FrmAnteprimaNorme
             End If
 
             'crea il filtro sul dataset
-            filtroselect = "norUnicei = '" & unicei_s & "' and norEn = '" & en_s & "' and norIso = '" & _
-                iso_s & "' and norNumero = '" & numero_s & "' and norRevisione = '" & revisione_s & "'"
+            filtroselect = "norUnicei = '" & Replace(unicei_s, "'", "''") & "' and norEn = '" & Replace(en_s, "'", "''") & "' and norIso = '" & _
+                Replace(iso_s, "'", "''") & "' and norNumero = '" & Replace(numero_s, "'", "''") & "' and norRevisione = '" & Replace(revisione_s, "'", "''") & "'"
 
             'crea lista dei paragrafi ed imposta il filtro
             Dim dvnormeparagrafi As New DataView(ClassMain.dlModulo.dsModulo.Tables("NormeParagrafi"), filtroselect, _

@@ -106,6 +106,8 @@ Public Class QuadroNormativoTests
             f = Premi(a.tbarArchivio, "btnAnteprima")
             Dim v = Attendi(Of FrmAnteprimaNorme)()
             Assert.Contains("12100", Esegui(Function() v.rtbNormeDettaglio.Text))
+            ' As tall as the main window less 200, as the preferences ask.
+            Assert.Equal(Esegui(Function() Finestra.Height - 200), Esegui(Function() v.Height))
             Esegui(Sub() v.btnChiudi.PerformClick())
             Fine(f)
             Esegui(Sub() a.btnAggiungi.PerformClick())
