@@ -227,7 +227,7 @@ Public Class FrmArchivioDisposizioni
             ' act on a row the user can see.
             If grdArchivioDisposizioni.Rows.VisibleRowCount > 0 Then
                 Dim row As UltraWinGrid.UltraGridRow
-                row = grdArchivioDisposizioni.Rows.FirstVisibleCardRow
+                row = grdArchivioDisposizioni.Rows.GetRowAtVisibleIndex(0)
                 grdArchivioDisposizioni.ActiveRow = row
                 row.Selected = True
             End If
@@ -239,7 +239,7 @@ Public Class FrmArchivioDisposizioni
 
     Private Sub AnnullaFiltro()
         Try
-            grdArchivioDisposizioni.Rows.ColumnFilters.ClearAllFilters()
+            grdArchivioDisposizioni.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
             SelezionePrimaRiga()
         Catch ex As Exception
 
@@ -253,7 +253,7 @@ Public Class FrmArchivioDisposizioni
             End If
 
             ' Only one condition is ever active: a Contains match on the built reference.
-            grdArchivioDisposizioni.Rows.ColumnFilters.ClearAllFilters()
+            grdArchivioDisposizioni.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
             Dim filtro As New UltraWinGrid.FilterCondition
             filtro.CompareValue = testo
             filtro.ComparisionOperator = Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Contains

@@ -496,6 +496,11 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
+        ''' <summary>The row at that place among the rows that no filter hides.</summary>
+        Public Function GetRowAtVisibleIndex(index As Integer) As UltraGridRow
+            Return Me.Where(Function(r) Not r.Hidden).ElementAtOrDefault(index)
+        End Function
+
         Public ReadOnly Property FirstVisibleCardRow As UltraGridRow
             Get
                 Return Me.FirstOrDefault(Function(r) Not r.Hidden)
