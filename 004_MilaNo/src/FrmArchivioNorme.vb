@@ -238,7 +238,7 @@ Public Class FrmArchivioNorme
         Try
 
             If grdArchivioNorme.Rows.VisibleRowCount > 0 Then
-                rigaDisplay = grdArchivioNorme.Rows.FirstVisibleCardRow
+                rigaDisplay = grdArchivioNorme.Rows.GetRowAtVisibleIndex(0)
                 grdArchivioNorme.ActiveRow = rigaDisplay
                 rigaDisplay.Selected = True
             End If
