@@ -16,6 +16,10 @@ Public Class FrmConvertiDocumento
     ''' Forward carry no dialog result, so they never close the wizard.
     ''' </summary>
     Private flagannullachiusuraform As Boolean = False
+    ''' <summary>
+    ''' Set when the template has been copied over the destination during the current run.
+    ''' </summary>
+    Private destinazioneCreata As Boolean = False
 
 #Region " GESTIONE EVENTI FORM "
 
@@ -325,6 +329,7 @@ Public Class FrmConvertiDocumento
 
             'Procedura di conversione del documento
             Dim esitoConversione As String = ""
+            destinazioneCreata = False
             esitoConversione = ConversioneDocumento()
             ' A non-empty result is a failure message. An empty one means either success or
             ' cancellation, and the cancel flag tested next separates the two.
@@ -341,7 +346,7 @@ Public Class FrmConvertiDocumento
                 ScriviLog("Conversione Documento Interrotta. La conversione è stata annullata dall'utente")
 
                 'Rimuove il file di destinazione della Conversione che potrebbe essere parzialmente lavorato o creato
-                If System.IO.File.Exists(statoConversione.conFileDestinazione) Then
+                If destinazioneCreata AndAlso System.IO.File.Exists(statoConversione.conFileDestinazione) Then
                     ' The file is removed after a cancellation because the copy may have stopped
                     ' partway through. On the failure paths above, the destination is left as it
                     ' is.
@@ -440,6 +445,7 @@ Public Class FrmConvertiDocumento
 
             'Verifica file modulo documento valutativo vuoto
             System.IO.File.Copy(ClassMain.ModuloValido.percorsomodulosalvataggiovuoto, statoConversione.conFileDestinazione, True)
+            destinazioneCreata = True
             ' The empty template is copied over the destination with overwrite enabled, so any
             ' file already at that path is replaced. The save dialog has already asked the user to
             ' confirm. From here on, every later step writes into this copy, so a failure or
@@ -1419,7 +1425,7 @@ Public Class FrmConvertiDocumento
                 ' The two paths are compared only when both are set and no earlier error was
                 ' found. Using the source as the destination would overwrite it with the empty
                 ' template before its tables are read.
-                If statoConversione.conFileOrigine = statoConversione.conFileDestinazione Then
+                If String.Equals(statoConversione.conFileOrigine, statoConversione.conFileDestinazione, StringComparison.OrdinalIgnoreCase) Then
                     ControlloElementiConversione = ControlloElementiConversione & System.Environment.NewLine & "Si è verificato un errore durante il processo, il file selezionato per la conversione corrisponde al file da corvertire"
                 End If
             End If

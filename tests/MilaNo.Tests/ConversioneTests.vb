@@ -95,6 +95,11 @@ Public Class ConversioneTests
             Assert.Contains("Si è verificato un errore durante il processo, il file selezionato " & caso.Value, log)
             Assert.False(File.Exists(nuovo))
         Next
+        ' The document itself, named in capitals, is no destination: it is left as it was.
+        Dim stesso As String = DocumentoVersione(d, 1, "")
+        Assert.Contains("il file selezionato per la conversione corrisponde al file da corvertire",
+                        ProceduraGuidata(Of FrmConvertiDocumento)("mnuConvertiDocumento", 3, "txtFileOrigine", stesso, "txtFileDestinazione", Path.Combine(d, Path.GetFileName(stesso).ToUpper())))
+        Assert.Equal(1L, Interroga(stesso, "SELECT dmVersione FROM DatiModulo"))
     End Sub
 
     <Fact>
