@@ -174,8 +174,8 @@ Partial Public Class FrmDocumentiAllegati
                     ClassMain.DatiFileSalvataggioVF.percorsodirectorydsmodulosalvataggio)
 
 
-                ' An empty composed path skips the launch, and any exception is swallowed
-                ' without a message.
+                ' An empty composed path skips the launch, and any exception text is shown
+                ' in a message.
                 If strFileReale <> "" Then ClassMain.LanciaFile(strFileReale, "", "")
 
             Else
@@ -183,7 +183,7 @@ Partial Public Class FrmDocumentiAllegati
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub
@@ -212,7 +212,7 @@ Partial Public Class FrmDocumentiAllegati
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub
