@@ -21,7 +21,7 @@ Partial Public Class FrmEditArCriticita
 
         'resize del form secondo preferenze
         Me.Width = ClassMain.ResizeFormOrizDaPreferenze(Me.Width, Me.MinimumSize.Width, Me.MaximumSize.Width, 300)
-        Me.Height = ClassMain.ResizeFormVertDaPreferenze(Me.Height, Me.MinimumSize.Height, Me.MinimumSize.Height, 0)
+        Me.Height = ClassMain.ResizeFormVertDaPreferenze(Me.Height, Me.MinimumSize.Height, Me.MaximumSize.Height, 0)
         Me.Left = ClassMain.PosizioneFormOriz(Me.Left, Me.Width)
         Me.Top = ClassMain.PosizioneFormVert(Me.Top, Me.Height)
 
@@ -82,6 +82,7 @@ Partial Public Class FrmEditArCriticita
             ClassMain.AppStato.silpllabelIN = labelIN
             Dim f As New FrmEditSilPl
             f.ShowDialog()
+            f.Dispose()
         Catch ex As Exception
 
         End Try
