@@ -725,6 +725,7 @@ Partial Public Class FrmEditArCriticita
             ClassMain.AppStato.personaEsposta = ""
             Dim FrmEditPersoneEsposte As New FrmEditPersoneEsposte
             FrmEditPersoneEsposte.ShowDialog()
+            FrmEditPersoneEsposte.Dispose()
 
             ' An empty result adds nothing and leaves the list unchanged.
             If ClassMain.AppStato.personaEsposta <> "" Then
