@@ -106,8 +106,10 @@ Public Class FrmEditArCriticitaTipologia
 
     Private Sub SalvaDati()
 
+        Dim rigaSalvata As XSalvataggio.ArCriticitaTipologiaRow = Nothing
         Try
             Dim rigaact As XSalvataggio.ArCriticitaTipologiaRow = ClassMain.dlSalvataggio.dsSalvataggio.ArCriticitaTipologia.FindBycomCodice(ClassMain.ElementoSelezionato.eleComma)
+            rigaSalvata = rigaact
             If Not rigaact Is Nothing Then
                 If CInt(Me.cboTipologia.Value) <> rigaact.actTipo Then
                     rigaact.actTipo = CInt(Me.cboTipologia.Value)
@@ -119,6 +121,7 @@ Public Class FrmEditArCriticitaTipologia
                 rigaarcriticitatipologia.comCodice = ClassMain.ElementoSelezionato.eleComma
                 rigaarcriticitatipologia.actTipo = CInt(Me.cboTipologia.Value)
                 ClassMain.dlSalvataggio.dsSalvataggio.ArCriticitaTipologia.AddArCriticitaTipologiaRow(rigaarcriticitatipologia)
+                rigaSalvata = rigaarcriticitatipologia
             End If
 
             ' Writes the added or changed row to the database; AcceptChanges then marks it
@@ -132,6 +135,7 @@ Public Class FrmEditArCriticitaTipologia
         Catch ex As Exception
             ' If saving fails, AcceptChanges is skipped and the form stays open, so the user can
             ' retry or cancel.
+            If Not rigaSalvata Is Nothing Then rigaSalvata.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End Try
