@@ -15,6 +15,10 @@ Partial Public Class FrmEditArImmagini
 	Private flagprimofocus As Boolean = True
 #End Region
 
+	Private Sub FrmEditArImmagini_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		ResetAnteprimaImmagine()
+	End Sub
+
 	Private Sub FrmEditArImmagini_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		Dim fontdidascalia As System.Drawing.Font
@@ -102,6 +106,7 @@ Partial Public Class FrmEditArImmagini
 			' An empty path means no file was found, so nothing is loaded; any load error is
 			' ignored.
 			If percorsoImmagine <> "" Then
+				ResetAnteprimaImmagine()
 				Me.pbxAnteprima.Image = System.Drawing.Image.FromFile(percorsoImmagine)
 			End If
 		Catch ex As Exception
@@ -112,7 +117,9 @@ Partial Public Class FrmEditArImmagini
 	Private Sub ResetAnteprimaImmagine()
 		Try
 			If Not (Me.pbxAnteprima.Image Is Nothing) Then
+				Dim immaginePrecedente As System.Drawing.Image = Me.pbxAnteprima.Image
 				Me.pbxAnteprima.Image = Nothing
+				immaginePrecedente.Dispose()
 			End If
 		Catch ex As Exception
 
@@ -140,7 +147,7 @@ Partial Public Class FrmEditArImmagini
 	Private Function ApriFileImmagine() As String
 		Dim ffileimm As String = ""
 		Try
-			Dim dialog As New OpenFileDialog
+			Using dialog As New OpenFileDialog
 			dialog.Title = "Seleziona immagine..."
 			dialog.Filter = "Files jpg (*.jpg)|*.jpg|Tutti i files (*.*)|*.*"
 			dialog.FilterIndex = 0
@@ -150,6 +157,7 @@ Partial Public Class FrmEditArImmagini
 			If dialog.ShowDialog = DialogResult.OK Then
 				ffileimm = dialog.FileName
 			End If
+			End Using
 		Catch ex As Exception
 			ffileimm = ""
 		End Try
@@ -235,7 +243,14 @@ Partial Public Class FrmEditArImmagini
 				arimmaginiRow.ariDidascalia = txtDidascalia.Text
 				arimmaginiRow.comCodice = ClassMain.ElementoSelezionato.eleComma
 				ClassMain.dlSalvataggio.dsSalvataggio.ArImmagini.AddArImmaginiRow(arimmaginiRow)
-				ClassMain.dlSalvataggio.daArImmagini.Update(ClassMain.dlSalvataggio.dsSalvataggio.ArImmagini)
+				Try
+					ClassMain.dlSalvataggio.daArImmagini.Update(ClassMain.dlSalvataggio.dsSalvataggio.ArImmagini)
+				Catch
+					If arimmaginiRow.RowState = System.Data.DataRowState.Added Then
+						ClassMain.dlSalvataggio.dsSalvataggio.ArImmagini.RemoveArImmaginiRow(arimmaginiRow)
+					End If
+					Throw
+				End Try
 				ClassMain.dlSalvataggio.dsSalvataggio.ArImmagini.AcceptChanges()
 				' Storing the new key here lets the edit branch below run on the row just
 				' inserted; its comparisons then find nothing to change before the second Update.
