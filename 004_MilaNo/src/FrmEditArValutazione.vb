@@ -224,6 +224,7 @@ Partial Public Class FrmEditArValutazione
             Me.Close()
 
         Catch expt As Exception
+            If ClassMain.AppStato.arvId = -1 AndAlso rigaentita IsNot Nothing AndAlso rigaentita.RowState = System.Data.DataRowState.Added Then ClassMain.dlSalvataggio.dsSalvataggio.ArValutazione.Rows.Remove(rigaentita)
             MessageBox.Show(expt.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -259,6 +260,7 @@ Partial Public Class FrmEditArValutazione
             cliBuffer.cliTesto03 = Replace(Me.txtNonApplicabilita.Text, tipoCopiaIncolla, " " & tipoCopiaIncolla)
 
             risp = ClassMain.SetCD(cliBuffer)
+            If Not risp Then MsgBox("Impossibile copiare negli appunti.", MsgBoxStyle.Exclamation)
 
             'Abilita il pulsante Incolla Tutto solo se gli Appunti sono del tipo Selezione
             risp = GestoreCopiaIncollaTutto()
