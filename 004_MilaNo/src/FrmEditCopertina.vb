@@ -84,6 +84,7 @@ Public Class FrmEditCopertina
         Try
             Dim immaginedascaricare As String = ClassMain.ComponiLinkReale(Me.txtFile.Text, Me.txtPercorso.Text, ClassMain.DatiFileSalvataggioVF.percorsodirectorydsmodulosalvataggio)
             If immaginedascaricare <> "" Then
+                ResetAnteprimaImmagine()
                 pbxAnteprima.Image = System.Drawing.Image.FromFile(immaginedascaricare)
             End If
         Catch ex As Exception
@@ -93,7 +94,9 @@ Public Class FrmEditCopertina
     Private Sub ResetAnteprimaImmagine()
         Try
             If Not pbxAnteprima.Image Is Nothing Then
+                Dim immaginecorrente As System.Drawing.Image = pbxAnteprima.Image
                 pbxAnteprima.Image = Nothing
+                immaginecorrente.Dispose()
             End If
         Catch ex As Exception
         End Try
@@ -120,7 +123,7 @@ Public Class FrmEditCopertina
     Private Function ApriFileImmagine() As String
         Dim filepercorso As String = ""
         Try
-            Dim [of] As New OpenFileDialog
+            Using [of] As New OpenFileDialog
             [of].Title = "Seleziona immagine..."
             [of].Filter = "Files jpg (*.jpg)|*.jpg|Tutti i files (*.*)|*.*"
             [of].FilterIndex = 0
@@ -130,6 +133,7 @@ Public Class FrmEditCopertina
             If [of].ShowDialog = Windows.Forms.DialogResult.OK Then
                 filepercorso = [of].FileName
             End If
+            End Using
         Catch ex As Exception
             filepercorso = ""
         End Try
@@ -175,13 +179,14 @@ Public Class FrmEditCopertina
             ' The new row's code is written back to AppStato.copertina, so the block below runs
             ' straight after and finds that same row with identical values.
             If ClassMain.AppStato.copertina = "" Then
-                drMod = ClassMain.dlSalvataggio.dsSalvataggio.Copertine.NewCopertineRow
+                drMod = ClassMain.dlSalvataggio.dsSalvataggio.Copertine.FindBycopCodice("copertina")
+                If drMod Is Nothing Then drMod = ClassMain.dlSalvataggio.dsSalvataggio.Copertine.NewCopertineRow
                 drMod.copTitolo = txtTitolo.Text
                 drMod.copFile = txtFile.Text
                 drMod.copPercorso = txtPercorso.Text
                 drMod.copAzienda = txtSocieta.Text
                 drMod.copCodice = "copertina"
-                ClassMain.dlSalvataggio.dsSalvataggio.Copertine.AddCopertineRow(drMod)
+                If drMod.RowState = System.Data.DataRowState.Detached Then ClassMain.dlSalvataggio.dsSalvataggio.Copertine.AddCopertineRow(drMod)
                 ClassMain.dlSalvataggio.daCopertine.Update(ClassMain.dlSalvataggio.dsSalvataggio.Copertine)
                 ClassMain.dlSalvataggio.dsSalvataggio.Copertine.AcceptChanges()
                 ClassMain.AppStato.copertina = "copertina"
