@@ -259,7 +259,12 @@ Public Class FrmEditDocumentiAllegati
                 drw.dalSupE = ""
                 ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.AddDocumentiAllegatiRow(drw)
                 'modifica il db
-                ClassMain.dlSalvataggio.daDocumentiAllegati.Update(ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati)
+                Try
+                    ClassMain.dlSalvataggio.daDocumentiAllegati.Update(ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati)
+                Catch
+                    ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.Rows.Remove(drw)
+                    Throw
+                End Try
                 'aggiorna i dati contenuti nella collezione
                 ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.AcceptChanges()
 
