@@ -119,6 +119,7 @@ Public Class FrmEditElementiCompilativi
             ' stays open.
             Me.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
