@@ -24,6 +24,12 @@ Public Class FrmEditFtImmagini
 
     End Sub
 
+    Private Sub FrmEditFtImmagini_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+
+        ResetAnteprimaImmagine()
+
+    End Sub
+
     Private Sub txtFile_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFile.TextChanged
 
         MostraLinkImmagineReale()
@@ -116,6 +122,8 @@ Public Class FrmEditFtImmagini
             Dim strfilereale As String
             strfilereale = ClassMain.ComponiLinkReale(txtFile.Text, txtPercorso.Text, ClassMain.DatiFileSalvataggioVF.percorsodirectorydsmodulosalvataggio)
 
+            ResetAnteprimaImmagine()
+
             ' An empty result means the file was not found, so no image is loaded.
             If strfilereale <> "" Then
 
@@ -137,7 +145,9 @@ Public Class FrmEditFtImmagini
 
             If Not pbxAnteprima.Image Is Nothing Then
 
+                Dim img As System.Drawing.Image = pbxAnteprima.Image
                 pbxAnteprima.Image = Nothing
+                img.Dispose()
 
             End If
 
