@@ -158,7 +158,13 @@ Public Class FrmEditFtValutazione
                 ' The owning element is set only on insert. An edit keeps the original one.
                 rw.comCodice = ElementoSelezionato.eleComma
                 dlSalvataggio.dsSalvataggio.FtValutazione.AddFtValutazioneRow(rw)
-                dlSalvataggio.daFtValutazione.Update(dlSalvataggio.dsSalvataggio.FtValutazione)
+                Try
+                    dlSalvataggio.daFtValutazione.Update(dlSalvataggio.dsSalvataggio.FtValutazione)
+                Catch
+                    ' an added row that was not saved is taken out of the table again
+                    rw.RejectChanges()
+                    Throw
+                End Try
                 dlSalvataggio.dsSalvataggio.FtValutazione.AcceptChanges()
                 'aggiorno il dataset di stato della maschera
                 AppStato.ftvId = rw.ftvId
