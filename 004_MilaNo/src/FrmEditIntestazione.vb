@@ -136,7 +136,9 @@ Public Class FrmEditIntestazione
 
             '=== libera l'immagine lockata dalla picturebox
             If Not pbxAnteprima.Image Is Nothing Then
+                Dim imgPrecedente As System.Drawing.Image = pbxAnteprima.Image
                 pbxAnteprima.Image = Nothing
+                imgPrecedente.Dispose()
             End If
 
         Catch ex As Exception
@@ -176,7 +178,7 @@ Public Class FrmEditIntestazione
 
         Try
 
-            Dim dlgFile As New OpenFileDialog
+            Using dlgFile As New OpenFileDialog
             dlgFile.Title = "Seleziona immagine..."
             dlgFile.Filter = "Files jpg (*.jpg)|*.jpg|Tutti i files (*.*)|*.*"
             dlgFile.FilterIndex = 0
@@ -187,6 +189,7 @@ Public Class FrmEditIntestazione
             If dlgFile.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ris = dlgFile.FileName
             End If
+            End Using
 
         Catch ex As Exception
             ris = ""
@@ -263,7 +266,12 @@ Public Class FrmEditIntestazione
                 ClassMain.dlSalvataggio.dsSalvataggio.Intestazioni.AddIntestazioniRow(rwrnew)
 
                 '=== update db
-                ClassMain.dlSalvataggio.daIntestazioni.Update(ClassMain.dlSalvataggio.dsSalvataggio.Intestazioni)
+                Try
+                    ClassMain.dlSalvataggio.daIntestazioni.Update(ClassMain.dlSalvataggio.dsSalvataggio.Intestazioni)
+                Catch
+                    rwrnew.RejectChanges()
+                    Throw
+                End Try
                 ClassMain.dlSalvataggio.dsSalvataggio.Intestazioni.AcceptChanges()
 
                 '=== scrive codice intestazione nello stato
