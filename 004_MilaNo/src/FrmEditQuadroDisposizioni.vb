@@ -130,7 +130,12 @@ Public Class FrmEditQuadroDisposizioni
                 dr.disTipo = ""
                 dlSalvataggio.dsSalvataggio.Disposizioni.AddDisposizioniRow(dr)
                 'Aggiornamento dataset e db
-                dlSalvataggio.daDisposizioni.Update(dlSalvataggio.dsSalvataggio.Disposizioni)
+                Try
+                    dlSalvataggio.daDisposizioni.Update(dlSalvataggio.dsSalvataggio.Disposizioni)
+                Catch
+                    dlSalvataggio.dsSalvataggio.Disposizioni.Rows.Remove(dr)
+                    Throw
+                End Try
                 dlSalvataggio.dsSalvataggio.Disposizioni.AcceptChanges()
                 ' disId now holds the new row's id as it stands after Update, so the block below
                 ' also runs for that row. Its fields already match, so only Update and
