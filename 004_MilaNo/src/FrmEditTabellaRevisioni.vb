@@ -157,10 +157,15 @@ Public Class FrmEditTabellaRevisioni
                 revRow.revPreparato = txtPreparato.Text
                 revRow.revVerificato = txtVerificato.Text
                 revRow.revApprovato = txtApprovato.Text
-                ' The row is added to the table before Update. If Update throws, the row stays in
-                ' the table unaccepted, and the dialog stays open with the error.
+                ' The row is added to the table before Update. If Update throws, the row is
+                ' removed from the table again, and the dialog stays open with the error.
                 ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.AddRevisioniRow(revRow)
-                ClassMain.dlSalvataggio.daRevisioni.Update(ClassMain.dlSalvataggio.dsSalvataggio.Revisioni)
+                Try
+                    ClassMain.dlSalvataggio.daRevisioni.Update(ClassMain.dlSalvataggio.dsSalvataggio.Revisioni)
+                Catch
+                    ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.Rows.Remove(revRow)
+                    Throw
+                End Try
                 ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.AcceptChanges()
 
                 ' Once revId holds the new row's id, the edit block below also runs if that id is
