@@ -1266,8 +1266,8 @@ Public Class FrmImportaVersionePrecedente
                         End If
                     Next
 
-                    ' Only a comma whose page line was found is touched. stato becomes 1 only on
-                    ' the path without "003".
+                    ' Only a comma whose page line was found is touched, and its stato becomes 1
+                    ' on both paths.
                     If ParentTrovato = True Then
                         For intcontatore3 As Integer = 0 To alValutazioneCommi.Count - 1
                             Dim CommiV As StrValComma
@@ -1275,6 +1275,7 @@ Public Class FrmImportaVersionePrecedente
                             If CODVALUTATIV = CommiV.codice Then
                                 If ParentTrovatoTXT = True Then
                                     CommiV.NonApplicabileManuale = True
+                                    CommiV.stato = 1
                                 Else
                                     CommiV.stato = 1
                                     Select Case RisultatoParent

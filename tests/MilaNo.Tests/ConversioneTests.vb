@@ -41,6 +41,11 @@ Public Class ConversioneTests
         Assert.Equal("Manuale conforme|4", Interroga(nuovo, "SELECT ftvEC || '|' || ftrRisultato FROM FtValutazione JOIN FtRiepilogo USING (comCodice)"))
         Assert.Equal("MAN-01", Interroga(nuovo, "SELECT ftaIdentificativo FROM FtAllegati WHERE ftaNumero = '1'"))
         ApriDocumento(nuovo)
+        ' A comma marked not applicable by hand (003) is written as not applicable.
+        File.WriteAllText(arx, String.Join(vbCrLf, "od110-01|costruttore|Officine Rossi", "rs11300-010|val01|003", "nv11030|conforme|Visto").Replace("|", vbTab))
+        nuovo = Path.Combine(d, "non-applicabile.pmn")
+        Assert.Contains("Processo di Importazione terminato.", ProceduraGuidata(Of FrmImportaVersionePrecedente)("mnuImportaVersionePrecedente", 5, "txtFileAnalisi", arx, "txtFileSalvataggio", nuovo))
+        Assert.Equal("RV111_1|0|1", Interroga(nuovo, "SELECT comCodice || '|' || arrStato || '|' || arrRisultato FROM ArRiepilogo"))
     End Sub
 
     <Fact>
