@@ -708,6 +708,10 @@ Partial Public Class FrmPreferenze
                 Me.Close()
             End If
         Catch ex As Exception
+            MessageBox.Show("Errore durante il salvataggio delle preferenze: " & ex.Message, _
+                            AppPreImpostazioni.nomeApplicazioneVisualizzazione, _
+                            MessageBoxButtons.OK, MessageBoxIcon.Error, _
+                            MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
