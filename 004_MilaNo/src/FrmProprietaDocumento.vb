@@ -117,8 +117,9 @@ Public Class FrmProprietaDocumento
 
     Private Sub btnModificaTipologia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificaTipologia.Click
         Try
-            Dim frmedittipologia As New FrmEditTipologiaFile
-            frmedittipologia.ShowDialog()
+            Using frmedittipologia As New FrmEditTipologiaFile
+                frmedittipologia.ShowDialog()
+            End Using
             'mostra le proprietà
             MostraProprieta()
 
