@@ -315,6 +315,8 @@ Public Class FrmQuadroNormativo
     '----------------------------------------------------------------------------
     Private Sub EliminaDirettiva()
 
+        Dim rowDir As System.Data.DataRow = Nothing
+
         Try
 
             If grdQuadroDirettive.Rows.Count < 1 Then
@@ -338,7 +340,8 @@ Public Class FrmQuadroNormativo
             If Result = DialogResult.Yes Then
 
                 'Cancella il record corrente
-                ClassMain.dlSalvataggio.dsSalvataggio.Direttive.FindBydirId(ClassMain.AppStato.dirId).Delete()
+                rowDir = ClassMain.dlSalvataggio.dsSalvataggio.Direttive.FindBydirId(ClassMain.AppStato.dirId)
+                rowDir.Delete()
                 ClassMain.dlSalvataggio.daDirettive.Update(ClassMain.dlSalvataggio.dsSalvataggio.Direttive)
                 ClassMain.dlSalvataggio.dsSalvataggio.Direttive.AcceptChanges()
 
@@ -348,6 +351,7 @@ Public Class FrmQuadroNormativo
             End If
 
         Catch ex As Exception
+            If rowDir IsNot Nothing AndAlso rowDir.RowState = System.Data.DataRowState.Deleted Then rowDir.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
@@ -355,6 +359,8 @@ Public Class FrmQuadroNormativo
 
     '----------------------------------------------------------------------------
     Private Sub EliminaDisposizione()
+
+        Dim rowDis As System.Data.DataRow = Nothing
 
         Try
 
@@ -379,7 +385,8 @@ Public Class FrmQuadroNormativo
             If Result = DialogResult.Yes Then
 
                 'Cancella il record corrente
-                ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni.FindBydisId(ClassMain.AppStato.disId).Delete()
+                rowDis = ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni.FindBydisId(ClassMain.AppStato.disId)
+                rowDis.Delete()
                 ClassMain.dlSalvataggio.daDisposizioni.Update(ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni)
                 ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni.AcceptChanges()
 
@@ -389,6 +396,7 @@ Public Class FrmQuadroNormativo
             End If
 
         Catch ex As Exception
+            If rowDis IsNot Nothing AndAlso rowDis.RowState = System.Data.DataRowState.Deleted Then rowDis.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
