@@ -151,7 +151,7 @@ Public Class FrmSequenzaElementiCompilativi
     ''' <summary>
     ''' Writes the text to the module row's ecNoteUtente in memory, and to the saved table, creating
     ''' the row on first save. Only the saved table goes through the adapter. Any exception ends the
-    ''' save with no message.
+    ''' save and is reported to the user with a message.
     ''' </summary>
     Private Sub SalvaElementoCompilativo()
         Try
@@ -180,7 +180,7 @@ Public Class FrmSequenzaElementiCompilativi
             ClassMain.dlSalvataggio.daElementiCompilativi.Update(ClassMain.dlSalvataggio.dsSalvataggio.ElementiCompilativi)
             ClassMain.dlSalvataggio.dsSalvataggio.ElementiCompilativi.AcceptChanges()
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show("Impossibile salvare l'elemento compilativo: " & ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
 
