@@ -100,7 +100,9 @@ Public Class FrmShowArCommento
             Dato.cliTesto03 = Replace(Me.txtNonApplicabilita.Text, Me.tipoCopiaIncolla, " " + Me.tipoCopiaIncolla)
 
             retb = ClassMain.SetCD(Dato)
+            If Not retb Then MsgBox("Impossibile copiare negli appunti.", MsgBoxStyle.Exclamation)
         Catch ex As Exception
+            MsgBox("Impossibile copiare negli appunti: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
