@@ -451,6 +451,9 @@ Partial Public Class FrmStampa
                         ScriviLog(eleIndice.stampaTipo & " " & eleIndice.stampaNumero)
                         ' titolo sezione valutativa
                         sRet = XBARFT_SezioneValutativa(eleIndice.stampaTipo & " " & eleIndice.stampaNumero, eleIndice.stampaTitolo)
+                        If Not sRet = "" Or statoStampa.staEsecuzioneStampaInCorsoAnnullata Then
+                            Return sRet
+                        End If
 
                         ScriviLog("Sintesi delle Applicabilità")
 

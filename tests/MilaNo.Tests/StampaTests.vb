@@ -92,14 +92,17 @@ Public Class StampaTests
     Sub ModelloMancanteFermaLaStampa()
         Documento(False)
         Dim tab As XModulo.VariabiliDataTable = dlModulo.dsModulo.Variabili
-        Dim valori() As Object = tab.FindByvarVariabile("XBTD_ElementiToDoRighe").ItemArray
-        Esegui(Sub() tab.Rows.Remove(tab.FindByvarVariabile("XBTD_ElementiToDoRighe")))
-        Try
-            Assert.EndsWith("Si è verificato un errore interno durante il processo di stampa", Stampa("mnuStampa", "TD"))
-            Assert.False(File.Exists(Path.Combine(CartellaStampa, "TD.xml")))
-        Finally
-            Esegui(Sub() tab.Rows.Add(valori))
-        End Try
+        ' The to-do list's rows, and the risk analysis's section titles.
+        For Each caso As String() In {({"XBTD_ElementiToDoRighe", "TD"}), ({"XBARFT_SezioneValutativa", "AR"})}
+            Dim valori() As Object = tab.FindByvarVariabile(caso(0)).ItemArray
+            Esegui(Sub() tab.Rows.Remove(tab.FindByvarVariabile(caso(0))))
+            Try
+                Assert.EndsWith("Si è verificato un errore interno durante il processo di stampa", Stampa("mnuStampa", caso(1)))
+                Assert.False(File.Exists(Path.Combine(CartellaStampa, caso(1) & ".xml")))
+            Finally
+                Esegui(Sub() tab.Rows.Add(valori))
+            End Try
+        Next
     End Sub
 
     <Fact>
