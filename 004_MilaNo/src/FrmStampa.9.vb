@@ -75,13 +75,13 @@ Partial Public Class FrmStampa
                 ' "GIALLO" all give the same code. Any other name, including an empty one, falls
                 ' back to "auto". The same mapping is repeated below for the residual class, so a
                 ' new colour has to be added to both Select blocks.
-                Select Case UCase(dr.arcClasseClColoreIn)
+                Select Case If(dr Is Nothing, "", UCase(dr.arcClasseClColoreIn))
                     Case "GIALLO" : clcolorinstr = "FFFF00"
                     Case "ARANCIO" : clcolorinstr = "FF9900"
                     Case Else : clcolorinstr = "auto"
                 End Select
 
-                Select Case UCase(dr.arcClasseClColoreOut)
+                Select Case If(dr Is Nothing, "", UCase(dr.arcClasseClColoreOut))
                     Case "GIALLO" : clcoloroutstr = "FFFF00"
                     Case "ARANCIO" : clcoloroutstr = "FF9900"
                     Case Else : clcoloroutstr = "auto"
