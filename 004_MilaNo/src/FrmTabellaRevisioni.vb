@@ -58,6 +58,7 @@ Public Class FrmTabellaRevisioni
             Dim frmEditTabellaRevisioni As FrmEditTabellaRevisioni
             frmEditTabellaRevisioni = New FrmEditTabellaRevisioni
             frmEditTabellaRevisioni.ShowDialog()
+            frmEditTabellaRevisioni.Dispose()
             SelezionaRigaTabellaRevisioni(ClassMain.AppStato.revId)
             autoSizeRigaTabellaRevisioni()
         Catch ex As Exception
@@ -77,6 +78,7 @@ Public Class FrmTabellaRevisioni
             Dim frmEditTabellaRevisioni As FrmEditTabellaRevisioni
             frmEditTabellaRevisioni = New FrmEditTabellaRevisioni
             frmEditTabellaRevisioni.ShowDialog()
+            frmEditTabellaRevisioni.Dispose()
             autoSizeRigaTabellaRevisioni()
         Catch ex As Exception
         End Try
