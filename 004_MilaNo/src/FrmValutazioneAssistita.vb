@@ -274,6 +274,13 @@ Public Class FrmValutazioneAssistita
 
         Catch eccez As Exception
             evId = 0
+            MessageBox.Show(Me, _
+                   "Impossibile caricare i dati della Valutazione Assistita: " & eccez.Message, _
+                    ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, _
+                    MessageBoxButtons.OK, _
+                    MessageBoxIcon.Error)
+            flagannullachiusuraform = False
+            Me.Close()
             Exit Sub
         End Try
 
@@ -290,8 +297,8 @@ Public Class FrmValutazioneAssistita
         Dim riga As XSalvataggio.ArRiepilogoRow
         Dim nuovostatoriepilogo As Integer
 
-        ' An exception at any step ends the method without a message, and tables not yet reached
-        ' keep their pending changes.
+        ' An exception at any step shows a message and is passed on to the caller, and tables not
+        ' yet reached keep their pending changes.
         Try
             ' Richiama la procedura di salvataggio per i dati presenti in DataSet Salvataggio
             '-----------------------------------------------------------------------------------------------------------
@@ -390,7 +397,12 @@ Public Class FrmValutazioneAssistita
 
         Catch eccez As Exception
             err = 0
-            Exit Sub
+            MessageBox.Show(Me, _
+                   "Errore durante il salvataggio dei dati della Valutazione Assistita: " & eccez.Message, _
+                    ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, _
+                    MessageBoxButtons.OK, _
+                    MessageBoxIcon.Error)
+            Throw
         End Try
 
 
@@ -715,7 +727,11 @@ Public Class FrmValutazioneAssistita
         TrasferimentoDatiSequenza()
         TrasferisciDatiRisposteMultiple()
         '-------------------------------------------------------------------------------------------------------
-        SalvaDatiVAComma()
+        Try
+            SalvaDatiVAComma()
+        Catch eccez As Exception
+            Exit Sub
+        End Try
         '-------------------------------------------------------------------------------------------------------
         flagannullachiusuraform = False
         Me.Close()
