@@ -15,12 +15,13 @@ Partial Public Class frmMain
     Private Sub CaricaCommentiAr()
         Try
             ' Clear before Fill so rows of the previously selected element do not stay mixed with
-            ' the new ones. If Fill fails, the exception is swallowed and the table stays empty.
+            ' the new ones. If Fill fails, the error is shown and the table stays empty.
             dlSalvataggio.dsSalvataggio.ArValutazioneAssistita.Clear()
             dlSalvataggio.daArValutazioneAssistitaComCodice.SelectCommand.Parameters("comCodice").Value = ElementoSelezionato.eleComma
             dlSalvataggio.daArValutazioneAssistitaComCodice.Fill(dlSalvataggio.dsSalvataggio.ArValutazioneAssistita)
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, appPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -72,6 +73,7 @@ Partial Public Class frmMain
             dlSalvataggio.daArImmaginiComCodice.Fill(dlSalvataggio.dsSalvataggio.ArImmagini)
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, appPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -381,6 +383,7 @@ Partial Public Class frmMain
             dlSalvataggio.daArCriticitaComCodice.SelectCommand.Parameters("comCodice").Value = ElementoSelezionato.eleComma
             dlSalvataggio.daArCriticitaComCodice.Fill(dlSalvataggio.dsSalvataggio.ArCriticita)
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, appPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
