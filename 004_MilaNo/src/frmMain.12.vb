@@ -56,6 +56,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -88,7 +89,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -154,8 +155,8 @@ Partial Public Class frmMain
             Dim dvAiuti As DataView
 
             ' The filter is a DataView expression built from the current clause code in quotes. A
-            ' code containing a single quote makes the expression invalid; the Catch then leaves
-            ' the grid on its previous data source.
+            ' code containing a single quote makes the expression invalid; the Catch then clears
+            ' the grid and shows the error.
             strSql = "comCodice = " & "'" & ClassMain.ElementoSelezionato.eleComma & "'"
 
             dvAiuti = New DataView(ClassMain.dlModulo.dsModulo.Tables("AiutiCompilativi"), strSql, "acId", DataViewRowState.CurrentRows)
@@ -163,6 +164,8 @@ Partial Public Class frmMain
             grdAiutiFt.DataSource = dvAiuti
 
         Catch ex As Exception
+            grdAiutiFt.DataSource = Nothing
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -258,8 +261,8 @@ Partial Public Class frmMain
             ' just this form.
             If Not VerificaControlliRegistrazioneDuranteUsoConMessaggio() Then End
 
-            ' These two flags mark a display run in progress. They are swapped back at the end. If
-            ' an exception occurs, only the finished flag is set, so the started flag stays 1.
+            ' These two flags mark a display run in progress. They are swapped back at the end,
+            ' and also when an exception occurs.
             ClassMain.ElementoSelezionato.eleVisualizzazioneGestioneAvviata = 1
             ClassMain.ElementoSelezionato.eleVisualizzazioneGestioneTerminata = 0
 
@@ -402,16 +405,6 @@ Partial Public Class frmMain
 
                     rtbNormeDettaglio.Text = ""
 
-                    ' The nor* fields are the cache key for the standards shown. They are updated
-                    ' before the query, so an exception while loading still counts this
-                    ' requirement as loaded.
-                    ClassMain.ElementoSelezionato.norTipoSezione = ClassMain.ElementoSelezionato.eleTipoSezione
-                    ClassMain.ElementoSelezionato.norSezione = ClassMain.ElementoSelezionato.eleSezione
-                    ClassMain.ElementoSelezionato.norTipoCapitolo = ClassMain.ElementoSelezionato.eleTipoCapitolo
-                    ClassMain.ElementoSelezionato.norCapitolo = ClassMain.ElementoSelezionato.eleCapitolo
-                    ClassMain.ElementoSelezionato.norTipoRequisito = ClassMain.ElementoSelezionato.eleTipoRequisito
-                    ClassMain.ElementoSelezionato.norRequisito = ClassMain.ElementoSelezionato.eleRequisito
-
                     ' Any section type other than "SEC" falls to the evaluative tables below, not
                     ' only "SEV".
                     If ClassMain.ElementoSelezionato.eleTipoSezione = "SEC" Then
@@ -454,6 +447,16 @@ Partial Public Class frmMain
                         ClassMain.dvNorme = dvNorme
                         MostraNorme()
                     End If
+
+                    ' The nor* fields are the cache key for the standards shown. They are updated
+                    ' after the query, so an exception while loading leaves this requirement to be
+                    ' loaded again.
+                    ClassMain.ElementoSelezionato.norTipoSezione = ClassMain.ElementoSelezionato.eleTipoSezione
+                    ClassMain.ElementoSelezionato.norSezione = ClassMain.ElementoSelezionato.eleSezione
+                    ClassMain.ElementoSelezionato.norTipoCapitolo = ClassMain.ElementoSelezionato.eleTipoCapitolo
+                    ClassMain.ElementoSelezionato.norCapitolo = ClassMain.ElementoSelezionato.eleCapitolo
+                    ClassMain.ElementoSelezionato.norTipoRequisito = ClassMain.ElementoSelezionato.eleTipoRequisito
+                    ClassMain.ElementoSelezionato.norRequisito = ClassMain.ElementoSelezionato.eleRequisito
 
                 End If
 
@@ -572,9 +575,10 @@ Partial Public Class frmMain
             ClassMain.ElementoSelezionato.eleVisualizzazioneGestioneAvviata = 0
 
         Catch ex As Exception
-            ' Only the finished flag is set here; eleVisualizzazioneGestioneAvviata keeps the
-            ' value 1 it was given at the start.
+            ' Both flags are swapped back here, as at the normal end of the run.
             ClassMain.ElementoSelezionato.eleVisualizzazioneGestioneTerminata = 1
+            ClassMain.ElementoSelezionato.eleVisualizzazioneGestioneAvviata = 0
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 #End Region
