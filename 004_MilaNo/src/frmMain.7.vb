@@ -47,12 +47,13 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub CaricaDatiCopertine()
         ' Clear runs before Fill so the table ends up holding only the stored rows. If Fill
-        ' throws, the error is dropped and the table stays empty, because Clear has already run.
+        ' throws, a message is shown and the table stays empty, because Clear has already run.
         Try
             'Caricamento Dati da Tabella Copertine
             ClassMain.dlSalvataggio.dsSalvataggio.Copertine.Clear()
             ClassMain.dlSalvataggio.daCopertine.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Copertine)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -88,17 +89,19 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub CaricaDatiQuadroNormativo()
         Try
-            ' One Try covers all three tables. If Norme fails, Direttive and Disposizioni are
-            ' neither cleared nor refilled and keep their earlier rows.
+            ' One Try covers all three tables. All three are cleared first, so a failed Fill
+            ' never leaves earlier rows beside newly loaded ones.
             ClassMain.dlSalvataggio.dsSalvataggio.Norme.Clear()
+            ClassMain.dlSalvataggio.dsSalvataggio.Direttive.Clear()
+            ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni.Clear()
+
             ClassMain.dlSalvataggio.daNorme.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Norme)
 
-            ClassMain.dlSalvataggio.dsSalvataggio.Direttive.Clear()
             ClassMain.dlSalvataggio.daDirettive.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Direttive)
 
-            ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni.Clear()
             ClassMain.dlSalvataggio.daDisposizioni.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Disposizioni)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -111,6 +114,7 @@ Partial Public Class frmMain
             ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.Clear()
             ClassMain.dlSalvataggio.daDocumentiAllegati.Fill(ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
