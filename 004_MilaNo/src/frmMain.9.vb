@@ -182,9 +182,10 @@ Partial Public Class frmMain
 
                     'Aggiungi Norme
                     AppStato.norId = -2
-                    Dim frmQuadroNormativo As New FrmEditQuadroNormativo
-                    ' The dialog is modal, so this method returns only after it closes.
-                    frmQuadroNormativo.ShowDialog()
+                    Using frmQuadroNormativo As New FrmEditQuadroNormativo
+                        ' The dialog is modal, so this method returns only after it closes.
+                        frmQuadroNormativo.ShowDialog()
+                    End Using
                 End If
             End If
         Catch ex As Exception
