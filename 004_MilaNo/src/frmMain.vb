@@ -49,13 +49,24 @@ Partial Public Class frmMain
     ''' Declare binds to dwmapi.dll when the function is first called, not when the form loads, so a
     ''' missing library shows up as an exception at that call rather than at startup.
     ''' </summary>
-    Private Declare Function DwmIsCompositionEnabled Lib "dwmapi" (ByRef pfEnabled As Long) As Long
+    Private Declare Function DwmIsCompositionEnabledNative Lib "dwmapi" Alias "DwmIsCompositionEnabled" (ByRef pfEnabled As Integer) As Integer
+
+    Private Function DwmIsCompositionEnabled(ByRef pfEnabled As Long) As Long
+        Dim enabled As Integer = 0
+        Dim result As Integer = DwmIsCompositionEnabledNative(enabled)
+        pfEnabled = enabled
+        Return result
+    End Function
 
     ''' <summary>
     ''' A composition change made through this call applies to the whole desktop session, not only
     ''' to this window.
     ''' </summary>
-    Private Declare Function DwmEnableComposition Lib "dwmapi" (ByVal uCompositionAction As Long) As Long
+    Private Declare Function DwmEnableCompositionNative Lib "dwmapi" Alias "DwmEnableComposition" (ByVal uCompositionAction As Integer) As Integer
+
+    Private Function DwmEnableComposition(ByVal uCompositionAction As Long) As Long
+        Return DwmEnableCompositionNative(CInt(uCompositionAction))
+    End Function
 
 #End Region
 
