@@ -539,6 +539,7 @@ Partial Public Class frmMain
             ClassMain.dlSalvataggio.daArValutazioneComCodice.SelectCommand.Parameters("comCodice").Value = ClassMain.ElementoSelezionato.eleComma
             ClassMain.dlSalvataggio.daArValutazioneComCodice.Fill(ClassMain.dlSalvataggio.dsSalvataggio.ArValutazione)
         Catch ex As Exception
+            MessageBox.Show(ex.ToString(), ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub
