@@ -236,7 +236,7 @@ Public Class FrmArchivioDirettive
             If Me.grdArchivioDirettive.Rows.VisibleRowCount > 0 Then
                 ' After filtering, the first visible row is made active so that Aggiungi and the
                 ' preview act on a row the user can see.
-                Dim rwZero As UltraGridRow = Me.grdArchivioDirettive.Rows.FirstVisibleCardRow
+                Dim rwZero As UltraGridRow = Me.grdArchivioDirettive.Rows.GetRowAtVisibleIndex(0)
                 Me.grdArchivioDirettive.ActiveRow = rwZero
                 rwZero.Selected = True
             End If
@@ -248,7 +248,7 @@ Public Class FrmArchivioDirettive
 
     Private Sub AnnullaFiltro()
         Try
-            Me.grdArchivioDirettive.Rows.ColumnFilters.ClearAllFilters()
+            Me.grdArchivioDirettive.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
 
             SelezionePrimaRiga()
 
@@ -263,7 +263,7 @@ Public Class FrmArchivioDirettive
             If testo <> "" Then
                 ' Existing conditions are cleared first so that conditions do not pile up. Only
                 ' one "contains" match on the reference applies.
-                Me.grdArchivioDirettive.Rows.ColumnFilters.ClearAllFilters()
+                Me.grdArchivioDirettive.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
 
                 Dim fiCondition1 As FilterCondition
                 fiCondition1 = New FilterCondition

@@ -252,7 +252,7 @@ Public Class FrmArchivioNorme
     Private Sub AnnullaFiltro()
 
         Try
-            grdArchivioNorme.Rows.ColumnFilters.ClearAllFilters()
+            grdArchivioNorme.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
             SelezionePrimaRiga()
 
         Catch ex As Exception
@@ -268,7 +268,7 @@ Public Class FrmArchivioNorme
             ' An empty text leaves the current filter in place.
             If testo <> "" Then
                 ' Old conditions are removed first so they don't pile up with the new one.
-                grdArchivioNorme.Rows.ColumnFilters.ClearAllFilters()
+                grdArchivioNorme.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
                 Dim condizione As Infragistics.Win.UltraWinGrid.FilterCondition
                 Dim filtro As Infragistics.Win.UltraWinGrid.ColumnFilter
                 condizione = New Infragistics.Win.UltraWinGrid.FilterCondition

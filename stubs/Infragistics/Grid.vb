@@ -483,12 +483,6 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class RowsCollection
         Inherits List(Of UltraGridRow)
 
-        Private ReadOnly grid As GridControlBase
-
-        Friend Sub New(g As GridControlBase)
-            grid = g
-        End Sub
-
         ''' <summary>The rows that no filter hides.</summary>
         Public ReadOnly Property VisibleRowCount As Integer
             Get
@@ -500,19 +494,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function GetRowAtVisibleIndex(index As Integer) As UltraGridRow
             Return Me.Where(Function(r) Not r.Hidden).ElementAtOrDefault(index)
         End Function
-
-        Public ReadOnly Property FirstVisibleCardRow As UltraGridRow
-            Get
-                Return Me.FirstOrDefault(Function(r) Not r.Hidden)
-            End Get
-        End Property
-
-        ''' <summary>The same filters as those of band 0.</summary>
-        Public ReadOnly Property ColumnFilters As ColumnFiltersCollection
-            Get
-                Return grid.DisplayLayout.Bands(0).ColumnFilters
-            End Get
-        End Property
     End Class
 
     Public Class SelectedRowsCollection
@@ -572,7 +553,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Event InitializeRow(sender As Object, e As InitializeRowEventArgs)
 
         Protected Sub New()
-            AllRows = New RowsCollection(Me)
+            AllRows = New RowsCollection
             DisplayLayout = New UltraGridLayout(Me)
             SetStyle(ControlStyles.Selectable, False)
         End Sub
