@@ -165,7 +165,7 @@ Partial Public Class frmMain
 
                     ' The filter matches all five key fields, each value placed between single
                     ' quotes.
-                    Dim strFindNorme As String = "norUnicei = '" & norUnicei & "' and norEn = '" & norèn & "' and norIso = '" & norIso & "' and norNumero = '" & norNumero & "' and norRevisione = '" & norRevisione & "'"
+                    Dim strFindNorme As String = "norUnicei = '" & Replace(norUnicei, "'", "''") & "' and norEn = '" & Replace(norèn, "'", "''") & "' and norIso = '" & Replace(norIso, "'", "''") & "' and norNumero = '" & Replace(norNumero, "'", "''") & "' and norRevisione = '" & Replace(norRevisione, "'", "''") & "'"
                     Dim dvNormeSelezione As New DataView(dsModulo.Tables("Norme"), strFindNorme, "norUnicei, norEn, norIso, norNumero, norRevisione", DataViewRowState.CurrentRows)
 
                     'Inserisco i dati degli elementi del comma evidenziato corrispondente alla norma ed alla revisione precedentemente selezionato
@@ -310,7 +310,7 @@ Partial Public Class frmMain
             'revisione
             If norRevisione <> "" Then stringaColl += "Revisione:" & Environment.NewLine & norRevisione & Environment.NewLine & Environment.NewLine
 
-            Dim strFindNorme As String = "norUnicei = '" & norUnicei & "' and norEn = '" & norèn & "' and norIso = '" & norIso & "' and norNumero = '" & norNumero & "' and norRevisione = '" & norRevisione & "'"
+            Dim strFindNorme As String = "norUnicei = '" & Replace(norUnicei, "'", "''") & "' and norEn = '" & Replace(norèn, "'", "''") & "' and norIso = '" & Replace(norIso, "'", "''") & "' and norNumero = '" & Replace(norNumero, "'", "''") & "' and norRevisione = '" & Replace(norRevisione, "'", "''") & "'"
             Dim dvNormeSelezione As New DataView(dsModulo.Tables("Norme"), strFindNorme, "norUnicei, norEn, norIso, norNumero, norRevisione", DataViewRowState.CurrentRows)
 
             'Inserisco i dati degli elementi del comma evidenziato corrispondente alla norma ed alla revisione precedentemente selezionato
@@ -335,10 +335,10 @@ Partial Public Class frmMain
             ' The type "SEC" reads the compilative link table with its ccNumero/rcNumero columns.
             ' Any other type reads the evaluative table with cvNumero/rvNumero.
             If ElementoSelezionato.eleTipoSezione = "SEC" Then
-                Dim strFindNormeCollegate As String = "sezNumero = '" & ElementoSelezionato.eleSezione & "' and ccNumero = '" & ElementoSelezionato.eleCapitolo & "' and rcNumero = '" & ElementoSelezionato.eleRequisito & "' and norUnicei = '" & norUnicei & "' and norEn = '" & norèn & "' and norIso = '" & norIso & "' and norNumero = '" & norNumero & "' and norRevisione = '" & norRevisione & "'"
+                Dim strFindNormeCollegate As String = "sezNumero = '" & ElementoSelezionato.eleSezione & "' and ccNumero = '" & ElementoSelezionato.eleCapitolo & "' and rcNumero = '" & ElementoSelezionato.eleRequisito & "' and norUnicei = '" & Replace(norUnicei, "'", "''") & "' and norEn = '" & Replace(norèn, "'", "''") & "' and norIso = '" & Replace(norIso, "'", "''") & "' and norNumero = '" & Replace(norNumero, "'", "''") & "' and norRevisione = '" & Replace(norRevisione, "'", "''") & "'"
                 dvNormeSelezioneCollegate = New DataView(dsModulo.Tables("NormeParagrafi_RequisitiCompilativi"), strFindNormeCollegate, "norUnicei, norEn, norIso, norNumero, norRevisione, npParagrafo", DataViewRowState.CurrentRows)
             Else
-                Dim strFindNormeCollegate As String = "sezNumero = '" & ElementoSelezionato.eleSezione & "' and cvNumero = '" & ElementoSelezionato.eleCapitolo & "' and rvNumero = '" & ElementoSelezionato.eleRequisito & "' and norUnicei = '" & norUnicei & "' and norEn = '" & norèn & "' and norIso = '" & norIso & "' and norNumero = '" & norNumero & "' and norRevisione = '" & norRevisione & "'"
+                Dim strFindNormeCollegate As String = "sezNumero = '" & ElementoSelezionato.eleSezione & "' and cvNumero = '" & ElementoSelezionato.eleCapitolo & "' and rvNumero = '" & ElementoSelezionato.eleRequisito & "' and norUnicei = '" & Replace(norUnicei, "'", "''") & "' and norEn = '" & Replace(norèn, "'", "''") & "' and norIso = '" & Replace(norIso, "'", "''") & "' and norNumero = '" & Replace(norNumero, "'", "''") & "' and norRevisione = '" & Replace(norRevisione, "'", "''") & "'"
                 dvNormeSelezioneCollegate = New DataView(dsModulo.Tables("NormeParagrafi_RequisitiValutativi"), strFindNormeCollegate, "norUnicei, norEn, norIso, norNumero, norRevisione, npParagrafo", DataViewRowState.CurrentRows)
             End If
             Dim i As Integer
@@ -346,7 +346,7 @@ Partial Public Class frmMain
             For i = 0 To dvNormeSelezioneCollegate.Count - 1
                 ' For each linked paragraph, its rows are looked up in NormeParagrafi by the
                 ' standard's key plus the paragraph number.
-                Dim strFindParagrafi As String = "norUnicei = '" & norUnicei & "' and norEn = '" & norèn & "' and norIso = '" & norIso & "' and norNumero = '" & norNumero & "' and norRevisione = '" & norRevisione & "' and npParagrafo = '" & dvNormeSelezioneCollegate.Item(i)("npParagrafo").ToString & "'"
+                Dim strFindParagrafi As String = "norUnicei = '" & Replace(norUnicei, "'", "''") & "' and norEn = '" & Replace(norèn, "'", "''") & "' and norIso = '" & Replace(norIso, "'", "''") & "' and norNumero = '" & Replace(norNumero, "'", "''") & "' and norRevisione = '" & Replace(norRevisione, "'", "''") & "' and npParagrafo = '" & dvNormeSelezioneCollegate.Item(i)("npParagrafo").ToString & "'"
                 Dim dvParagrafi As New DataView(dsModulo.Tables("NormeParagrafi"), strFindParagrafi, "norUnicei, norEn, norIso, norNumero, norRevisione, npParagrafo", DataViewRowState.CurrentRows)
                 For j = 0 To dvParagrafi.Count - 1
                     npParagrafo = ""
