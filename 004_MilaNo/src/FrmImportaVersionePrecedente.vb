@@ -20,6 +20,9 @@ Public Class FrmImportaVersionePrecedente
     'flag di gestione comportamento chiusura form
     Private flagannullachiusuraform As Boolean = False
 
+    'vero quando il modulo vuoto è stato copiato sulla destinazione nell'importazione in corso
+    Private destinazioneCreata As Boolean = False
+
     'arraylist per il caricamento degli schemi di importazione
     Private alFTARElementiCompilativi As ArrayList
     Private alFTCommiValutazione As ArrayList
@@ -586,6 +589,7 @@ Public Class FrmImportaVersionePrecedente
             Dim errorimport As String = ""
             ' A user cancel also makes ImportazioneDocumento return "", so the cancel flag is
             ' tested separately after the error.
+            destinazioneCreata = False
             errorimport = ImportazioneDocumento()
             If errorimport <> "" Then
                 ScriviLog(errorimport)
@@ -597,7 +601,7 @@ Public Class FrmImportaVersionePrecedente
                 ScriviLog("Importazione Versione Precedente Interrotta. L'importazione è stata annullata dall'utente")
                 ' Only a cancel deletes the destination; an error return leaves the partly written
                 ' file on disk.
-                If File.Exists(statoImportazione.impFileDestinazione) Then File.Delete(statoImportazione.impFileDestinazione)
+                If destinazioneCreata AndAlso File.Exists(statoImportazione.impFileDestinazione) Then File.Delete(statoImportazione.impFileDestinazione)
                 Call StatoUIFermaImportazione()
                 Exit Sub
             End If
@@ -667,6 +671,7 @@ Public Class FrmImportaVersionePrecedente
             ' The destination starts as a copy of the module's empty save database. Overwrite is
             ' True, so an existing file at that path is replaced.
             File.Copy(perccorsomodulosalvataggio, statoImportazione.impFileDestinazione, True)
+            destinazioneCreata = True
 
             If Not File.Exists(statoImportazione.impFileDestinazione) Then
                 errore = "Si è verificato un errore durante il processo, non è stato possibile creare il file di destinazione per l'importazione"
