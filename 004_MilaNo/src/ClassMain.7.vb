@@ -531,7 +531,7 @@ Partial Public Class ClassMain
             dlSalvataggio.dsSalvataggio.Variabili.Clear()
             dlSalvataggio.daVariabili.Fill(dlSalvataggio.dsSalvataggio.Variabili)
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

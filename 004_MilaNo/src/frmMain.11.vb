@@ -159,6 +159,7 @@ Partial Public Class frmMain
             dlSalvataggio.daFtValutazioneComCodice.SelectCommand.Parameters("comCodice").Value = ElementoSelezionato.eleComma
             dlSalvataggio.daFtValutazioneComCodice.Fill(dlSalvataggio.dsSalvataggio.FtValutazione)
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub MostraValutazioneFt()
@@ -292,6 +293,7 @@ Partial Public Class frmMain
             dlSalvataggio.daFtAllegatiComCodice.SelectCommand.Parameters("comCodice").Value = ElementoSelezionato.eleComma
             dlSalvataggio.daFtAllegatiComCodice.Fill(dlSalvataggio.dsSalvataggio.FtAllegati)
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub MostraAllegatiFt()
@@ -423,6 +425,7 @@ Partial Public Class frmMain
             dlSalvataggio.daFtImmaginiComCodice.SelectCommand.Parameters("comCodice").Value = ElementoSelezionato.eleComma
             dlSalvataggio.daFtImmaginiComCodice.Fill(dlSalvataggio.dsSalvataggio.FtImmagini)
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub MostraImmaginiFt()

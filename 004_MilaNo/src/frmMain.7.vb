@@ -68,6 +68,7 @@ Partial Public Class frmMain
             ClassMain.dlSalvataggio.dsSalvataggio.Intestazioni.Clear()
             ClassMain.dlSalvataggio.daIntestazioni.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Intestazioni)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -81,6 +82,7 @@ Partial Public Class frmMain
             ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.Clear()
             ClassMain.dlSalvataggio.daRevisioni.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Revisioni)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -123,6 +125,7 @@ Partial Public Class frmMain
             ClassMain.dlSalvataggio.dsSalvataggio.ToDo.Clear()
             ClassMain.dlSalvataggio.daToDo.Fill(ClassMain.dlSalvataggio.dsSalvataggio.ToDo)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -133,6 +136,7 @@ Partial Public Class frmMain
             ClassMain.dlSalvataggio.dsSalvataggio.Variabili.Clear()
             ClassMain.dlSalvataggio.daVariabili.Fill(ClassMain.dlSalvataggio.dsSalvataggio.Variabili)
         Catch ex As Exception
+            MessageBox.Show("Errore nel caricamento dei dati: " & ex.Message, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
