@@ -221,6 +221,7 @@ Public Class FrmEditFtValutazione
             cli.cliTesto02 = Replace(txtSicurezza.Text, tipoCopiaIncolla, " " + tipoCopiaIncolla)
             cli.cliTesto03 = Replace(txtCommento.Text, tipoCopiaIncolla, " " + tipoCopiaIncolla)
             Dim esito As Boolean = SetCD(cli)
+            If Not esito Then MsgBox("Impossibile copiare negli appunti.", MsgBoxStyle.Exclamation)
             ' Refresh the paste button now that the clipboard holds this form's type.
             esito = GestoreCopiaIncollaTutto()
         Catch ex As Exception

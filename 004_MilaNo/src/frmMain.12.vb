@@ -199,8 +199,8 @@ Partial Public Class frmMain
                 cliEsempio.cliTesto01 = Replace(grdEsempiFt.ActiveRow.Cells("esDescrizioneA").Value.ToString, stringaAppoggio, " " & stringaAppoggio)
                 cliEsempio.cliTesto02 = Replace(grdEsempiFt.ActiveRow.Cells("esDescrizioneB").Value.ToString, stringaAppoggio, " " & stringaAppoggio)
                 cliEsempio.cliTesto03 = Replace(grdEsempiFt.ActiveRow.Cells("esDescrizioneC").Value.ToString, stringaAppoggio, " " & stringaAppoggio)
-                ' The result of SetCD is not read here; a failed clipboard write gives no message.
                 Dim go As Boolean = ClassMain.SetCD(cliEsempio)
+                If Not go Then MsgBox("Impossibile copiare negli appunti.", MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
 
