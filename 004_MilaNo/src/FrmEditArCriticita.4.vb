@@ -354,7 +354,12 @@ Partial Public Class FrmEditArCriticita
                 ClassMain.dlSalvataggio.dsSalvataggio.ArCriticita.AddArCriticitaRow(ar)
                 'use the Dataadapter update() method 
                 'to push in memory table schanges to db
-                ClassMain.dlSalvataggio.daArCriticita.Update(ClassMain.dlSalvataggio.dsSalvataggio.ArCriticita)
+                Try
+                    ClassMain.dlSalvataggio.daArCriticita.Update(ClassMain.dlSalvataggio.dsSalvataggio.ArCriticita)
+                Catch
+                    ClassMain.dlSalvataggio.dsSalvataggio.ArCriticita.Rows.Remove(ar)
+                    Throw
+                End Try
                 ClassMain.dlSalvataggio.dsSalvataggio.ArCriticita.AcceptChanges()
 
                 ' After Update, the new row's arcId is copied into the state. If it is above zero,

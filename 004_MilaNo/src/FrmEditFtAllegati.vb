@@ -159,7 +159,12 @@ Public Class FrmEditFtAllegati
                 rfa.comCodice = ClassMain.ElementoSelezionato.eleComma
                 ClassMain.dlSalvataggio.dsSalvataggio.FtAllegati.AddFtAllegatiRow(rfa)
 
-                ClassMain.dlSalvataggio.daFtAllegati.Update(ClassMain.dlSalvataggio.dsSalvataggio.FtAllegati)
+                Try
+                    ClassMain.dlSalvataggio.daFtAllegati.Update(ClassMain.dlSalvataggio.dsSalvataggio.FtAllegati)
+                Catch
+                    ClassMain.dlSalvataggio.dsSalvataggio.FtAllegati.Rows.Remove(rfa)
+                    Throw
+                End Try
                 ClassMain.dlSalvataggio.dsSalvataggio.FtAllegati.AcceptChanges()
                 ' ftaId now holds the new row's key. When that key is positive, the edit block
                 ' below also runs on the same row. No field differs and AcceptChanges has already

@@ -336,7 +336,12 @@ Public Class FrmEditFtImmagini
 
                 ClassMain.dlSalvataggio.dsSalvataggio.FtImmagini.AddFtImmaginiRow(rowFtImmagine)
 
-                ClassMain.dlSalvataggio.daFtImmagini.Update(ClassMain.dlSalvataggio.dsSalvataggio.FtImmagini)
+                Try
+                    ClassMain.dlSalvataggio.daFtImmagini.Update(ClassMain.dlSalvataggio.dsSalvataggio.FtImmagini)
+                Catch
+                    ClassMain.dlSalvataggio.dsSalvataggio.FtImmagini.Rows.Remove(rowFtImmagine)
+                    Throw
+                End Try
                 ClassMain.dlSalvataggio.dsSalvataggio.FtImmagini.AcceptChanges()
 
                 ' This is read after Update and AcceptChanges, so it holds whatever id the adapter

@@ -136,7 +136,12 @@ Public Class FrmEditQuadroDirettive
 
                 ' Update must run before AcceptChanges. Accepting first would leave no pending
                 ' changes to write.
-                dlSalvataggio.daDirettive.Update(dlSalvataggio.dsSalvataggio.Direttive)
+                Try
+                    dlSalvataggio.daDirettive.Update(dlSalvataggio.dsSalvataggio.Direttive)
+                Catch
+                    dlSalvataggio.dsSalvataggio.Direttive.Rows.Remove(nuovaRiga)
+                    Throw
+                End Try
                 dlSalvataggio.dsSalvataggio.Direttive.AcceptChanges()
 
                 ' Storing the new id also lets the edit block below run when that id is positive.

@@ -161,7 +161,12 @@ Public Class FrmEditQuadroNormativo
 
                 ClassMain.dlSalvataggio.dsSalvataggio.Norme.AddNormeRow(d)
 
-                ClassMain.dlSalvataggio.daNorme.Update(ClassMain.dlSalvataggio.dsSalvataggio.Norme)
+                Try
+                    ClassMain.dlSalvataggio.daNorme.Update(ClassMain.dlSalvataggio.dsSalvataggio.Norme)
+                Catch
+                    ClassMain.dlSalvataggio.dsSalvataggio.Norme.Rows.Remove(d)
+                    Throw
+                End Try
                 ClassMain.dlSalvataggio.dsSalvataggio.Norme.AcceptChanges()
                 ClassMain.AppStato.norId = d.norId
             End If

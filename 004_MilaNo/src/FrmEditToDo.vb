@@ -160,7 +160,12 @@ Public Class FrmEditToDo
                 newttdl.tdlSupE = ""
 
                 dlSalvataggio.dsSalvataggio.ToDo.AddToDoRow(newttdl)
-                dlSalvataggio.daToDo.Update(dlSalvataggio.dsSalvataggio.ToDo)
+                Try
+                    dlSalvataggio.daToDo.Update(dlSalvataggio.dsSalvataggio.ToDo)
+                Catch
+                    dlSalvataggio.dsSalvataggio.ToDo.Rows.Remove(newttdl)
+                    Throw
+                End Try
                 dlSalvataggio.dsSalvataggio.ToDo.AcceptChanges()
                 ' Once the new row's id is stored here, the existing-item block below also runs on
                 ' that same row. A positive id is needed for that. AcceptChanges has already
