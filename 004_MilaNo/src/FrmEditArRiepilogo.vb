@@ -335,6 +335,7 @@ Public Class FrmEditArRiepilogo
     ''' the dialog stays open. The result is saved even when it is not forced.
     ''' </summary>
     Private Sub SalvaDati()
+        Dim rigaSalvata As XSalvataggio.ArRiepilogoRow = Nothing
         Try
             Dim chkForzatura As Integer = 0
             Dim chkEscludiCommentiValutazioneAssistita_ As Integer = 0
@@ -353,6 +354,7 @@ Public Class FrmEditArRiepilogo
             Dim rigaRiepiloghi As XSalvataggio.ArRiepilogoRow
 
             rigaRiepiloghi = ClassMain.dlSalvataggio.dsSalvataggio.ArRiepilogo.FindBycomCodice(ClassMain.ElementoSelezionato.eleComma)
+            rigaSalvata = rigaRiepiloghi
 
             'se esiste già una riga di rispsota a tale domanda,e i dati cambiati che ho inserito sono diversi allora aggiorno.
             If rigaRiepiloghi IsNot Nothing Then
@@ -394,17 +396,19 @@ Public Class FrmEditArRiepilogo
 
                 'aggiungo la riga alla tabella degli stati in memoria
                 ClassMain.dlSalvataggio.dsSalvataggio.ArRiepilogo.AddArRiepilogoRow(riga)
+                rigaSalvata = riga
             End If
 
             'alla fine eseguo l'aggiornamento della tabella sul database che mi memorizza gli stati,i risultati e le modifiche.
             ClassMain.dlSalvataggio.daArRiepilogo.Update(ClassMain.dlSalvataggio.dsSalvataggio.ArRiepilogo)
             ' AcceptChanges runs only after Update succeeds, so saved rows go back to Unchanged
             ' and are not sent again. If Update throws, this line and Close are skipped and the
-            ' edit stays pending in the dataset.
+            ' edit is undone in the dataset.
             ClassMain.dlSalvataggio.dsSalvataggio.ArRiepilogo.AcceptChanges()
             Me.Close()
         Catch ex As Exception
             ' Errors are shown in full and the dialog stays open so the user can retry or cancel.
+            If Not rigaSalvata Is Nothing Then rigaSalvata.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub

@@ -183,9 +183,11 @@ Public Class FrmEditFtRiepilogo
 
 
     Private Sub SalvaDati()
+        Dim rigaSalvata As XSalvataggio.FtRiepilogoRow = Nothing
         Try
             'verifica lo stato comma dell'elemento e del programma corrente
             Dim drFtRiep As XSalvataggio.FtRiepilogoRow = ClassMain.dlSalvataggio.dsSalvataggio.FtRiepilogo.FindBycomCodice(ClassMain.ElementoSelezionato.eleComma)
+            rigaSalvata = drFtRiep
             If Not drFtRiep Is Nothing Then
                 ' Assigns only when the value differs, so an unchanged choice leaves the column
                 ' untouched.
@@ -204,6 +206,7 @@ Public Class FrmEditFtRiepilogo
                 nuovo.ftrStato = CInt(Me.cboStato.Value)
                 nuovo.ftrRisultato = CInt(Me.cboRisultato.Value)
                 ClassMain.dlSalvataggio.dsSalvataggio.FtRiepilogo.AddFtRiepilogoRow(nuovo)
+                rigaSalvata = nuovo
             End If
 
             ' The adapter writes the table to the database before AcceptChanges clears the row
@@ -212,6 +215,7 @@ Public Class FrmEditFtRiepilogo
             ClassMain.dlSalvataggio.dsSalvataggio.FtRiepilogo.AcceptChanges()
             Me.Close()
         Catch ex As Exception
+            If Not rigaSalvata Is Nothing Then rigaSalvata.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
