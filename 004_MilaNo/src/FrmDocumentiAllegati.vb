@@ -120,6 +120,8 @@ Partial Public Class FrmDocumentiAllegati
 
     Private Sub EliminaDocumentoAllegato()
 
+        Dim rowDal As System.Data.DataRow = Nothing
+
         Try
             If grdDocumentiAllegati.Rows.Count < 1 Then Exit Sub
             If grdDocumentiAllegati.ActiveRow IsNot Nothing Then
@@ -138,13 +140,14 @@ Partial Public Class FrmDocumentiAllegati
             If result = DialogResult.Yes Then
 
                 'Elimina la riga
-                ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.FindBydalId(ClassMain.AppStato.dalId).Delete()
+                rowDal = ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.FindBydalId(ClassMain.AppStato.dalId)
+                rowDal.Delete()
 
                 'Aggiorna il database
                 ClassMain.dlSalvataggio.daDocumentiAllegati.Update(ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati)
                 ' The order matters: Delete only marks the row, Update sends the deletion to
                 ' the database, and AcceptChanges then drops the row from the table. If Update
-                ' throws, AcceptChanges is skipped, the row stays marked as deleted, and the
+                ' throws, AcceptChanges is skipped, the row is put back, and the
                 ' exception text is shown.
                 ClassMain.dlSalvataggio.dsSalvataggio.DocumentiAllegati.AcceptChanges()
                 ClassMain.AppStato.dalId = 0
@@ -152,6 +155,7 @@ Partial Public Class FrmDocumentiAllegati
             End If
 
         Catch ex As Exception
+            If rowDal IsNot Nothing AndAlso rowDal.RowState = System.Data.DataRowState.Deleted Then rowDal.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 

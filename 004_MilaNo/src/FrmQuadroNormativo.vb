@@ -265,6 +265,8 @@ Public Class FrmQuadroNormativo
     '----------------------------------------------------------------------------
     Private Sub EliminaNorma()
 
+        Dim rowNor As System.Data.DataRow = Nothing
+
         Try
 
             If grdQuadroNormativo.Rows.Count < 1 Then
@@ -289,7 +291,8 @@ Public Class FrmQuadroNormativo
             If Result = DialogResult.Yes Then
 
                 'Cancella il record corrente
-                ClassMain.dlSalvataggio.dsSalvataggio.Norme.FindBynorId(ClassMain.AppStato.norId).Delete()
+                rowNor = ClassMain.dlSalvataggio.dsSalvataggio.Norme.FindBynorId(ClassMain.AppStato.norId)
+                rowNor.Delete()
                 ' Update must run before AcceptChanges. While the row is still marked Deleted, the
                 ' adapter sends the DELETE. Accepting first would remove the row from the table
                 ' without ever reaching the database.
@@ -305,8 +308,9 @@ Public Class FrmQuadroNormativo
 
         Catch ex As Exception
             ' If FindBynorId finds no row, the call to Delete fails. The error text from that
-            ' failure, or from the database update, is shown here and the dataset is left as it
-            ' was before the call.
+            ' failure, or from the database update, is shown here and a row already marked
+            ' deleted is put back.
+            If rowNor IsNot Nothing AndAlso rowNor.RowState = System.Data.DataRowState.Deleted Then rowNor.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 

@@ -86,6 +86,7 @@ Public Class FrmTabellaRevisioni
 
     '=== ELIMINA UNA REVISIONE
     Private Sub EliminaRevisione()
+        Dim rowRev As System.Data.DataRow = Nothing
         Try
             If Me.grdTabellaRevisioni.Rows.Count < 1 Then Exit Sub
             If Not Me.grdTabellaRevisioni.ActiveRow Is Nothing Then
@@ -107,8 +108,9 @@ Public Class FrmTabellaRevisioni
                 ' FindByrevId returns Nothing when no row has this id, so Delete then throws and
                 ' the catch below shows the error. Update sends the deletion to the database
                 ' before AcceptChanges; if Update throws, AcceptChanges is skipped and the row
-                ' stays marked Deleted in the table.
-                ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.FindByrevId(ClassMain.AppStato.revId).Delete()
+                ' is put back in the table.
+                rowRev = ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.FindByrevId(ClassMain.AppStato.revId)
+                rowRev.Delete()
                 ClassMain.dlSalvataggio.daRevisioni.Update(ClassMain.dlSalvataggio.dsSalvataggio.Revisioni)
                 ClassMain.dlSalvataggio.dsSalvataggio.Revisioni.AcceptChanges()
                 ' 0 means "all elements" for SelezionaRigaTabellaRevisioni, so no row is
@@ -116,6 +118,7 @@ Public Class FrmTabellaRevisioni
                 ClassMain.AppStato.revId = 0
             End If
         Catch ex As Exception
+            If rowRev IsNot Nothing AndAlso rowRev.RowState = System.Data.DataRowState.Deleted Then rowRev.RejectChanges()
             MessageBox.Show(ex.ToString(), ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub

@@ -100,6 +100,7 @@ Public Class FrmToDo
     End Sub
 
     Private Sub EliminaToDo()
+        Dim rowTdl As System.Data.DataRow = Nothing
         Try
             If grdToDo.Rows.Count < 1 Then
                 Exit Sub
@@ -118,7 +119,8 @@ Public Class FrmToDo
             If result = DialogResult.Yes Then
                 ' If FindBytdlId finds no row, the Delete call throws, and the Catch below shows
                 ' the error.
-                ClassMain.dlSalvataggio.dsSalvataggio.ToDo.FindBytdlId(ClassMain.AppStato.tdlId).Delete()
+                rowTdl = ClassMain.dlSalvataggio.dsSalvataggio.ToDo.FindBytdlId(ClassMain.AppStato.tdlId)
+                rowTdl.Delete()
                 ClassMain.dlSalvataggio.daToDo.Update(ClassMain.dlSalvataggio.dsSalvataggio.ToDo)
                 ClassMain.dlSalvataggio.dsSalvataggio.ToDo.AcceptChanges()
                 ClassMain.AppStato.tdlId = 0
@@ -127,6 +129,7 @@ Public Class FrmToDo
             End If
 
         Catch ex As Exception
+            If rowTdl IsNot Nothing AndAlso rowTdl.RowState = System.Data.DataRowState.Deleted Then rowTdl.RejectChanges()
             MessageBox.Show(ex.ToString, ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 

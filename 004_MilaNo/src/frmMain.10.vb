@@ -151,6 +151,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub EliminaArImmagini()
+        Dim rowAri As System.Data.DataRow = Nothing
         Try
 
             'Elimino l'immagine di un elemento
@@ -169,7 +170,8 @@ Partial Public Class frmMain
             If res = DialogResult.Yes Then
 
                 'Elimino l'immagine di un elemento
-                dlSalvataggio.dsSalvataggio.ArImmagini.FindByariId(appStato.ariId).Delete()
+                rowAri = dlSalvataggio.dsSalvataggio.ArImmagini.FindByariId(appStato.ariId)
+                rowAri.Delete()
                 ' Update must run before AcceptChanges, so the adapter still sees the row as
                 ' Deleted and sends the delete to the database.
                 dlSalvataggio.daArImmagini.Update(dlSalvataggio.dsSalvataggio.ArImmagini)
@@ -181,6 +183,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            If rowAri IsNot Nothing AndAlso rowAri.RowState = System.Data.DataRowState.Deleted Then rowAri.RejectChanges()
             MessageBox.Show(ex.ToString, appPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -489,6 +492,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub EliminaArCriticita()
+        Dim rowArc As System.Data.DataRow = Nothing
         Try
 
             'Elimino una riga criterio al ltipologia selezionata
@@ -507,7 +511,8 @@ Partial Public Class frmMain
             If res = DialogResult.Yes Then
 
                 'Elimino la riga criterio selezionata
-                dlSalvataggio.dsSalvataggio.ArCriticita.FindByarcId(appStato.arcId).Delete()
+                rowArc = dlSalvataggio.dsSalvataggio.ArCriticita.FindByarcId(appStato.arcId)
+                rowArc.Delete()
                 ' Update before AcceptChanges, otherwise the deletion never reaches the database.
                 dlSalvataggio.daArCriticita.Update(dlSalvataggio.dsSalvataggio.ArCriticita)
                 dlSalvataggio.dsSalvataggio.ArCriticita.AcceptChanges()
@@ -518,6 +523,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            If rowArc IsNot Nothing AndAlso rowArc.RowState = System.Data.DataRowState.Deleted Then rowArc.RejectChanges()
             MessageBox.Show(ex.ToString, appPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub

@@ -210,6 +210,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub EliminaFtValutazione()
+        Dim rowFtv As System.Data.DataRow = Nothing
         Try
             If Me.grdValutazioneFt.Rows.Count < 1 Then Exit Sub
             If Not Me.grdValutazioneFt.ActiveRow Is Nothing Then
@@ -227,16 +228,18 @@ Partial Public Class frmMain
             If timScelta = 6 Then
                 ' FindByftvId returns Nothing when the id is not in the table. The Delete call
                 ' then throws, and the Catch below shows the error.
-                dlSalvataggio.dsSalvataggio.FtValutazione.FindByftvId(appStato.ftvId).Delete()
+                rowFtv = dlSalvataggio.dsSalvataggio.FtValutazione.FindByftvId(appStato.ftvId)
+                rowFtv.Delete()
                 ' The row is only marked deleted until Update runs the delete against the data
-                ' source. If Update throws, AcceptChanges is skipped and the row stays marked
-                ' deleted in the table.
+                ' source. If Update throws, AcceptChanges is skipped and the row is put back in
+                ' the table.
                 dlSalvataggio.daFtValutazione.Update(dlSalvataggio.dsSalvataggio.FtValutazione)
                 dlSalvataggio.dsSalvataggio.FtValutazione.AcceptChanges()
                 ' Reset to 0 so no later step treats the removed id as a live selection.
                 AppStato.ftvId = 0
             End If
         Catch ex As Exception
+            If rowFtv IsNot Nothing AndAlso rowFtv.RowState = System.Data.DataRowState.Deleted Then rowFtv.RejectChanges()
             MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -338,6 +341,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub EliminaFtAllegati()
+        Dim rowFta As System.Data.DataRow = Nothing
         Try
             If Me.grdAllegatiFt.Rows.Count < 1 Then Exit Sub
             If Not Me.grdAllegatiFt.ActiveRow Is Nothing Then
@@ -351,12 +355,14 @@ Partial Public Class frmMain
             timScelta = MessageBox.Show(Me, "Eliminare l'elemento selezionato?", AppPreImpostazioni.nomeApplicazioneVisualizzazione, _
                           timOpzioni, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
             If timScelta = 6 Then
-                dlSalvataggio.dsSalvataggio.FtAllegati.FindByftaId(appStato.ftaId).Delete()
+                rowFta = dlSalvataggio.dsSalvataggio.FtAllegati.FindByftaId(appStato.ftaId)
+                rowFta.Delete()
                 dlSalvataggio.daFtAllegati.Update(dlSalvataggio.dsSalvataggio.FtAllegati)
                 dlSalvataggio.dsSalvataggio.FtAllegati.AcceptChanges()
                 AppStato.ftaId = 0
             End If
         Catch ex As Exception
+            If rowFta IsNot Nothing AndAlso rowFta.RowState = System.Data.DataRowState.Deleted Then rowFta.RejectChanges()
             MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -474,6 +480,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub EliminaFtImmagini()
+        Dim rowFti As System.Data.DataRow = Nothing
         Try
             If Me.grdImmaginiFt.Rows.Count < 1 Then Exit Sub
             If Not Me.grdImmaginiFt.ActiveRow Is Nothing Then
@@ -489,12 +496,14 @@ Partial Public Class frmMain
             ' As with evaluations, only Yes deletes. A missing row or a failed Update shows the
             ' exception text.
             If timScelta = 6 Then
-                dlSalvataggio.dsSalvataggio.FtImmagini.FindByftiId(appStato.ftiId).Delete()
+                rowFti = dlSalvataggio.dsSalvataggio.FtImmagini.FindByftiId(appStato.ftiId)
+                rowFti.Delete()
                 dlSalvataggio.daFtImmagini.Update(dlSalvataggio.dsSalvataggio.FtImmagini)
                 dlSalvataggio.dsSalvataggio.FtImmagini.AcceptChanges()
                 AppStato.ftiId = 0
             End If
         Catch ex As Exception
+            If rowFti IsNot Nothing AndAlso rowFti.RowState = System.Data.DataRowState.Deleted Then rowFti.RejectChanges()
             MessageBox.Show(ex.ToString, AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub

@@ -607,6 +607,8 @@ Partial Public Class frmMain
 
     Private Sub EliminaArValutazione()
 
+        Dim rowArv As System.Data.DataRow = Nothing
+
         Try
             If grdValutazioneAr.Rows.Count < 1 Then
                 Return
@@ -624,7 +626,8 @@ Partial Public Class frmMain
 
             If result = DialogResult.Yes Then
                 'cancello
-                ClassMain.dlSalvataggio.dsSalvataggio.ArValutazione.FindByarvId(ClassMain.AppStato.arvId).Delete()
+                rowArv = ClassMain.dlSalvataggio.dsSalvataggio.ArValutazione.FindByarvId(ClassMain.AppStato.arvId)
+                rowArv.Delete()
                 ClassMain.dlSalvataggio.daArValutazione.Update(ClassMain.dlSalvataggio.dsSalvataggio.ArValutazione)
                 ClassMain.dlSalvataggio.dsSalvataggio.ArValutazione.AcceptChanges()
                 ' After a delete the stored id goes back to 0, so no row is treated as current.
@@ -632,6 +635,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            If rowArv IsNot Nothing AndAlso rowArv.RowState = System.Data.DataRowState.Deleted Then rowArv.RejectChanges()
             MessageBox.Show(ex.ToString(), ClassMain.AppPreImpostazioni.nomeApplicazioneVisualizzazione, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
