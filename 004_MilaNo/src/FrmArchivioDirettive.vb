@@ -211,6 +211,7 @@ Public Class FrmArchivioDirettive
             ClassMain.AppStato.filtroArchivioAzione = ""
             Dim frmFiltro As New FrmFiltroNorme
             frmFiltro.ShowDialog()
+            frmFiltro.Dispose()
 
             ' The text is saved back even when the action is empty.
             ClassMain.AppStato.filtroArchivioDirettiveTesto = ClassMain.AppStato.filtroArchivioTesto
@@ -305,6 +306,7 @@ Public Class FrmArchivioDirettive
 
             Dim frmAnteprimaNorme As New FrmAnteprimaNorme
             frmAnteprimaNorme.ShowDialog()
+            frmAnteprimaNorme.Dispose()
 
         Catch ex As Exception
 

@@ -201,6 +201,7 @@ Public Class FrmArchivioDisposizioni
             ClassMain.AppStato.filtroArchivioAzione = ""
             frmFiltri = New FrmFiltroNorme
             frmFiltri.ShowDialog()
+            frmFiltri.Dispose()
 
             ClassMain.AppStato.filtroArchivioDisposizioniTesto = ClassMain.AppStato.filtroArchivioTesto
 
@@ -291,6 +292,7 @@ Public Class FrmArchivioDisposizioni
             Dim frmAnteprima As FrmAnteprimaNorme
             frmAnteprima = New FrmAnteprimaNorme
             frmAnteprima.ShowDialog()
+            frmAnteprima.Dispose()
 
 
         Catch ex As Exception

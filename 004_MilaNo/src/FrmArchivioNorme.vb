@@ -212,6 +212,7 @@ Public Class FrmArchivioNorme
             AppStato.filtroArchivioAzione = ""
             archFiltro = New FrmFiltroNorme
             archFiltro.ShowDialog()
+            archFiltro.Dispose()
             AppStato.filtroArchivioNormeTesto = AppStato.filtroArchivioTesto
 
             ' An empty action means the filter dialog was closed without a choice; the grid is
@@ -308,6 +309,7 @@ Public Class FrmArchivioNorme
 
             anteNorma = New FrmAnteprimaNorme
             anteNorma.ShowDialog()
+            anteNorma.Dispose()
 
         Catch ex As Exception
 

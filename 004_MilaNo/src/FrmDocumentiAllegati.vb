@@ -87,6 +87,7 @@ Partial Public Class FrmDocumentiAllegati
             ClassMain.AppStato.dalId = -1
             Dim f As New FrmEditDocumentiAllegati
             f.ShowDialog()
+            f.Dispose()
             SelezionaRigaDocumentiAllegati(ClassMain.AppStato.dalId)
             autoSizeRigaDocumentiAllegati()
 
@@ -110,6 +111,7 @@ Partial Public Class FrmDocumentiAllegati
             End If
             Dim f As New FrmEditDocumentiAllegati
             f.ShowDialog()
+            f.Dispose()
             autoSizeRigaDocumentiAllegati()
 
         Catch ex As Exception

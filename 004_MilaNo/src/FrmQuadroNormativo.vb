@@ -145,6 +145,7 @@ Public Class FrmQuadroNormativo
             ' ShowDialog blocks until the edit form closes, so AppStato.norId can be read on the
             ' next line.
             FrmEditQuadroNormativo.ShowDialog()
+            FrmEditQuadroNormativo.Dispose()
             SelezionaRigaQuadroNormativo(ClassMain.AppStato.norId)
             autoSizeRigaQuadroNormativo()
         Catch ex As Exception
@@ -159,6 +160,7 @@ Public Class FrmQuadroNormativo
             ClassMain.AppStato.dirId = -1
             Dim FrmEditQuadroDirettava As New FrmEditQuadroDirettive
             FrmEditQuadroDirettava.ShowDialog()
+            FrmEditQuadroDirettava.Dispose()
             SelezionaRigaQuadroDirettive(ClassMain.AppStato.dirId)
             autoSizeRigaQuadroDirettive()
         Catch ex As Exception
@@ -173,6 +175,7 @@ Public Class FrmQuadroNormativo
             ClassMain.AppStato.disId = -1
             Dim FrmEditQuadroDisposizioni As New FrmEditQuadroDisposizioni
             FrmEditQuadroDisposizioni.ShowDialog()
+            FrmEditQuadroDisposizioni.Dispose()
             SelezionaRigaQuadroDisposizioni(ClassMain.AppStato.disId)
             autoSizeRigaQuadroDisposizioni()
         Catch ex As Exception
@@ -204,6 +207,7 @@ Public Class FrmQuadroNormativo
             ' the edit. Only the row height is refreshed.
             Dim FrmEditQuadroNormativo As New FrmEditQuadroNormativo
             FrmEditQuadroNormativo.ShowDialog()
+            FrmEditQuadroNormativo.Dispose()
             autoSizeRigaQuadroNormativo()
         Catch ex As Exception
         End Try
@@ -230,6 +234,7 @@ Public Class FrmQuadroNormativo
 
             Dim FrmEditQuadroDirettive As New FrmEditQuadroDirettive
             FrmEditQuadroDirettive.ShowDialog()
+            FrmEditQuadroDirettive.Dispose()
             autoSizeRigaQuadroDirettive()
         Catch ex As Exception
         End Try
@@ -256,6 +261,7 @@ Public Class FrmQuadroNormativo
 
             Dim FrmEditQuadroDisposizioni As New FrmEditQuadroDisposizioni
             FrmEditQuadroDisposizioni.ShowDialog()
+            FrmEditQuadroDisposizioni.Dispose()
             autoSizeRigaQuadroDisposizioni()
         Catch ex As Exception
         End Try
@@ -418,6 +424,7 @@ Public Class FrmQuadroNormativo
             'Chiama il form per l'archivio norme
             Dim FrmArchivioNorme As New FrmArchivioNorme
             FrmArchivioNorme.ShowDialog()
+            FrmArchivioNorme.Dispose()
 
             ' The edit form opens only if the archive dialog leaves the id at -2. Closing the
             ' archive without a pick leaves it at 0, so nothing more happens. After the edit form
@@ -426,6 +433,7 @@ Public Class FrmQuadroNormativo
 
                 Dim FrmEditQuadroNormativo As New FrmEditQuadroNormativo
                 FrmEditQuadroNormativo.ShowDialog()
+                FrmEditQuadroNormativo.Dispose()
 
                 'posiziona la riga selezionata
                 SelezionaRigaQuadroNormativo(ClassMain.AppStato.norId)
@@ -447,11 +455,13 @@ Public Class FrmQuadroNormativo
             'Chiama il form per l'archivio direttive
             Dim FrmArchivioDirettive As New FrmArchivioDirettive
             FrmArchivioDirettive.ShowDialog()
+            FrmArchivioDirettive.Dispose()
 
             If ClassMain.AppStato.dirId = -2 Then
 
                 Dim FrmEditQuadroDirettive As New FrmEditQuadroDirettive
                 FrmEditQuadroDirettive.ShowDialog()
+                FrmEditQuadroDirettive.Dispose()
 
                 'posiziona la riga selezionata
                 SelezionaRigaQuadroDirettive(ClassMain.AppStato.dirId)
@@ -473,11 +483,13 @@ Public Class FrmQuadroNormativo
             'Chiama il form per l'archivio Disposizioni
             Dim FrmArchivioDisposizioni As New FrmArchivioDisposizioni
             FrmArchivioDisposizioni.ShowDialog()
+            FrmArchivioDisposizioni.Dispose()
 
             If ClassMain.AppStato.disId = -2 Then
 
                 Dim FrmEditQuadroDisposizioni As New FrmEditQuadroDisposizioni
                 FrmEditQuadroDisposizioni.ShowDialog()
+                FrmEditQuadroDisposizioni.Dispose()
 
                 'posiziona la riga selezionata
                 SelezionaRigaQuadroDisposizioni(ClassMain.AppStato.disId)

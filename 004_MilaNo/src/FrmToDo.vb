@@ -70,6 +70,7 @@ Public Class FrmToDo
             ClassMain.AppStato.tdlId = -1
             Dim frmEdit As New MilaNo.FrmEditToDo
             frmEdit.ShowDialog()
+            frmEdit.Dispose()
             SelezionaRigaTodo(ClassMain.AppStato.tdlId)
             autoSizeRigaToDo()
 
@@ -90,6 +91,7 @@ Public Class FrmToDo
             End If
             Dim frmEdit As New MilaNo.FrmEditToDo
             frmEdit.ShowDialog()
+            frmEdit.Dispose()
             ' The edited text can change the row height, and RowSizing is AutoFree, so the row is
             ' resized. autoSizeRigaToDo ignores a missing ActiveRow.
             autoSizeRigaToDo()

@@ -52,6 +52,7 @@ Partial Public Class frmMain
             'Apro la form impostando la visualizzazione del/dei commento/i selezionato/i
             Dim myForm As New FrmShowArCommento
             myForm.ShowDialog()
+            myForm.Dispose()
 
 
 
@@ -114,6 +115,7 @@ Partial Public Class frmMain
             'Apro la form impostando l'aggiunta di una immagine/più immagini all'elemento selezionato
             Dim myForm As New FrmEditArImmagini
             myForm.ShowDialog()
+            myForm.Dispose()
 
             'Riposiziono/seleziono sulla riga che è stata inserita
             SelezionaRigaImmaginiAr(appStato.ariId)
@@ -143,6 +145,7 @@ Partial Public Class frmMain
             'Apro la form impostando la modifica dell'immagine selezionata
             Dim myForm As New FrmEditArImmagini
             myForm.ShowDialog()
+            myForm.Dispose()
 
             'Riordino la altezza della riga selezionata
             autoSizeRigaImmaginiAr()
@@ -206,6 +209,7 @@ Partial Public Class frmMain
             'Apro la form impostando la visualizzazione dell'immagine selezionata
             Dim myForm As New FrmAnteprimaImmagini
             myForm.ShowDialog()
+            myForm.Dispose()
 
         Catch ex As Exception
         End Try
@@ -459,6 +463,7 @@ Partial Public Class frmMain
             'Apro la form impostando l'aggiunta di una riga criterio
             Dim myForm As New FrmEditArCriticita
             myForm.ShowDialog()
+            myForm.Dispose()
 
             'Riposiziono/seleziono sulla riga che è stata inserita
             SelezionaRigaCriticitaAr(appStato.arcId)
@@ -484,6 +489,7 @@ Partial Public Class frmMain
             'Apro la form impostando la modifica della riga criterio selezionata
             Dim myForm As New FrmEditArCriticita
             myForm.ShowDialog()
+            myForm.Dispose()
 
             'Riordino la altezza della riga selezionata
             autoSizeRigaCriticitaAr()
@@ -537,6 +543,7 @@ Partial Public Class frmMain
             ' MostraCriticitaAr only redraws from that table and does not reload it from the
             ' database.
             myForm.ShowDialog()
+            myForm.Dispose()
 
             'Aggiorno la visuale della criticità
             MostraCriticitaAr()

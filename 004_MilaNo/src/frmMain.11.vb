@@ -140,6 +140,7 @@ Partial Public Class frmMain
         Try
             Dim timFrm As New FrmEditFtRiepilogo
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             ' This redraws from what is already in FtRiepilogo and does not reload it. Changes
             ' show only if the dialog wrote them into that table.
             Call MostraRiepilogoFt()
@@ -186,6 +187,7 @@ Partial Public Class frmMain
             AppStato.ftvId = -1
             Dim timFrm As New FrmEditFtValutazione
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             Call SelezionaRigaValutazioneFt(AppStato.ftvId)
             Call autoSizeRigaValutazioneFt()
         Catch ex As Exception
@@ -203,6 +205,7 @@ Partial Public Class frmMain
             End If
             Dim timFrm As New FrmEditFtValutazione
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             ' After an edit the same row stays active; only its height is recomputed for the new
             ' content.
             Call autoSizeRigaValutazioneFt()
@@ -321,6 +324,7 @@ Partial Public Class frmMain
             AppStato.ftaId = -1
             Dim timFrm As New FrmEditFtAllegati
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             Call SelezionaRigaAllegatiFt(AppStato.ftaId)
             Call autoSizeRigaAllegatiFt()
         Catch ex As Exception
@@ -336,6 +340,7 @@ Partial Public Class frmMain
             End If
             Dim timFrm As New FrmEditFtAllegati
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             Call autoSizeRigaAllegatiFt()
         Catch ex As Exception
         End Try
@@ -373,11 +378,13 @@ Partial Public Class frmMain
             AppStato.ftaId = 0
             Dim timFrmArc As New FrmArchivioFtAllegati
             Call timFrmArc.ShowDialog()
+            Call timFrmArc.Dispose()
             ' The same -2 check applies when the archive dialog is closed without a choice: the
             ' value stays 0 and nothing opens.
             If AppStato.ftaId = -2 Then
                 Dim timFrm As New FrmEditFtAllegati
                 Call timFrm.ShowDialog()
+                Call timFrm.Dispose()
                 ' This selects a row only when the edit dialog left a positive id.
                 Call SelezionaRigaAllegatiFt(AppStato.ftaId)
                 Call autoSizeRigaAllegatiFt()
@@ -460,6 +467,7 @@ Partial Public Class frmMain
             AppStato.ftiId = -1
             Dim timFrm As New FrmEditFtImmagini
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             Call SelezionaRigaImmaginiFt(AppStato.ftiId)
             Call autoSizeRigaImmaginiFt()
         Catch ex As Exception
@@ -475,6 +483,7 @@ Partial Public Class frmMain
             End If
             Dim timFrm As New FrmEditFtImmagini
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
             Call autoSizeRigaImmaginiFt()
         Catch ex As Exception
         End Try
@@ -522,6 +531,7 @@ Partial Public Class frmMain
             End If
             Dim timFrm As New FrmAnteprimaImmagini
             Call timFrm.ShowDialog()
+            Call timFrm.Dispose()
         Catch ex As Exception
         End Try
     End Sub

@@ -234,6 +234,7 @@ Partial Public Class frmMain
 
             Dim FrmElemCompilativo As New FrmEditElementiCompilativi
             FrmElemCompilativo.ShowDialog()
+            FrmElemCompilativo.Dispose()
 
             ' Only the active row is re-measured after editing. The edited row must still be the
             ' active one when the dialog closes.
@@ -249,6 +250,7 @@ Partial Public Class frmMain
 
             Dim FrmElemCompilativo As New FrmSequenzaElementiCompilativi
             FrmElemCompilativo.ShowDialog()
+            FrmElemCompilativo.Dispose()
 
             ' Every row is re-measured after sequencing, not just the active one.
             autoSizeRigheElementiCompilativi()
@@ -308,6 +310,7 @@ Partial Public Class frmMain
 
         Dim FrmIndicediValutazione As New FrmIndiceValutazione
         FrmIndicediValutazione.ShowDialog()
+        FrmIndicediValutazione.Dispose()
 
         ' A non-empty value means the user picked an element in the dialog, so the editor moves to
         ' it.

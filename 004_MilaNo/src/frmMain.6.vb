@@ -465,6 +465,7 @@ Partial Public Class frmMain
         AppStato.drDocumentoRecente = ""
         Dim finestra As New FrmDocumentiRecenti
         finestra.ShowDialog()
+        finestra.Dispose()
         If AppStato.drDocumentoRecente <> "" Then
             ApriFileDocumentoRecente(AppStato.drDocumentoRecente)
         End If
@@ -473,6 +474,7 @@ Partial Public Class frmMain
     Private Sub MostraPreferenze()
         Dim finestra As New FrmPreferenze
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraStampa()
@@ -480,21 +482,25 @@ Partial Public Class frmMain
         ElaboraIndiceValutazione()
         Dim finestra As New FrmStampa
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraDistibuzioneDocumento()
         Dim finestra As New FrmDistribuzioneDocumento
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraConvertiDocumento()
         Dim finestra As New FrmConvertiDocumento
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraImportaVersionePrecedente()
         Dim finestra As New FrmImportaVersionePrecedente
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraRegistrazione()
@@ -514,6 +520,7 @@ Partial Public Class frmMain
         End If
         Dim finestra As New FrmEditCopertina
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraIntestazione()
@@ -528,46 +535,54 @@ Partial Public Class frmMain
         End If
         Dim finestra As New FrmEditIntestazione
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraTabellaRevisioni()
         CaricaDatiTabellaRevisioni()
         Dim finestra As New FrmTabellaRevisioni
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraQuadroNormativo()
         CaricaDatiQuadroNormativo()
         Dim finestra As New FrmQuadroNormativo
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraDocumentiAllegati()
         CaricaDatiDocumentiAllegati()
         Dim finestra As New FrmDocumentiAllegati
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraToDoList()
         CaricaDatiToDoList()
         Dim finestra As New FrmToDo
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraNoteDocumento()
         CaricaDatiNoteDocumento()
         Dim finestra As New FrmNoteDocumento
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraInformazioniDocumento()
         Dim finestra As New FrmInformazioniDocumento
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraProprietaDocumento()
         Dim finestra As New FrmProprietaDocumento
         finestra.ShowDialog()
+        finestra.Dispose()
     End Sub
 
     Private Sub MostraInformazioniDsBranotixFast()

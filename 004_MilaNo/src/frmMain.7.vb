@@ -36,6 +36,7 @@ Partial Public Class frmMain
 
         Dim frmCollLinkFiles As New FrmCollegamentiFiles
         frmCollLinkFiles.ShowDialog()
+        frmCollLinkFiles.Dispose()
         ' Only the type is tested. The element value is passed as the dialog left it.
         If ClassMain.AppStato.tipoSelezionatoCollegamentiFiles <> "" Then
             EffettuaMovimentoCollegamentiFiles(ClassMain.AppStato.elementoSelezionatoCollegamentiFiles, ClassMain.AppStato.tipoSelezionatoCollegamentiFiles)

@@ -489,6 +489,7 @@ Partial Public Class frmMain
         Try
             Dim n As New FrmEditArRiepilogo
             n.ShowDialog()
+            n.Dispose()
             ' The summary is redrawn from the rows already in dsSalvataggio, not refetched.
             ' Changes made in the dialog show only if they are in those tables.
             MostraRiepilogoAr()
@@ -573,6 +574,7 @@ Partial Public Class frmMain
             ClassMain.AppStato.arvId = -1
             Dim n As New FrmEditArValutazione
             n.ShowDialog()
+            n.Dispose()
             SelezionaRigaValutazioneAr(ClassMain.AppStato.arvId)
             autoSizeRigaValutazioneAr()
         Catch ex As Exception
@@ -597,6 +599,7 @@ Partial Public Class frmMain
 
             Dim n As New FrmEditArValutazione
             n.ShowDialog()
+            n.Dispose()
             ' Edited text may change the row height, so the active row is resized after the
             ' dialog.
             autoSizeRigaValutazioneAr()
