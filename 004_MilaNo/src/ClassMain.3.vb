@@ -476,6 +476,7 @@ Partial Public Class ClassMain
                 End If
 
             End If
+            frmNewFile.Dispose()
 
         Catch ex As System.Exception
             ' Returns "" on cancel, on a failed copy or on any exception. Callers treat "" as "no
@@ -652,6 +653,7 @@ Partial Public Class ClassMain
                 fileSalvataggio = frmNewFile.FileName
 
             End If
+            frmNewFile.Dispose()
 
 
 

@@ -261,6 +261,7 @@ Public Class FrmConvertiDocumento
             If finestra.ShowDialog = DialogResult.OK Then
                 SelezioneFileDaConvertire = finestra.FileName
             End If
+            finestra.Dispose()
 
         Catch ex As Exception
             SelezioneFileDaConvertire = ""
@@ -297,6 +298,7 @@ Public Class FrmConvertiDocumento
             If finestra.ShowDialog = DialogResult.OK Then
                 SelezioneFileSalvataggio = finestra.FileName
             End If
+            finestra.Dispose()
 
         Catch ex As Exception
             SelezioneFileSalvataggio = ""

@@ -243,6 +243,7 @@ Public Class FrmDistribuzioneDocumento
             If openFileDialog.ShowDialog() = DialogResult.OK Then
                 fileDaDistribuire = openFileDialog.FileName
             End If
+            openFileDialog.Dispose()
 
         Catch ex As Exception
             fileDaDistribuire = ""
@@ -259,6 +260,7 @@ Public Class FrmDistribuzioneDocumento
             If folderDialog.ShowDialog = DialogResult.OK Then
                 cartellaDestinazione = folderDialog.SelectedPath
             End If
+            folderDialog.Dispose()
         Catch ex As Exception
             cartellaDestinazione = ""
         End Try

@@ -154,6 +154,7 @@ Public Class FrmEditDocumentiAllegati
             If DlgOpen.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 FilePath = DlgOpen.FileName
             End If
+            DlgOpen.Dispose()
 
         Catch ex As Exception
             ' Cancelling or an error returns an empty string, so the caller leaves both fields

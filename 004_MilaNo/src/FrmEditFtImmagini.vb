@@ -198,6 +198,7 @@ Public Class FrmEditFtImmagini
             If MyFileDialog.ShowDialog() = DialogResult.OK Then
                 FileImmagine = MyFileDialog.FileName
             End If
+            MyFileDialog.Dispose()
 
         Catch ex As Exception
             ' An empty string means no file was chosen, whether the user cancelled or the dialog

@@ -489,6 +489,7 @@ Public Class FrmImportaVersionePrecedente
             If Dialog.ShowDialog = DialogResult.OK Then
                 selezionefileimportazione = Dialog.FileName
             End If
+            Dialog.Dispose()
 
         Catch objException As Exception
             selezionefileimportazione = ""
@@ -516,6 +517,7 @@ Public Class FrmImportaVersionePrecedente
             If Dialog.ShowDialog = DialogResult.OK Then
                 selezionefileimportazione = Dialog.FileName
             End If
+            Dialog.Dispose()
 
         Catch objException As Exception
             selezionefileimportazione = ""
@@ -547,6 +549,7 @@ Public Class FrmImportaVersionePrecedente
             If Dialog.ShowDialog = DialogResult.OK Then
                 fileSalvataggioSelezionato = Dialog.FileName
             End If
+            Dialog.Dispose()
 
         Catch objException As Exception
             fileSalvataggioSelezionato = ""

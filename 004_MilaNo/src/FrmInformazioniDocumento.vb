@@ -280,6 +280,7 @@ Public Class FrmInformazioniDocumento
             If ApriFileDialog.ShowDialog = DialogResult.OK Then
                 ApriFileVf4 = ApriFileDialog.FileName
             End If
+            ApriFileDialog.Dispose()
         Catch ex As Exception
             ' Any error is returned as "", which the caller treats the same as a cancelled dialog.
             ApriFileVf4 = ""

@@ -370,6 +370,7 @@ Partial Public Class FrmStampa
             If dlg.ShowDialog = DialogResult.OK Then
                 nomeFile = dlg.FileName
             End If
+            dlg.Dispose()
 
         Catch ex As Exception
             nomeFile = ""
