@@ -1,4 +1,0 @@
-Partial Class FrmPreferenze
-    Inherits System.Windows.Forms.Form
-
-End Class
