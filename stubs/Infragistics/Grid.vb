@@ -1,5 +1,5 @@
 ' Stands in for the grid and combo of the Infragistics Windows Forms suite (Infragistics.Win.UltraWinGrid),
-' written from the calls that 004_MilaNo makes. Rows come from the bound DataView (or the DefaultView of a
+' written from the calls that MilaNo makes. Rows come from the bound DataView (or the DefaultView of a
 ' DataTable); the grid shows them in a DataGridView, the combo in an owner-drawn ComboBox.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel

@@ -1,5 +1,5 @@
 ' Stands in for the tab control of the Infragistics Windows Forms suite (Infragistics.Win.UltraWinTabControl,
-' and the layout enum of Infragistics.Win.UltraWinTabs), written from the calls that 004_MilaNo makes.
+' and the layout enum of Infragistics.Win.UltraWinTabs), written from the calls that MilaNo makes.
 ' A row of buttons picks the page shown below it; where they don't fit, two arrows at its right end scroll it.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel

@@ -1,5 +1,5 @@
 ' Stands in for the toolbars manager of the Infragistics Windows Forms suite (Infragistics.Win.UltraWinToolbars),
-' written from the calls that 004_MilaNo makes. Its tools become a MenuStrip and ToolStrips on the container.
+' written from the calls that MilaNo makes. Its tools become a MenuStrip and ToolStrips on the container.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 

@@ -1,5 +1,5 @@
 ' Stands in for the tree control of the Infragistics Windows Forms suite (Infragistics.Win.UltraWinTree),
-' written from the calls that 004_MilaNo makes. Built on TreeView; a node's Key is its Name.
+' written from the calls that MilaNo makes. Built on TreeView; a node's Key is its Name.
 Imports System.ComponentModel
 
 Namespace Infragistics.Win.UltraWinTree

@@ -1,6 +1,6 @@
 ' Stands in for the shared types of the Infragistics Windows Forms suite (Infragistics.Win: Appearance and
 ' enums), its picture box (UltraWinEditors), status bar (UltraWinStatusBar) and dock manager (UltraWinDock).
-' Written from the calls that 004_MilaNo makes, on the WinForms controls that Mono has.
+' Written from the calls that MilaNo makes, on the WinForms controls that Mono has.
 Imports System.ComponentModel
 
 Namespace Infragistics.Win
