@@ -102,7 +102,6 @@ Public Class FrmShowArCommento
             retb = ClassMain.SetCD(Dato)
             If Not retb Then MsgBox("Impossibile copiare negli appunti.", MsgBoxStyle.Exclamation)
         Catch ex As Exception
-            MsgBox("Impossibile copiare negli appunti: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
