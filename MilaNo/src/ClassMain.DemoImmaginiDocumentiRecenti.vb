@@ -304,7 +304,9 @@ Partial Public Class ClassMain
     Public Shared Sub ResizeImage(ByVal MaxWidth As Integer, ByVal MaxHeight As Integer, ByVal FileName As String, ByVal NewFileName As String)
 
         Dim bmpIn As Bitmap
-        bmpIn = CType(Image.FromFile(FileName).Clone, Bitmap)
+        Using img As Image = Image.FromFile(FileName)
+            bmpIn = CType(img.Clone, Bitmap)
+        End Using
         ' There is no Try here, so a missing or unreadable file raises to the caller.
         Dim dimensione As Size = GetDimensions(MaxWidth, MaxHeight, bmpIn)
 
@@ -312,6 +314,8 @@ Partial Public Class ClassMain
 
         ' The output is always JPEG, whatever extension NewFileName has.
         Bmp.Save(NewFileName, ImageFormat.Jpeg)
+        Bmp.Dispose()
+        bmpIn.Dispose()
 
     End Sub
 
@@ -322,10 +326,13 @@ Partial Public Class ClassMain
         Try
 
             Dim bmpIn As Bitmap
-            bmpIn = CType(Image.FromFile(FileName).Clone, Bitmap)
+            Using img As Image = Image.FromFile(FileName)
+                bmpIn = CType(img.Clone, Bitmap)
+            End Using
             ' On failure dimensione keeps the value the caller passed in, so only a True result
             ' makes it meaningful.
             dimensione = GetDimensions(MaxWidth, MaxHeight, bmpIn)
+            bmpIn.Dispose()
 
             tutto_ok = True
 
@@ -343,8 +350,9 @@ Partial Public Class ClassMain
 
             ' This only checks that the file loads as an image. The size limits play no part. It is
             ' read through a stream, which also takes a folder and file joined with "\" on Linux.
-            Dim Media As Image = Image.FromStream(IO.File.OpenRead(FileName))
-            IsOk = True
+            Using s As IO.Stream = IO.File.OpenRead(FileName), Media As Image = Image.FromStream(s)
+                IsOk = True
+            End Using
 
         Catch ex As Exception
             IsOk = False

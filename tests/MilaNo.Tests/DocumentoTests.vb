@@ -300,6 +300,10 @@ Public Class DocumentoTests
         Rispondi(DialogResult.Yes)
         Assert.Equal("Sono stati rilevati degli errori durante l'operazione", Rispondi())
         Fine(c)
+        ' The check leaves the files it read free, so they can be rewritten.
+        For Each p As String In {"copertina.jpg", "foto.jpg"}
+            File.WriteAllBytes(Path.Combine(ds, p), File.ReadAllBytes(Path.Combine(ds, p)))
+        Next
         Esegui(Sub()
                    Assert.True(d.Visible)
                    Assert.Equal({"Ok", "Ok", "Non trovato", "Non supportato"}, d.lsvFiles.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text))
