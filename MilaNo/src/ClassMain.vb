@@ -339,7 +339,7 @@ Partial Public Class ClassMain
                 ' perTim must convert with CInt, because nothing here catches the exception a
                 ' non-numeric value would raise. The count starts when the custom image is shown,
                 ' not at application start.
-                While (Now.Subtract(dtsplash).Seconds < CInt(AppPersonalizzazioni.perTim))
+                While (Now.Subtract(dtsplash).TotalSeconds < CInt(AppPersonalizzazioni.perTim))
                     Application.DoEvents()
                 End While
 
