@@ -25,9 +25,8 @@ Partial Public Class FrmPreferenze
                 AppPreferenze.creaCartellaDS = 0
             End If
 
-            ' Non-numeric text leaves incrOrdine unchanged. IsNumeric also accepts text such as
-            ' "1.5" or numbers beyond Integer range. Integer.Parse throws on that text, which
-            ' skips every setting after this one.
+            ' Non-numeric text leaves incrOrdine unchanged. isNumeric is ClassMain's Int32.Parse
+            ' check, so text such as "1.5" or numbers beyond Integer range are left out too.
             If isNumeric(txtIncremento.Text) = True Then
                 AppPreferenze.incrOrdine = Integer.Parse(txtIncremento.Text)
             End If
